@@ -86,17 +86,17 @@ Module Z_SUB
 
 
     ''' <summary>
-    ''' Nothing is written while Forminit is True. Otherwise BL True ORs BitV(BT) into the byte and
-    ''' BL False ANDs it with BitVN(BT).
+    ''' Nothing is written while Forminit is True. Otherwise BL True ORs Bitor(BT) into the byte and
+    ''' BL False ANDs it with Bitand(BT).
     ''' </summary>
     Public Sub CKsetDD(D(,) As Byte, Z As Integer, J As Integer, BT As Integer, ByVal BL As Boolean)
         If Forminit Then Exit Sub
         Dim JJ As Byte
         JJ = D(Z, J)
         If BL Then
-            JJ = JJ Or BitV(BT)
+            JJ = JJ Or Bitor(BT)
         Else
-            JJ = JJ And BitVN(BT)
+            JJ = JJ And Bitand(BT)
         End If
         D(Z, J) = JJ
     End Sub
@@ -106,9 +106,9 @@ Module Z_SUB
         Dim JJ As Byte
         JJ = D(J)
         If BL Then
-            JJ = JJ Or BitV(BT)
+            JJ = JJ Or Bitor(BT)
         Else
-            JJ = JJ And BitVN(BT)
+            JJ = JJ And Bitand(BT)
         End If
         D(J) = JJ
     End Sub
