@@ -1,0 +1,3 @@
+Public Class AF5
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AFE0区域
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AFE1扫描
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AFE4联系人
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AFE5接收组
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AFE7加密
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AFML
+
+End Class
