@@ -150,9 +150,9 @@ Module D_ReadE1
         Dim 编号 As Object
         Dim k As Integer = 0
         Dim 排序号 As Integer
-        Dim 序号(100) As Integer
+        Dim 序号(255) As Integer
         Dim j As Integer
-        ' 序号 maps a sort number to a slot number, so sort numbers must stay within 1..100.
+        ' 序号 maps a sort number to a slot number, so sort numbers must stay within 1..255.
         For j = 1 To 最大列数
             序号(j) = 0
         Next

@@ -538,7 +538,7 @@ Module Z_Disp
         Application.DoEvents()
     End Sub
     ''' <summary> 读写都使用它 </summary>
-    Public Sub DSTFF(ByVal DB As Boolean, ByVal B As Boolean, ByVal st As String, ByVal TT As Long)
+    Public Sub DSTFF(ByVal DB As Boolean, ByVal B As Boolean, ByVal st As String, Optional ByVal TT As Long = 0)
         If DB = False Then Exit Sub
         Snow = Date.Now
         Dim sTnow As String = Format(Snow, "hh:mm:ss") + "." + Format(Snow.Millisecond, "000 ")
