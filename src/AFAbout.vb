@@ -1,0 +1,3 @@
+Public Class AFAbout
+
+End Class

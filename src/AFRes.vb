@@ -1,0 +1,3 @@
+Public Class AFRes
+
+End Class

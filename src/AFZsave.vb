@@ -1,0 +1,3 @@
+Public Class AFZsave
+
+End Class

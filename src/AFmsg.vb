@@ -1,0 +1,3 @@
+Public Class AFmsg
+
+End Class
