@@ -1,0 +1,3 @@
+Public Class AF1
+
+End Class

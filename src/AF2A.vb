@@ -1,0 +1,3 @@
+Public Class AF2A
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AF3
+
+End Class

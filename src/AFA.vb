@@ -1,0 +1,3 @@
+Public Class AFA
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AFISP
+
+End Class

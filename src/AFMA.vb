@@ -1,0 +1,3 @@
+Public Class AFMA
+
+End Class

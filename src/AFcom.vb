@@ -1,0 +1,3 @@
+Public Class AFcom
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AF写频
+
+End Class

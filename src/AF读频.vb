@@ -1,0 +1,3 @@
+Public Class AF读频
+
+End Class
