@@ -1,0 +1,3 @@
+Public Class AF6混合数字
+
+End Class

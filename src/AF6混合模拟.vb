@@ -1,0 +1,3 @@
+Public Class AF6混合模拟
+
+End Class

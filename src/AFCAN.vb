@@ -1,0 +1,3 @@
+Public Class AFCAN
+
+End Class

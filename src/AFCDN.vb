@@ -1,0 +1,3 @@
+Public Class AFCDN
+
+End Class
