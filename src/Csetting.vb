@@ -233,7 +233,7 @@ found:
     AF.ToolStripSeparator4.Visible = BL
   End Sub
 
-  Private Sub OPENMenuitem_click(ByVal sender As Object, ByVal e As System.EventArgs)
+  Public Sub OPENMenuitem_click(ByVal sender As Object, ByVal e As System.EventArgs)
     Dim tempstring As String = sender.text
     Modelname = tempstring
     LS(0, 10) = Modelname
