@@ -1,0 +1,82 @@
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program's main window once, on one UI thread, as My.Application does, and runs each
+''' test's steps on that thread. Message boxes (AFmsg) are answered with OK and their texts kept.
+''' </summary>
+Friend Module Program
+    Public Messages As New List(Of String)
+    Private UI As Thread
+    Private Host As Control
+
+    Public Sub Run(A As Action)
+        Start()
+        Dim Err As Exception = Nothing
+        Host.Invoke(Sub()
+                        Try
+                            A()
+                        Catch ex As Exception
+                            Err = ex
+                        End Try
+                    End Sub)
+        If Err IsNot Nothing Then Throw New Exception(Err.ToString())
+    End Sub
+
+    Private Sub Start()
+        If UI IsNot Nothing Then Return
+        Dim Ready As New ManualResetEvent(False)
+        UI = New Thread(AddressOf UIMain)
+        UI.IsBackground = True
+        UI.Start(Ready)
+        Ready.WaitOne()
+    End Sub
+
+    Private Sub UIMain(Ready As Object)
+        Host = New Control()
+        Host.CreateControl()
+        Dim T As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler T.Tick, AddressOf Answer
+        T.Start()
+        Forms.AF.Show()
+        CType(Ready, ManualResetEvent).Set()
+        Application.Run()
+    End Sub
+
+    Public Function Forms() As Valredex.My.MyProject.MyForms
+        Return Valredex.My.MyProject.Forms
+    End Function
+
+    Private Sub Answer(sender As Object, e As EventArgs)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If TypeOf F Is Valredex.AFmsg AndAlso F.Visible Then
+                Messages.Add(CType(F, Valredex.AFmsg).LBmsg.Text)
+                F.DialogResult = DialogResult.OK
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The text of the page shown under caption number n, as TCopen opens it.
+    ''' </summary>
+    Public Function OpenPage(n As Integer) As TabPage
+        Forms.AF.TCopen(n)
+        Return Forms.AF.TC.SelectedTab
+    End Function
+End Module
+
+Public Class StartTests
+    <Fact>
+    Public Sub StartFillsPagesFromDefaults()
+        Run(Sub()
+                Assert.Equal("", String.Join("|", Messages))
+                Assert.Equal(ModelName, Forms.AF.TreeView1.Nodes(0).Text)
+                Assert.True(IO.File.Exists(Path.Combine(Application.StartupPath, "Setting.ini")))
+                Assert.True(CHDn > 0 AndAlso CHAn > 0)
+                OpenPage(17)
+                Assert.Equal(CHDn, Forms.AF6数字信道1.DGV1.Rows.Count)
+                Assert.Equal(CHname(CHDI(0)), Forms.AF6数字信道1.DGV1.Rows(0).Cells(1).Value.ToString())
+            End Sub)
+    End Sub
+End Class
