@@ -16,7 +16,7 @@ Public Class AF
         TMBand_set()
         TMBandCheckState(BandIndex)
         Get_PortName(ComLS, AFcom.LTcom)
-        AF_Lang()
+        Lang全部刷新()
         KeyNoneCheck()
         OpenToolStripButtonClick0("", False)
         Lang全部刷新()

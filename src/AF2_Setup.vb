@@ -42,7 +42,7 @@ Module AF2_Setup
             ' The start angle is rounded down to a multiple of 5 and written back, then shown as
             ' value / 5 - 2, so 10 gives index 0, 60 gives 10, and 37 becomes 35, index 5.
             i = DCheck(WW0A, 21, 10, 60, "")
-            i = i \ 5 * 5
+            i = (i \ 5) * 5
             WW0A(21) = i
             i = i \ 5 - 2
             ' If the list rejects the index, the exception is ignored and the previous selection

@@ -164,7 +164,7 @@ Module ZZ
             BNdown.Enabled = False
             Exit Sub
         End If
-        P = DGVM.CurrentRow.Index
+        P = If(DGVM.CurrentRow Is Nothing, -1, DGVM.CurrentRow.Index)
         If P = -1 Then
             BNup.Enabled = False
             BNdown.Enabled = False
@@ -182,7 +182,7 @@ Module ZZ
             Exit Sub
         End If
         ' With no current row, it falls back to row 0 and selects its first cell.
-        P = DGVM.CurrentRow.Index
+        P = If(DGVM.CurrentRow Is Nothing, -1, DGVM.CurrentRow.Index)
         If P = -1 Then
             P = 0
             Try
