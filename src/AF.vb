@@ -6,6 +6,7 @@ Public Class AF
     Private Sub AF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim MD(50, 20) As String
         SettingINI()
+        ProgVer = ProgVerDF
         Lang_init()
         FormLoad()
         ModelListLoad(MD)
@@ -179,14 +180,18 @@ Public Class AF
     End Sub
 
     ''' <summary>
-    ''' Switches to band J: its limits, menu checks and title, and its built-in default data.
+    ''' Switches to band J: its limits, menu checks and title, and its built-in default data. The
+    ''' limits and DFFreqByte are set before the load, which checks channel frequencies against
+    ''' them. The current band does nothing, so AF1's combo set by BandSwitch does not switch again.
     ''' </summary>
     Public Sub BandChange(ByVal J As Integer)
+        If J = BandIndex Then Exit Sub
         BandSwitch(J)
         TMBandCheckState(J)
-        OpenToolStripButtonClick0("", True)
         W1SubTypeN(J, 0)
+        IntToD4(DFFreqByte, 0, DFFreq(J) * 1000000)
         FreqBandSelect()
+        OpenToolStripButtonClick0("", True)
         AFsetting.AFTitleinit()
         SettingINI_save()
     End Sub

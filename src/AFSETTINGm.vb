@@ -6,6 +6,9 @@ Module AFSETTINGm
     Public Sub AFsetting_setup()
         ' Copies the section titles into the settings form, so the titles must be set before this
         ' runs.
+        ' Forminit keeps the boxes' handlers from saving Setting.ini for titles already kept.
+        Dim FI As Boolean = Forminit
+        Forminit = True
         With AFsetting
             .TTA区域.Text = E0Title
             .TTA扫描.Text = E1Title
@@ -17,6 +20,7 @@ Module AFSETTINGm
             .TTA模拟信道.Text = CHATitle
             .TTA短信.Text = EMLTitle
         End With
+        Forminit = FI
     End Sub
 
 End Module

@@ -2,6 +2,7 @@ Public Class AFsetting
     Private Sub AFsetting_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Opens at a fixed offset from the main window.
         Me.Location = New Point(AF.Location.X + 212, AF.Location.Y + 102)
+        AFsetting_setup()
     End Sub
 
     Private Sub CK序号不可写入_CheckedChanged(sender As Object, e As EventArgs) Handles CK序号不可写入.CheckedChanged
@@ -91,5 +92,13 @@ Public Class AFsetting
 
     Private Sub TTA短信_TextChanged(sender As Object, e As EventArgs) Handles TTA短信.TextChanged
         ZZ.TTA_TC(TTA短信, EMLTitle, AFML.TTBalias)
+    End Sub
+
+    ''' <summary>
+    ''' Runs after the handlers above: a changed title is kept in Setting.ini (when WorkSetSet).
+    ''' </summary>
+    Private Sub TTA_TitleKeep(sender As Object, e As EventArgs) Handles TTA区域.TextChanged, TTA扫描.TextChanged, TTA联系人.TextChanged, TTA接收组.TextChanged, TTA加密.TextChanged, TTA报警.TextChanged, TTA数字信道.TextChanged, TTA模拟信道.TextChanged, TTA短信.TextChanged
+        If Forminit Then Exit Sub
+        SettingINI_save()
     End Sub
 End Class

@@ -84,7 +84,7 @@ Module D_ReadToLoad
         Dim ST As String = AF.TC.SelectedTab.Text
         If ST = LangStr(11) Then
             AF1_Setup基本信息.AF1setup()
-        ElseIf ST = LangStr(29) Then
+        ElseIf ST = LangStr(12) Then
             AF2_Setup.AF2setup()
         ElseIf ST = LangStr(28) Then
             AF3_Setup.AF3setup()
