@@ -3,6 +3,7 @@ Module AFclock
         Dim SS
         Try
             Dim sp = AF.SerialPort1
+            sp.PortName = Com可用清单(0)
             sp.Open()
             Adim.Runcode = True
         Catch ex As Exception
@@ -15,6 +16,7 @@ Module AFclock
         SS = "5F 5F 4E 01 00 26 00 32 02 00 09 00 42 01"
         ' Tries up to three times and stops at the first success.
         For I = 1 To 3
+            时钟数据初始()
             Try
                 Adim.Runcode = SC1.SendW(WWT1, 100, 300, 340, SS, "ID 写时钟", True, 1000)
             Catch ex As Exception

@@ -115,6 +115,7 @@ END1del:
 
                 If KK Then
                     Com可用清单(0) = SS
+                    ComportINI = SS
                     SettingINI_save()
                     If CL Then
                         ComCloseD(False)

@@ -11,6 +11,7 @@ Module SC_密码
             py = &H8F
             RR02(23) = py
         End If
+        MimaCheck = True
         If py = 2 Then
             MimaCheck = False
             AFMA.ShowDialog() ' 密码框

@@ -8,6 +8,7 @@ Imports System.Threading
 ''' </summary>
 Friend Module Program
     Public Messages As New List(Of String)
+    Public StartMessages As List(Of String)
     Private UI As Thread
     Private Host As Control
 
@@ -40,6 +41,7 @@ Friend Module Program
         AddHandler T.Tick, AddressOf Answer
         T.Start()
         Forms.AF.Show()
+        StartMessages = Messages.ToList()
         CType(Ready, ManualResetEvent).Set()
         Application.Run()
     End Sub
@@ -70,7 +72,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartFillsPagesFromDefaults()
         Run(Sub()
-                Assert.Equal("", String.Join("|", Messages))
+                Assert.Equal("", String.Join("|", StartMessages))
                 Assert.Equal(ModelName, Forms.AF.TreeView1.Nodes(0).Text)
                 Assert.True(IO.File.Exists(Path.Combine(Application.StartupPath, "Setting.ini")))
                 Assert.True(CHDn > 0 AndAlso CHAn > 0)
