@@ -124,6 +124,17 @@ Module AF6_Setup
     End Sub
 
     Sub CB时隙SC()
+        If Forminit Then Exit Sub
+        Dim V1 As Integer = AF6数字信道1.CB时隙.SelectedIndex
+        Dim V2 As Integer = CHDI(DGV1RI)
+        Forminit = True
+        With AF6数字信道1
+            ' Bit 5 of byte 52 is the time slot: index 1 sets &H20, index 0 clears it.
+            CH(V2, 52) = (CH(V2, 52) And &HDF) Or (V1 * &H20)
+            .DGV1.Rows(DGV1RI).Cells(6).Value = V1 + 1
+            .LTSlot.Visible = False
+        End With
+        Forminit = False
     End Sub
     Sub DGV1控件visible(ByVal BL As Boolean)
 

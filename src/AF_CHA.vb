@@ -216,6 +216,7 @@ Module DCHA模拟信道
             End Select
         Next N
 
+        Forminit = False
     End Sub
     ''' <summary>
     ''' Loads display row L (stored channel CHAI(L)) into the editors and writes corrected values
@@ -604,9 +605,8 @@ Module DCHA模拟信道
                 End With
             End If
         End If
-        ' Only the analog tab's editors are hidden here. DGV2控件Hide also hides LTrxonly and resets
-        ' FreqPPA instead.
-        If BL = False Then FreqPP = 0
+        ' Only the analog tab's editors are hidden here. DGV2控件Hide also hides LTrxonly.
+        If BL = False Then FreqPPA = 0
     End Sub
     Sub ABNaddn_set()
         Dim JN
@@ -872,7 +872,7 @@ Module DCHA模拟信道
         With AFCA
             Forminit = True '开始设置CB
             .CB信道编号.Items.Clear()
-            If CHAn = 0 Then Exit Sub
+            If CHAn = 0 Then Forminit = False : Exit Sub
             For N = 1 To CHAn
                 .CB信道编号.Items.Add(N)
             Next

@@ -147,7 +147,7 @@ Module DCHD数字信道
             Z2 = (CH(Z, 52) And &HF)
 
             .DGV1(5, I).Value = Z2
-            Z2 = Z1 And 32
+            Z2 = (CH(Z, 52) And 32) \ 32
             .DGV1(6, I).Value = Z2 + 1
 
             '7通话联系人
@@ -496,7 +496,7 @@ Module DCHD数字信道
                 If P = 0 Then
                     .LBcall.Text = ""
                 Else
-                    .LBcall.Text = LangStr(117 + E4TY(P))
+                    .LBcall.Text = LangStr(117 + E4TY(E4P(P - 1)))
                 End If
             Catch ex As Exception
             End Try
@@ -811,7 +811,7 @@ Module DCHD数字信道
             If O = 0 Then
                 .LBcall.Text = ""
             Else
-                .LBcall.Text = LangStr(117 + E4TY(O))
+                .LBcall.Text = LangStr(117 + E4TY(E4P(O - 1)))
             End If
             Forminit = False
         End With

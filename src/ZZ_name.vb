@@ -179,9 +179,9 @@ Module ZZ_name
         Next
         Dim NSL As Integer = Len(NS)
 
-        ' Names under 16 characters get a 00 00 terminator, then FF up to P+31. For example, 5
-        ' characters use P..P+9, the terminator is P+10..P+11 and the fill is P+12..P+31.
-        If NSL < 16 Then
+        ' Non-empty names under 16 characters get a 00 00 terminator, then FF up to P+31. For
+        ' example, 5 characters use P..P+9, the terminator is P+10..P+11 and the fill is P+12..P+31.
+        If NSL < 16 And NS <> "" Then
             WW(P + L + 1) = 0
             WW(P + L + 2) = 0
             For I = L + 3 To 31
@@ -238,8 +238,8 @@ Module ZZ_name
         For I = 1 To NameMax
             YongQiC = TS & Trim(Str(I))
             SFCZ = False
-            For J = 1 To 255
-                ' Only slots 1 to 255 flagged 1 in ZZZ count as used. Slot 0 is never checked.
+            For J = 1 To 256
+                ' Only slots 1 to 256 flagged 1 in ZZZ count as used. Slot 0 is never checked.
                 If ZZZ(J) = 1 Then
                     If Namebuf(J) = YongQiC Then
                         SFCZ = True

@@ -309,9 +309,7 @@ Module Z_SUB
         ' into CH.
         If CHFreqMHz < F起始频率 Or CHFreqMHz > F终止频率 Then
             CHFreqMHz = DFFreq(BandIndex)
-            For I As Integer = 0 To 3
-                CH(Z, p + I) = DFFreqByte(I)
-            Next
+            FreqToCH(CH, Z, p, CHFreqMHz)
         End If
     End Function
     Public Function D4double(D() As Byte, P As Integer) As Double
@@ -379,15 +377,15 @@ Module Z_SUB
         End Try
     End Sub
     ''' <summary>
-    ''' Values strictly between 174 and 400 snap to the nearer edge: 300 becomes 400. The midpoint
-    ''' 287 goes to 174.
+    ''' Values strictly between 174 and 400 snap to the nearer edge: 300 becomes 400 and 200
+    ''' becomes 174. The midpoint 287 goes to 400.
     ''' </summary>
     Public Function FreqCheck(F As Double) As Double
         Dim AA, BB As Double
         If F > 174 And F < 400 Then
             AA = F - 174
             BB = 400 - F
-            If AA < BB Then F = 400 Else F = 174
+            If AA < BB Then F = 174 Else F = 400
         End If
         Return F
 

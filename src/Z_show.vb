@@ -8,7 +8,7 @@ Module Z_show
             Forminit = True
             .Items.Clear()
             If N = 0 Then
-                Exit Sub
+                Forminit = False : Exit Sub
             End If
             For I = 1 To N
                 .Items.Add(I)
