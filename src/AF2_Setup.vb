@@ -32,6 +32,7 @@ Module AF2_Setup
                 .CK读写频密码.Checked = False
                 .TT读写密码.Enabled = False
                 Call CodeClear()
+                Forminit = True
             End If
 
             i = WW0A(18)

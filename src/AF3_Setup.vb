@@ -80,7 +80,7 @@ Module AF3_Setup
                 End Select
 
                 Call BNselect(.CB短按SK2, 110, BSK2S, DFK2S)       '新增HL689按键设置标准操作流程中的短按SK2
-                Call BNselect(.CB长按SK2, 111, BSK2L, DFK2S)       '新增HL689按键设置标准操作流程中的长按SK2
+                Call BNselect(.CB长按SK2, 111, BSK2L, DFK2L)       '新增HL689按键设置标准操作流程中的长按SK2
             ' The panel key pair in bytes 106 and 107 is only checked and shown when WorkTK is
             ' set.
             If WorkTK Then

@@ -222,7 +222,7 @@ Module Adim
     Public CHATitle As String = "Analog Channel"
     Public EMLTitle As String = "Message"
     ' Default combo index per key table (code 0 = None sits at index 0).
-    Public DFK1S, DFK1L, DFK2S, DFTKS, DFTKL As Integer
+    Public DFK1S, DFK1L, DFK2S, DFK2L, DFTKS, DFTKL As Integer
     Public KeyNoneIndex As Integer
     ' 2^k and 255 - 2^k by bit number k, filled by FormLoad.
     Public Bitor(7), Bitand(7) As Byte

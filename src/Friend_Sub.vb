@@ -40,6 +40,7 @@ Module Friend_Sub
             DFK1S = Math.Max(KeyIndex(BSK1S, 0), 0)
             DFK1L = Math.Max(KeyIndex(BSK1L, 0), 0)
             DFK2S = Math.Max(KeyIndex(BSK2S, 0), 0)
+            DFK2L = Math.Max(KeyIndex(BSK2L, 0), 0)
             DFTKS = Math.Max(KeyIndex(BTKS, 0), 0)
             DFTKL = Math.Max(KeyIndex(BTKL, 0), 0)
         Catch ex As Exception

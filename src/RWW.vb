@@ -8,7 +8,7 @@ Module RWW
         Try
             Call RWW2.WW01回存写频日期()
 
-            Call ZZ_name.别名回存WW(SC.WW01, 16, Adim.Modelname)
+            Call ZZ_name.别名回存WW(SC.WW01, 160, Adim.Modelname)
             Call RWW0.回存WW02_E7()
             Call RWW0.回存WW04()
             Adim.Runcode = RWW0.回存WW04E5()
