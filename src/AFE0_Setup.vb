@@ -49,7 +49,7 @@ Module AFE0_Setup
     End Sub
 
     Sub AFE0bnset()
-        With AF5
+        With AFE0区域
 
             If E0num > 1 Then
                 .BNDel.Enabled = True

@@ -15,7 +15,7 @@ Module AFE4_Setup
             ' The loop runs from the last list to the first, so a deletion does not move lists
             ' that are still to be checked.
             For An = E5num To 1 Step -1
-                A1 = E5P(An)
+                A1 = E5P(An - 1)
                 E4TYOB = E5Mn(A1)
                 If E4TYOB = 0 Then
                     bl = True
@@ -167,14 +167,13 @@ Module AFE4_Setup
 
                 .DGV.RefreshEdit()
 
-                ' The arrays are rewritten in grid row order. Names are stored 1-based, while IDs
-                ' and types are stored 0-based.
+                ' The arrays are rewritten in grid row order, each row into its slot E4P(row).
                 E4num = .DGV.Rows.Count
                 If E4num > 0 Then
                     N = E4num - 1
                     For e0 = 0 To E4num - 1
-                        E4Namebuf(e0 + 1) = .DGV(1, e0).Value
-                        E4ID(e0) = .DGV(2, e0).Value
+                        E4Namebuf(E4P(e0)) = .DGV(1, e0).Value
+                        E4ID(E4P(e0)) = .DGV(2, e0).Value
                         ty12 = .DGV(3, e0).Value
                         Select Case ty12
                             Case 呼叫类型(0)
@@ -188,7 +187,7 @@ Module AFE4_Setup
                             Case Else
                                 VV = 0
                         End Select
-                        E4TY(e0) = VV
+                        E4TY(E4P(e0)) = VV
                     Next
                 End If
                 LTY3清单更新N(Ty3N)

@@ -194,7 +194,7 @@ Module AFE5_Setup接收组
             Catch ex As Exception
                 Return False
             End Try
-            B = Adim.E5P(I)
+            B = Adim.E5P(delrow)
             Adim.E5z(B) = 0
             Adim.E5Namebuf(B) = ""
             Adim.E5Mn(B) = 0
@@ -203,7 +203,7 @@ Module AFE5_Setup接收组
                 Adim.E5M(B, J) = 0
             Next
 
-            ZZ.地址删除上移(Adim.E5P, I, Adim.E5num)
+            ZZ.地址删除上移(Adim.E5P, delrow, Adim.E5num)
             Adim.E5P(Adim.E5num) = -1
 
             Adim.E5num -= 1
@@ -218,7 +218,7 @@ Module AFE5_Setup接收组
                 ' Field 50 of each digital channel holds a receive list number, with 0 for none.
                 ' Channels on the deleted list drop to 0, and higher numbers shift down one. For
                 ' example, deleting list 3 turns 3 into 0 and 5 into 4, and leaves 2 as it is.
-                B = Adim.CHDI(J + 1)
+                B = Adim.CHDI(J)
                 T1 = Z_SUB.DDint(Adim.CH, B, 50)
 
                 Select Case T1

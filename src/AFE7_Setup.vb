@@ -90,8 +90,8 @@ Module AFE7_Setup
 
 
     ''' <summary>
-    ''' Copies grid rows back into slots I + 1 in row order, not through E7P, and does not copy the
-    ''' key type. Any error returns False and disables Delete.
+    ''' Copies grid rows back into their slots E7P(I); the key type is not copied. Any error
+    ''' returns False and disables Delete.
     ''' </summary>
     Public Function AFE7列表更新()
         With AFE7加密
@@ -99,9 +99,9 @@ Module AFE7_Setup
                 Adim.E7num = .DGV.Rows.Count
                 Dim N As Integer = Adim.E7num - 1
                 For I = 0 To N
-                    Adim.E7Namebuf(I + 1) = .DGV.Item(1, I).Value
-                    Adim.E7密钥List(I + 1) = .DGV.Item(4, I).Value
-                    Adim.E7ID(I + 1) = .DGV.Item(5, I).Value
+                    Adim.E7Namebuf(Adim.E7P(I)) = .DGV.Item(1, I).Value
+                    Adim.E7密钥List(Adim.E7P(I)) = .DGV.Item(4, I).Value
+                    Adim.E7ID(Adim.E7P(I)) = .DGV.Item(5, I).Value
                 Next
                 Return True
             Catch ex As Exception

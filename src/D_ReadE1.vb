@@ -54,6 +54,7 @@ Module D_ReadE1
                 End If
 
                 E4TY(II) = spid
+                E4ID(II) = idn
 
                 E4num += 1
             Next

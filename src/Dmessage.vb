@@ -28,13 +28,13 @@ Module Dmessage
         F = AFML
 
         Select Case EMLnum
-            ' Only exactly one entry turns delete off; every other count enables both buttons.
+            ' One entry turns delete off; 32, the limit, turns add off.
             Case 1
                 F.BNAdd.Enabled = True
                 F.BNdel.Enabled = False
 
             Case 32
-                F.BNAdd.Enabled = True
+                F.BNAdd.Enabled = False
                 F.BNdel.Enabled = True
 
             Case Else
@@ -54,7 +54,7 @@ Module Dmessage
                 F.BNdel.Enabled = False
 
             Case 32
-                F.BNAdd.Enabled = True
+                F.BNAdd.Enabled = False
                 F.BNdel.Enabled = True
 
             Case Else

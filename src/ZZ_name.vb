@@ -235,7 +235,7 @@ Module ZZ_name
         ' Returns TS plus the first number from 1 not in use. For example, with Zone1 and Zone2
         ' taken it returns Zone3. Trim removes the leading space that Str gives non-negative
         ' numbers.
-        For I = 1 To NameMax
+        For I = 1 To NameMax + 1
             YongQiC = TS & Trim(Str(I))
             SFCZ = False
             For J = 1 To 256

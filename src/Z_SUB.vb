@@ -415,7 +415,7 @@ Module Z_SUB
     End Function
 
     ''' <summary>
-    ''' Returns TS plus the smallest number from 1 to NameMax that is not among
+    ''' Returns TS plus the smallest number from 1 to NameMax + 1 that is not among
     ''' Namebuf(ExP(0..Namenn-1)). With TS "CH" and 1 and 2 taken, the result is "CH3". Str adds a
     ''' leading space, and Trim removes it.
     ''' </summary>
@@ -426,7 +426,7 @@ Module Z_SUB
 
         Dim Nameb As String
         Nameb = TS & Trim(Str(NameMax + 1))
-        For I = 1 To NameMax
+        For I = 1 To NameMax + 1
             Nameb = TS & Trim(Str(I))
             BL = False
             For J = 0 To Namenn - 1
@@ -453,7 +453,7 @@ Module Z_SUB
 
         Dim Nameb As String
         Nameb = TS & Trim(Str(NameMax + 1))
-        For I = 1 To NameMax
+        For I = 1 To NameMax + 1
             Nameb = "" & TS & Trim(Str(I))
             BL = False
             For J = 1 To Namenn
