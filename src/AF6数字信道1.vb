@@ -299,14 +299,16 @@ Public Class AF6数字信道1
         AddCH(1)
     End Sub
 
+    ' AFCDN takes the amount, the start frequencies and the interval; the new channels step from
+    ' the start and stop at the band's stop frequency.
     Private Sub BNaddn_Click(sender As Object, e As EventArgs) Handles BNaddn.Click
-        If Skip() Then Exit Sub
-        AddCH(UPADDn.Value)
+        If Skip() OrElse Not AFCDN.Ask(UPADDn, UP接收频率, UP发射频率) Then Exit Sub
+        AddCH(AFCDN.Amount(), True)
     End Sub
 
     ' New channels copy the current one and go to the end of the list, named DCHn with the first
     ' free n. A slot is free when no list holds it (CHP), which FindAddrCH reads from Chz.
-    Private Sub AddCH(N As Integer)
+    Private Sub AddCH(N As Integer, Optional Freq As Boolean = False)
         Dim S As Integer = Z(), U(256) As Integer
         For K As Integer = 1 To N
             If CHDn + CHAn >= 256 Then Exit For
@@ -321,6 +323,7 @@ Public Class AF6数字信道1
             CH(A, 32) = 0
             IntToDD(CH, A, 70, A)
             CHname(A) = NewName_CheckCH(256, CHname, "DCH", U)
+            If Freq Then AFCDN.FreqSet(A, K - 1)
             CHP(A) = A
             CHDn += 1
         Next

@@ -276,13 +276,14 @@ Public Class AFCA
     End Sub
 
     '增加 删除
-    ' BNadd adds UPADDn channels. New channels copy the current one and go to the end of the
+    ' BNadd adds the channels AFCAN asks for: the amount (from UPADDn), frequencies stepped up to
+    ' the band's stop frequency. New channels copy the current one and go to the end of the
     ' list, named ACHn with the first free n. A slot is free when no list holds it (CHP), which
     ' FindAddrCH reads from Chz.
     Private Sub BNadd_Click(sender As Object, e As EventArgs) Handles BNadd.Click
-        If Skip() Then Exit Sub
+        If Skip() OrElse Not AFCAN.Ask(UPADDn, UP接收频率, UP发射频率) Then Exit Sub
         Dim S As Integer = Z(), U(256) As Integer
-        For K As Integer = 1 To UPADDn.Value
+        For K As Integer = 1 To AFCAN.Amount()
             If CHDn + CHAn >= 256 Then Exit For
             For I As Integer = 1 To 256
                 If CHP(I) = 0 Then Chz(I) = -1
@@ -295,6 +296,7 @@ Public Class AFCA
             CH(A, 32) = 1
             IntToDD(CH, A, 70, A)
             CHname(A) = NewName_CheckCH(256, CHname, "ACH", U)
+            AFCAN.FreqSet(A, K - 1)
             CHP(A) = A
             CHAn += 1
         Next

@@ -35,6 +35,12 @@ Partial Class AFCAN
         Me.CK频率同步 = New System.Windows.Forms.CheckBox()
         Me.LBFreqMHz = New System.Windows.Forms.Label()
         Me.LB频率间隔 = New System.Windows.Forms.Label()
+        Me.UP数量 = New System.Windows.Forms.NumericUpDown()
+        Me.UP接收频率 = New System.Windows.Forms.NumericUpDown()
+        Me.UP发射频率 = New System.Windows.Forms.NumericUpDown()
+        Me.UP频率间隔 = New System.Windows.Forms.NumericUpDown()
+        Me.BNok = New System.Windows.Forms.Button()
+        Me.BNcancel = New System.Windows.Forms.Button()
         Me.GB1 = New System.Windows.Forms.GroupBox()
         Me.LB信道间隔 = New System.Windows.Forms.Label()
         Me.CK只接收 = New System.Windows.Forms.CheckBox()
@@ -62,6 +68,10 @@ Partial Class AFCAN
         Me.GB2.SuspendLayout()
         Me.GB1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
+        CType(Me.UP数量, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP接收频率, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP发射频率, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP频率间隔, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'LB模式
@@ -75,6 +85,7 @@ Partial Class AFCAN
         'GroupBox1
         '
         Me.GroupBox1.Location = New System.Drawing.Point(10, 35)
+        Me.GroupBox1.Controls.Add(Me.UP数量)
         Me.GroupBox1.Controls.Add(Me.Label6)
         Me.GroupBox1.Controls.Add(Me.Label212)
         Me.GroupBox1.Controls.Add(Me.Label5)
@@ -125,9 +136,20 @@ Partial Class AFCAN
         Me.Label6.TabIndex = 6
         Me.Label6.Text = "数量"
         '
+        'UP数量
+        '
+        Me.UP数量.Location = New System.Drawing.Point(258, 49)
+        Me.UP数量.Maximum = New Decimal(New Integer() {256, 0, 0, 0})
+        Me.UP数量.Name = "UP数量"
+        Me.UP数量.Size = New System.Drawing.Size(48, 23)
+        Me.UP数量.TabIndex = 100
+        '
         'GB2
         '
         Me.GB2.Location = New System.Drawing.Point(332, 35)
+        Me.GB2.Controls.Add(Me.UP频率间隔)
+        Me.GB2.Controls.Add(Me.UP发射频率)
+        Me.GB2.Controls.Add(Me.UP接收频率)
         Me.GB2.Controls.Add(Me.LB频率间隔)
         Me.GB2.Controls.Add(Me.LBFreqMHz)
         Me.GB2.Controls.Add(Me.CK频率同步)
@@ -148,7 +170,7 @@ Partial Class AFCAN
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(108, 25)
+        Me.Label8.Location = New System.Drawing.Point(168, 25)
         Me.Label8.AutoSize = True
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 9
@@ -156,7 +178,7 @@ Partial Class AFCAN
         '
         'CK频率同步
         '
-        Me.CK频率同步.Location = New System.Drawing.Point(208, 22)
+        Me.CK频率同步.Location = New System.Drawing.Point(256, 50)
         Me.CK频率同步.AutoSize = True
         Me.CK频率同步.Name = "CK频率同步"
         Me.CK频率同步.TabIndex = 10
@@ -178,6 +200,41 @@ Partial Class AFCAN
         Me.LB频率间隔.Name = "LB频率间隔"
         Me.LB频率间隔.TabIndex = 12
         Me.LB频率间隔.Text = "间隔(KHz)"
+        '
+        'UP接收频率
+        '
+        Me.UP接收频率.DecimalPlaces = 5
+        Me.UP接收频率.Increment = New Decimal(New Integer() {125, 0, 0, 327680})
+        Me.UP接收频率.Location = New System.Drawing.Point(60, 22)
+        Me.UP接收频率.Maximum = New Decimal(New Integer() {520, 0, 0, 0})
+        Me.UP接收频率.Minimum = New Decimal(New Integer() {136, 0, 0, 0})
+        Me.UP接收频率.Name = "UP接收频率"
+        Me.UP接收频率.Size = New System.Drawing.Size(100, 23)
+        Me.UP接收频率.TabIndex = 101
+        Me.UP接收频率.Value = New Decimal(New Integer() {136, 0, 0, 0})
+        '
+        'UP发射频率
+        '
+        Me.UP发射频率.DecimalPlaces = 5
+        Me.UP发射频率.Increment = New Decimal(New Integer() {125, 0, 0, 327680})
+        Me.UP发射频率.Location = New System.Drawing.Point(222, 22)
+        Me.UP发射频率.Maximum = New Decimal(New Integer() {520, 0, 0, 0})
+        Me.UP发射频率.Minimum = New Decimal(New Integer() {136, 0, 0, 0})
+        Me.UP发射频率.Name = "UP发射频率"
+        Me.UP发射频率.Size = New System.Drawing.Size(100, 23)
+        Me.UP发射频率.TabIndex = 102
+        Me.UP发射频率.Value = New Decimal(New Integer() {136, 0, 0, 0})
+        '
+        'UP频率间隔
+        '
+        Me.UP频率间隔.DecimalPlaces = 2
+        Me.UP频率间隔.Increment = New Decimal(New Integer() {625, 0, 0, 131072})
+        Me.UP频率间隔.Location = New System.Drawing.Point(190, 49)
+        Me.UP频率间隔.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
+        Me.UP频率间隔.Name = "UP频率间隔"
+        Me.UP频率间隔.Size = New System.Drawing.Size(60, 23)
+        Me.UP频率间隔.TabIndex = 103
+        Me.UP频率间隔.Value = New Decimal(New Integer() {125, 0, 0, 65536})
         '
         'GB1
         '
@@ -449,8 +506,30 @@ Partial Class AFCAN
         Me.Label2.TabIndex = 35
         Me.Label2.Text = "频率(Hz)"
         '
+        'BNok
+        '
+        Me.BNok.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.BNok.Location = New System.Drawing.Point(484, 370)
+        Me.BNok.Name = "BNok"
+        Me.BNok.Size = New System.Drawing.Size(80, 27)
+        Me.BNok.TabIndex = 104
+        Me.BNok.Text = "确定"
+        Me.BNok.UseVisualStyleBackColor = True
+        '
+        'BNcancel
+        '
+        Me.BNcancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.BNcancel.Location = New System.Drawing.Point(574, 370)
+        Me.BNcancel.Name = "BNcancel"
+        Me.BNcancel.Size = New System.Drawing.Size(80, 27)
+        Me.BNcancel.TabIndex = 105
+        Me.BNcancel.Text = "取消"
+        Me.BNcancel.UseVisualStyleBackColor = True
+        '
         'AFCAN
         '
+        Me.AcceptButton = Me.BNok
+        Me.CancelButton = Me.BNcancel
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(674, 410)
@@ -459,6 +538,8 @@ Partial Class AFCAN
         Me.Controls.Add(Me.GB2)
         Me.Controls.Add(Me.GB1)
         Me.Controls.Add(Me.GroupBox2)
+        Me.Controls.Add(Me.BNok)
+        Me.Controls.Add(Me.BNcancel)
         Me.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -467,6 +548,10 @@ Partial Class AFCAN
         Me.Margin = New System.Windows.Forms.Padding(4)
         Me.Name = "AFCAN"
         Me.Text = "AFCAN"
+        CType(Me.UP数量, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP接收频率, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP发射频率, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP频率间隔, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GB2.ResumeLayout(False)
@@ -516,4 +601,10 @@ Partial Class AFCAN
     Friend WithEvents CK尾音消除 As System.Windows.Forms.CheckBox
     Friend WithEvents LB亚音频尾音消除 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents UP数量 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UP接收频率 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UP发射频率 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UP频率间隔 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BNok As System.Windows.Forms.Button
+    Friend WithEvents BNcancel As System.Windows.Forms.Button
 End Class

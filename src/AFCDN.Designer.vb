@@ -35,6 +35,12 @@ Partial Class AFCDN
         Me.CK频率同步 = New System.Windows.Forms.CheckBox()
         Me.LBFreqMHz = New System.Windows.Forms.Label()
         Me.LB频率间隔 = New System.Windows.Forms.Label()
+        Me.UP数量 = New System.Windows.Forms.NumericUpDown()
+        Me.UP接收频率 = New System.Windows.Forms.NumericUpDown()
+        Me.UP发射频率 = New System.Windows.Forms.NumericUpDown()
+        Me.UP频率间隔 = New System.Windows.Forms.NumericUpDown()
+        Me.BNok = New System.Windows.Forms.Button()
+        Me.BNcancel = New System.Windows.Forms.Button()
         Me.GB接收 = New System.Windows.Forms.GroupBox()
         Me.LB色码 = New System.Windows.Forms.Label()
         Me.LB时隙 = New System.Windows.Forms.Label()
@@ -74,6 +80,10 @@ Partial Class AFCDN
         Me.GB接收.SuspendLayout()
         Me.GB发射.SuspendLayout()
         Me.UG加密.SuspendLayout()
+        CType(Me.UP数量, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP接收频率, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP发射频率, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP频率间隔, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'LB模式
@@ -87,6 +97,7 @@ Partial Class AFCDN
         'GroupBox1
         '
         Me.GroupBox1.Location = New System.Drawing.Point(10, 35)
+        Me.GroupBox1.Controls.Add(Me.UP数量)
         Me.GroupBox1.Controls.Add(Me.Label6)
         Me.GroupBox1.Controls.Add(Me.Label212)
         Me.GroupBox1.Controls.Add(Me.Label5)
@@ -137,9 +148,20 @@ Partial Class AFCDN
         Me.Label6.TabIndex = 6
         Me.Label6.Text = "数量"
         '
+        'UP数量
+        '
+        Me.UP数量.Location = New System.Drawing.Point(258, 49)
+        Me.UP数量.Maximum = New Decimal(New Integer() {256, 0, 0, 0})
+        Me.UP数量.Name = "UP数量"
+        Me.UP数量.Size = New System.Drawing.Size(48, 23)
+        Me.UP数量.TabIndex = 100
+        '
         'GB2
         '
         Me.GB2.Location = New System.Drawing.Point(332, 35)
+        Me.GB2.Controls.Add(Me.UP频率间隔)
+        Me.GB2.Controls.Add(Me.UP发射频率)
+        Me.GB2.Controls.Add(Me.UP接收频率)
         Me.GB2.Controls.Add(Me.LB频率间隔)
         Me.GB2.Controls.Add(Me.LBFreqMHz)
         Me.GB2.Controls.Add(Me.CK频率同步)
@@ -160,7 +182,7 @@ Partial Class AFCDN
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(108, 25)
+        Me.Label8.Location = New System.Drawing.Point(168, 25)
         Me.Label8.AutoSize = True
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 9
@@ -168,7 +190,7 @@ Partial Class AFCDN
         '
         'CK频率同步
         '
-        Me.CK频率同步.Location = New System.Drawing.Point(208, 22)
+        Me.CK频率同步.Location = New System.Drawing.Point(256, 50)
         Me.CK频率同步.AutoSize = True
         Me.CK频率同步.Name = "CK频率同步"
         Me.CK频率同步.TabIndex = 10
@@ -190,6 +212,41 @@ Partial Class AFCDN
         Me.LB频率间隔.Name = "LB频率间隔"
         Me.LB频率间隔.TabIndex = 12
         Me.LB频率间隔.Text = "间隔(KHz)"
+        '
+        'UP接收频率
+        '
+        Me.UP接收频率.DecimalPlaces = 5
+        Me.UP接收频率.Increment = New Decimal(New Integer() {125, 0, 0, 327680})
+        Me.UP接收频率.Location = New System.Drawing.Point(60, 22)
+        Me.UP接收频率.Maximum = New Decimal(New Integer() {520, 0, 0, 0})
+        Me.UP接收频率.Minimum = New Decimal(New Integer() {136, 0, 0, 0})
+        Me.UP接收频率.Name = "UP接收频率"
+        Me.UP接收频率.Size = New System.Drawing.Size(100, 23)
+        Me.UP接收频率.TabIndex = 101
+        Me.UP接收频率.Value = New Decimal(New Integer() {136, 0, 0, 0})
+        '
+        'UP发射频率
+        '
+        Me.UP发射频率.DecimalPlaces = 5
+        Me.UP发射频率.Increment = New Decimal(New Integer() {125, 0, 0, 327680})
+        Me.UP发射频率.Location = New System.Drawing.Point(222, 22)
+        Me.UP发射频率.Maximum = New Decimal(New Integer() {520, 0, 0, 0})
+        Me.UP发射频率.Minimum = New Decimal(New Integer() {136, 0, 0, 0})
+        Me.UP发射频率.Name = "UP发射频率"
+        Me.UP发射频率.Size = New System.Drawing.Size(100, 23)
+        Me.UP发射频率.TabIndex = 102
+        Me.UP发射频率.Value = New Decimal(New Integer() {136, 0, 0, 0})
+        '
+        'UP频率间隔
+        '
+        Me.UP频率间隔.DecimalPlaces = 2
+        Me.UP频率间隔.Increment = New Decimal(New Integer() {625, 0, 0, 131072})
+        Me.UP频率间隔.Location = New System.Drawing.Point(190, 49)
+        Me.UP频率间隔.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
+        Me.UP频率间隔.Name = "UP频率间隔"
+        Me.UP频率间隔.Size = New System.Drawing.Size(60, 23)
+        Me.UP频率间隔.TabIndex = 103
+        Me.UP频率间隔.Value = New Decimal(New Integer() {125, 0, 0, 65536})
         '
         'GB接收
         '
@@ -521,8 +578,30 @@ Partial Class AFCDN
         Me.CK多密钥解密.Text = "多密钥解密"
         Me.CK多密钥解密.UseVisualStyleBackColor = True
         '
+        'BNok
+        '
+        Me.BNok.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.BNok.Location = New System.Drawing.Point(484, 410)
+        Me.BNok.Name = "BNok"
+        Me.BNok.Size = New System.Drawing.Size(80, 27)
+        Me.BNok.TabIndex = 104
+        Me.BNok.Text = "确定"
+        Me.BNok.UseVisualStyleBackColor = True
+        '
+        'BNcancel
+        '
+        Me.BNcancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.BNcancel.Location = New System.Drawing.Point(574, 410)
+        Me.BNcancel.Name = "BNcancel"
+        Me.BNcancel.Size = New System.Drawing.Size(80, 27)
+        Me.BNcancel.TabIndex = 105
+        Me.BNcancel.Text = "取消"
+        Me.BNcancel.UseVisualStyleBackColor = True
+        '
         'AFCDN
         '
+        Me.AcceptButton = Me.BNok
+        Me.CancelButton = Me.BNcancel
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(674, 448)
@@ -532,6 +611,8 @@ Partial Class AFCDN
         Me.Controls.Add(Me.GB接收)
         Me.Controls.Add(Me.GB发射)
         Me.Controls.Add(Me.UG加密)
+        Me.Controls.Add(Me.BNok)
+        Me.Controls.Add(Me.BNcancel)
         Me.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -540,6 +621,10 @@ Partial Class AFCDN
         Me.Margin = New System.Windows.Forms.Padding(4)
         Me.Name = "AFCDN"
         Me.Text = "AFCDN"
+        CType(Me.UP数量, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP接收频率, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP发射频率, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP频率间隔, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GB2.ResumeLayout(False)
@@ -602,4 +687,10 @@ Partial Class AFCDN
     Friend WithEvents LB基本加密密钥 As System.Windows.Forms.Label
     Friend WithEvents CK随机密钥加密 As System.Windows.Forms.CheckBox
     Friend WithEvents CK多密钥解密 As System.Windows.Forms.CheckBox
+    Friend WithEvents UP数量 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UP接收频率 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UP发射频率 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UP频率间隔 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BNok As System.Windows.Forms.Button
+    Friend WithEvents BNcancel As System.Windows.Forms.Button
 End Class

@@ -24,6 +24,18 @@ Public Class ChannelPagesTests
         Raise(C, "OnLeave", EventArgs.Empty)
     End Sub
 
+    ' Closes the next add-N dialog with OK once it shows, after Setup has set its inputs.
+    Private Shared Sub Accept(D As Form, OK As Button, Optional Setup As Action = Nothing)
+        Dim T As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler T.Tick, Sub()
+                               If Not D.Visible Then Exit Sub
+                               T.Dispose()
+                               If Setup IsNot Nothing Then Setup()
+                               OK.PerformClick()
+                           End Sub
+        T.Start()
+    End Sub
+
     ' Packs every block as a write does and reads the channel block back into CH.
     Private Shared Sub PackReload()
         Assert.True(DataToWrite())
@@ -152,6 +164,7 @@ Public Class ChannelPagesTests
                     OpenPage(18)
                     Dim F = Forms.AFCA, N0 As Integer = CHAn
                     F.UPADDn.Value = 2
+                    Accept(Forms.AFCAN, Forms.AFCAN.BNok, Sub() Forms.AFCAN.UP频率间隔.Value = 0)
                     Click(F.BNadd)
                     Assert.Equal(N0 + 2, CHAn)
                     Assert.Equal(CHAn, F.DGV.Rows.Count)
@@ -209,6 +222,69 @@ Public Class ChannelPagesTests
                     PackReload()
                     Assert.Equal(N0 + 1, CHAn)
                     Assert.DoesNotContain("Test A", Names())
+                Finally
+                    Restore()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DigitalAddNStepsFrequencies()
+        Run(Sub()
+                Try
+                    OpenPage(17)
+                    Dim F = Forms.AF6数字信道1, D = Forms.AFCDN, N0 As Integer = CHDn, Rx As Decimal, Rx0 As Decimal = F.UP接收频率.Value
+                    F.UPADDn.Value = 4
+                    Accept(D, D.BNok, Sub()
+                                          Rx = D.UP接收频率.Value
+                                          D.UP数量.Value -= 1
+                                          D.UP接收频率.Value = CDec(F起始频率 + 1)
+                                          D.UP发射频率.Value = CDec(F起始频率 + 2)
+                                          D.UP频率间隔.Value = 25
+                                      End Sub)
+                    Click(F.BNaddn)
+                    Assert.Equal(Rx0, Rx)
+                    Assert.Equal(N0 + 3, CHDn)
+                    Assert.Equal(CHDn, F.DGV1.Rows.Count)
+                    For K As Integer = 0 To 2
+                        Assert.Equal(F起始频率 + 1 + K * 0.025, CHFreqMHz(CHDI(N0 + K), 36), 5)
+                        Assert.Equal(F起始频率 + 2 + K * 0.025, CHFreqMHz(CHDI(N0 + K), 40), 5)
+                    Next
+                    ' the band's stop frequency ends the add: 3 of 5 fit
+                    Accept(D, D.BNok, Sub()
+                                          D.UP数量.Value = 5
+                                          D.UP接收频率.Value = CDec(F终止频率 - 0.05)
+                                          D.UP发射频率.Value = CDec(F终止频率 - 0.05)
+                                      End Sub)
+                    Click(F.BNaddn)
+                    Assert.Equal(N0 + 6, CHDn)
+                    Assert.Equal(F终止频率, CHFreqMHz(CHDI(CHDn - 1), 40), 5)
+                Finally
+                    Restore()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnalogAddNStepsFrequencies()
+        Run(Sub()
+                Try
+                    OpenPage(18)
+                    Dim F = Forms.AFCA, D = Forms.AFCAN, N0 As Integer = CHAn
+                    Accept(D, D.BNok, Sub()
+                                          D.UP数量.Value = 4
+                                          D.UP接收频率.Value = CDec(F终止频率 - 1)
+                                          D.UP发射频率.Value = CDec(F终止频率 - 2)
+                                          D.UP频率间隔.Value = 12.5
+                                      End Sub)
+                    Click(F.BNadd)
+                    Assert.Equal(N0 + 4, CHAn)
+                    Assert.Equal(CHAn, F.DGV.Rows.Count)
+                    For K As Integer = 0 To 3
+                        Assert.Equal(1, CInt(CH(CHAI(N0 + K), 32)))
+                        Assert.Equal(F终止频率 - 1 + K * 0.0125, CHFreqMHz(CHAI(N0 + K), 36), 5)
+                        Assert.Equal(F终止频率 - 2 + K * 0.0125, CHFreqMHz(CHAI(N0 + K), 40), 5)
+                    Next
                 Finally
                     Restore()
                 End Try
@@ -303,6 +379,7 @@ Public Class ChannelPagesTests
                     Dim F = Forms.AF6数字信道1
                     Assert.Equal(CDec(256 - CHDn - CHAn), F.UPADDn.Maximum)
                     F.UPADDn.Value = F.UPADDn.Maximum
+                    Accept(Forms.AFCDN, Forms.AFCDN.BNok, Sub() Forms.AFCDN.UP频率间隔.Value = 0)
                     Click(F.BNaddn)
                     Assert.Equal(256, CHDn + CHAn)
                     Assert.False(F.BNAdd.Enabled)
