@@ -170,6 +170,7 @@ Module File
             If SW = "010002 00048=" Then
                 SW = Mid(R1, 26, 2)
                 Br = Val(SW)
+                If Br = 4 Then Br = 2
                 If Br = BandIndex Then B2 = True
                 Exit For
             End If
@@ -475,12 +476,11 @@ Module File
                 Return 0
             End If
         End If
-        WW01(52) = RR01(52)
-        ' The band is byte 52 of block 01. Without automatic switching, a mismatch with BandIndex
-        ' stops the load.
+        ' The band is byte 52 of block 01; band 2 is stored as 4 (W1SubTypeN) or 2. Without
+        ' automatic switching, a mismatch with BandIndex stops the load.
         Sbandindex = RR01(52)
         If WorkAutoSWBand = False Then
-            If WW01(52) <> BandIndex Then
+            If Sbandindex <> BandIndex And Not (Sbandindex = 4 And BandIndex = 2) Then
                 DSTFF(TVDebug, True, "频段不符", 0)
                 FormMsgBox1((LangStr(500)), 600, LangStr(543))
                 Return 0
@@ -582,6 +582,8 @@ Module File
         If Runcode = False Then Return False
         ' An empty file or resource counts as a failed load.
         If DATlong = 0 Then Return False
+        ' Bytes the file does not supply are FF, not left from an earlier load.
+        Form初始化.RR数组初始化()
         Runcode = True
         Dim R2, bb, Dfq As Object
         Dim PP As Integer
@@ -1336,9 +1338,9 @@ Module File
     End Sub
 
     ''' <summary>
-    ''' Builds channel rows from 256 records of 72 bytes starting at 16. Byte 32 is the channel
-    ''' type, and only 0 and 1 are kept. Bytes 70-71 are rewritten in D to position + 1 when they
-    ''' differ.
+    ''' Builds channel rows from 256 records of 72 bytes starting at 16. Every record is copied to
+    ''' CHH; byte 32 is the channel type, and only 0 and 1 are listed. Bytes 70-71 are rewritten in
+    ''' D to position + 1 when they differ.
     ''' </summary>
     Public Sub DataToCH1(D() As Byte, ByRef CHH(,) As Byte)
         Dim i, i1, pb, PJ As Integer '1=D,2=A
@@ -1362,11 +1364,11 @@ Module File
             i = j + 1
             If i1 <> i Then IntToD(D, P + 70, i)
             If i = 65535 Then Continue For
-            If pb > 1 Then Continue For
             For P1 As Integer = 0 To 71 Step 1
                 CHH(i, P1) = D(P + P1)
             Next
             CHName(i) = DDtoUniName(D, P, 16)
+            If pb > 1 Then Continue For
             Chz(i) = pb
             ' Bytes 66-67 give the order key, which must be 0..256. Per type, the first channel
             ' with a key wins and later duplicates are only counted in Rs. Key 0 is never listed.

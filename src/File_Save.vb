@@ -44,9 +44,7 @@ Module File_Save
                 DSTFS(TVDebug, True, "Save " & PH & " Failed. " & ex.Message)
             End If
         End Try
-        ' Reached only on failure; it returns the current Runcode, which this function did not
-        ' set.
-        Return Runcode
+        Return False
     End Function
 
     Sub DSTFS(ByVal DB As Boolean, ByVal B As Boolean, ByVal st As String, Optional ByVal TT As Long = 0)
@@ -132,7 +130,7 @@ Module File_Save
 ssESD:
                 If Runcode Then
                     AF1.LLB软件版本.Text = Trim(ProgVerDF) & " " & ProgDateDF
-                    FormMsgBox(LangStr(500), &HD5, LangStr(531)) '文件已保存
+                    If AFsetting.CK结束提示Save.Checked Then FormMsgBox(LangStr(500), &HD5, LangStr(531)) '文件已保存
                 Else
                     FormMsgBox(LangStr(500), &HD5, LangStr(521)) '文件操作失败
                 End If
@@ -306,23 +304,11 @@ ssESD:
         If EMnum = 0 Or EMP(0) < 1 Then
             DSTFS(TVDebug, True, "数量=" & CStr(EMnum) & " EMP(0)=" & CStr(EMP(0)))
         End If
+        Runcode = 回存WW05()
         For A1 As Integer = 0 To EMnum - 1
             TS = "05EM" & HEXss(CByte(A1 + 1)) & " "
-            Try
-                JJJ = EMP(A1)
-                P = 16 + A1 * 48
-                别名回存WW(WW05, P + 0, EMNamebuf(JJJ))
-                For I As Integer = 32 To 47
-                    WW05(P + I) = DataEM(JJJ, I)
-                Next
-                ' Must follow the copy from DataEM, which also fills bytes 45 and 47.
-                WW05(P + 45) = A1 + 1
-                If WorkSort Then WW05(P + 47) = A1 + 1
-                SSww1(WW05, TS, P, P + 48 - 1, III, BB)
-            Catch ex As Exception
-                DSTFS(TVDebug, True, TS & " NG " & ex.Message)
-                If Fab1 Then Return False
-            End Try
+            P = 16 + A1 * 48
+            SSww1(WW05, TS, P, P + 48 - 1, III, BB)
         Next
         If Fab1 = True And Runcode = False Then Return False
         '07写入音频 配置E0
@@ -347,87 +333,22 @@ ssESD:
         If Fab1 = True And Runcode = False Then Return False
         ADDEmptyLine(III, BB)
         '06列表E0
+        Runcode = 回存WW07_区域()
         For A1 As Integer = 0 To E0num - 1
             TS = "07E0" & HEXss(CByte(A1 + 1)) & " "
-            Try
-                JJJ = E0P(A1)
-                P = 16 + A1 * E0n
-                If P = -1 Then Return False
-                Try
-                    别名回存WW(WW07, P + 0, E0Namebuf(JJJ))
-                Catch ex As Exception
-                    Z_Disp.DSTFF(TVDebug, Runcode, "别名=" & E0Namebuf(JJJ))
-                    Runcode = False
-                    ' Leaves the loop with Runcode False, so the check after the loop returns
-                    ' False when Fab1 is set.
-                    Exit For
-                End Try
-                IntToD(WW07, P + 32, A1 + 1)
-                'Preset NO
-                If WorkSort Then IntToD(WW07, P + 30, A1 + 1)
-                '排序
-                '----------------------------------------------每个预置列表的输出列表
-                K = E0Mn(JJJ)
-                'EMpNum
-                IntToD(WW07, P + 34, K) 'E0OutNum
-                For B1 As Integer = 0 To K - 1
-                    'EMpNum
-                    IntToD(WW07, P + 36 + B1 * 2, E0M(JJJ, B1))
-                Next
-
-                ' Unused output slots are filled with &HFF: K = 3 sets P+42 to P+67.
-                If K < 16 Then
-                    For B1 As Integer = K * 2 To 31
-                        WW07(P + 36 + B1) = &HFF
-                    Next
-                End If
-                SSww1(WW07, TS, P, P + E0n - 1, III, BB)
-            Catch ex As Exception
-                Runcode = False
-                DSTFS(TVDebug, True, TS & " NG")
-                If Fab1 Then Return False
-            End Try
+            P = 16 + A1 * E0n
+            SSww1(WW07, TS, P, P + E0n - 1, III, BB)
         Next
         If Fab1 = True And Runcode = False Then Return False
         '11写入背景音频 配置E1
         ADDEmptyLine(III, BB)
         '------------------------------------------------
+        Runcode = 回存WW06_扫描()
         For A1 As Integer = 0 To E1num - 1
             TS = "06E1" & HEXss(CByte(A1 + 1)) & " "
-            Try
-                JJJ = E1P(A1)
-                P = 16 + A1 * 90
-                For I As Integer = 32 To 53
-                    WW06(P + I) = Scan(JJJ, I)
-                Next
-                ' Overrides the last byte copied from Scan; WorkSort may then replace it with the
-                ' sort number.
-                WW06(P + 53) = &HFF
-                别名回存WW(WW06, P + 0, E1Namebuf(JJJ))
-                IntToD(WW06, P + 54, A1 + 1)
-                If WorkSort Then WW06(P + 53) = A1 + 1
-                '--------------------------------------------------------------------------------
-                K = E1Mn(JJJ)
-                IntToD(WW06, P + 56, K)
-                For B1 As Integer = 0 To K - 1
-                    IntToD(WW06, P + 58 + B1 * 2, E1M(JJJ, B1))
-                Next
-                ' Unused output slots are filled with &HFF up to the record end: K = 3 sets P+64
-                ' to P+89.
-                If K < 16 Then
-                    For B1 As Integer = K * 2 To 31
-                        WW06(P + 58 + B1) = &HFF
-                    Next
-                End If
-                SSww1(WW06, TS, P, P + 90 - 1, III, BB)
-            Catch ex As Exception
-                Runcode = False
-                DSTFS(TVDebug, True, TS & " NG")
-                If Fab1 Then Return False
-            End Try
+            P = 16 + A1 * 90
+            SSww1(WW06, TS, P, P + 90 - 1, III, BB)
         Next
-
-
         If Fab1 = True And Runcode = False Then Return False
         ADDEmptyLine(III, BB)
         Try
@@ -676,7 +597,7 @@ ssESD:
         ZZZD = 0
         NNN = CHDn + CHAn
         For B1 As Integer = 0 To 255
-            TTTS = "08CH" & HEXss(CByte(B1 + 1)) & " "
+            TTTS = If(B1 = 255, "08C100 ", "08CH" & HEXss(CByte(B1 + 1)) & " ")
             Try
                 CCn = 16 + B1 * 72
                 TS3 = Array_string(WW08, CCn, CCn + 72 - 1)

@@ -24,7 +24,7 @@ Module RWW0
     End Function
 
     ''' <summary>
-    ''' Emergency systems: 48-byte records from 16, the packing of DATwrite1.
+    ''' Emergency systems: 48-byte records from 16; DATwrite1 packs with it too.
     ''' </summary>
     Public Function 回存WW05() As Boolean
         Dim JJJ, P As Integer
@@ -48,7 +48,7 @@ Module RWW0
     End Function
 
     ''' <summary>
-    ''' Scan lists: 90-byte records from 16, the packing of DATwrite1.
+    ''' Scan lists: 90-byte records from 16; DATwrite1 packs with it too.
     ''' </summary>
     Public Function 回存WW06_扫描() As Boolean
         Dim JJJ, K, P As Integer
@@ -83,7 +83,7 @@ Module RWW0
     End Function
 
     ''' <summary>
-    ''' Zones: E0n-byte records from 16, the packing of DATwrite1.
+    ''' Zones: E0n-byte records from 16; DATwrite1 packs with it too.
     ''' </summary>
     Public Function 回存WW07_区域() As Boolean
         Dim JJJ, K, P As Integer

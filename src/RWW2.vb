@@ -103,7 +103,7 @@ Module RWW2
         ADDEmptyLine(L, DispA)
 
         Try
-            SSww1(WW03, "030000 ", &H10, &H31, L, DispA)
+            SSww1(WW03, "030000 ", &H10, &H2F, L, DispA)
             S7 = Array_string(WW03, &H10, &H2F)
             ADDEmptyLine(L, DispA)
         Catch ex As Exception    '...如有错误,...
@@ -172,7 +172,7 @@ Module RWW2
         ADDEmptyLine(L, DispA)
 
         Try
-            SSww1(WW0A, "0A0000 ", &H10, &H30, L, DispA)
+            SSww1(WW0A, "0A0000 ", &H10, &H31, L, DispA)
         Catch ex As Exception
             DSTFF(TVDebug, Runcode, "WW0A 存档异常")
             Runcode = False
@@ -228,6 +228,8 @@ Module RWW2
     Public Function SSww列表E41(ByRef zzz As Integer, Disp As Boolean) As Boolean
         Dim Buff As String, i As Integer
         Try
+            ' An empty list still gets a line without data, since the reader needs every block.
+            If E4num + E5num = 0 Then SSww1(WW04, "04E400 ", 16, 15, zzz, Disp)
             For i = 0 To E4num - 1
                 Buff = "04E4" + Z_SUB.HEXss(i + 1) + " "
                 P = 16 + i * &H28
@@ -275,6 +277,7 @@ Module RWW2
     Public Function SSww列表CH1(ByRef ZZZ As Integer, Disp As Boolean) As Boolean
         ' This local P hides the module-level P used by the other list writers.
         Dim Buff As Object, i As Integer, n As Integer, P As Integer, Dx As Integer
+        If CHDn + CHAn = 0 Then SSww1(WW08, "08CH00 ", 16, 15, ZZZ, Disp)
         For i = 0 To 255
             If i = &HFF Then
                 Buff = "08C100 "
@@ -311,6 +314,7 @@ Module RWW2
     Public Function SSww列表E01(ByRef zzz As Integer, Disp As Boolean) As Boolean
         Dim Buff As String, i As Integer
         Try
+            If E0num = 0 Then SSww1(WW07, "07E000 ", 16, 15, zzz, Disp)
             For i = 0 To E0num - 1
                 Buff = "07E0" + Z_SUB.HEXss(i + 1) + " "
 
@@ -326,6 +330,7 @@ Module RWW2
     Public Function SSww列表E11(ByRef zzz As Integer, Disp As Boolean) As Boolean
         Dim Buff As String, i As Integer
         Try
+            If E1num = 0 Then SSww1(WW06, "06E100 ", 16, 15, zzz, Disp)
             For i = 0 To E1num - 1
                 Buff = "06E1" + Z_SUB.HEXss(i + 1) + " "
                 P = 16 + i * (&H5A)
@@ -343,6 +348,7 @@ Module RWW2
     Public Function SSww列表ML1(ByRef zzz As Integer, Disp As Boolean) As Boolean
         Dim len1, i As Integer, str1 As String
         Try
+            If EMLnum = 0 Then SSww1(WWML, "ML0000 ", 16, 15, zzz, Disp)
             For i = 0 To EMLnum - 1
                 str1 = "ML00" + Z_SUB.HEXss(i + 1) + " "
                 P = 16 + i * &H204
