@@ -479,8 +479,9 @@ Module File
         ' The band is byte 52 of block 01; band 2 is stored as 4 (W1SubTypeN) or 2. Without
         ' automatic switching, a mismatch with BandIndex stops the load.
         Sbandindex = RR01(52)
+        If Sbandindex = 4 Then Sbandindex = 2
         If WorkAutoSWBand = False Then
-            If Sbandindex <> BandIndex And Not (Sbandindex = 4 And BandIndex = 2) Then
+            If Sbandindex <> BandIndex Then
                 DSTFF(TVDebug, True, "频段不符", 0)
                 FormMsgBox1((LangStr(500)), 600, LangStr(543))
                 Return 0
