@@ -40,6 +40,9 @@ Friend Module Program
         Dim T As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler T.Tick, AddressOf Answer
         T.Start()
+        ' Under dotnet test the program's folder is the test host's, shared by every run: each run
+        ' starts as a first start, without the Setting.ini an earlier run left (band, language).
+        IO.File.Delete(Path.Combine(Application.StartupPath, "Setting.ini"))
         Forms.AF.Show()
         StartMessages = Messages.ToList()
         CType(Ready, ManualResetEvent).Set()
