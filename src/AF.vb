@@ -181,7 +181,7 @@ Public Class AF
 
     ''' <summary>
     ''' Switches to band J: its limits, menu checks and title, and its built-in default data. The
-    ''' limits and DFFreqByte are set before the load, which checks channel frequencies against
+    ''' limits are set before the load, which checks channel frequencies against
     ''' them. The current band does nothing, so AF1's combo set by BandSwitch does not switch again.
     ''' </summary>
     Public Sub BandChange(ByVal J As Integer)
@@ -189,7 +189,6 @@ Public Class AF
         BandSwitch(J)
         TMBandCheckState(J)
         W1SubTypeN(J, 0)
-        IntToD4(DFFreqByte, 0, DFFreq(J) * 1000000)
         FreqBandSelect()
         OpenToolStripButtonClick0("", True)
         AFsetting.AFTitleinit()

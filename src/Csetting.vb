@@ -217,11 +217,11 @@ found:
     End If
 
     LangCheck(LangCode)
-    ' The start and stop limits and the DF frequency follow BandIndex. The DF value times 1,000,000
-    ' is written into DFFreqByte from offset 0, e.g. 400 gives 400000000.
+    ' The start and stop limits follow BandIndex, but the DF frequency follows BandIndexDF. Its
+    ' value times 1,000,000 is written into DFFreqByte from offset 0, e.g. 400 gives 400000000.
     F起始频率 = BandStart(BandIndex)
     F终止频率 = BandStop(BandIndex)
-    IntToD4(DFFreqByte, 0, DFFreq(BandIndex) * (1000000))
+    IntToD4(DFFreqByte, 0, DFFreq(BandIndexDF) * (1000000))
   End Sub
 
   Public Sub LangShow(ByVal BL As Boolean)

@@ -300,11 +300,7 @@ Public Class ChannelPagesTests
                     Assert.Equal(CDec(F起始频率), F.UP接收频率.Minimum)
                     Assert.Equal(CDec(F终止频率), F.UPDtxfreq.Maximum)
                     Assert.Equal(CDec(F终止频率), Forms.AFCA.UP发射频率.Maximum)
-                    ' a stored frequency outside the band is replaced by the band's default
                     Dim Z As Integer = CHDI(0)
-                    FreqToCH(CH, Z, 36, F终止频率 + 10)
-                    Assert.Equal(DFFreq(BandIndex), CHFreqMHz(Z, 36))
-                    Assert.Equal(DFFreq(BandIndex), D4double({CH(Z, 36), CH(Z, 37), CH(Z, 38), CH(Z, 39)}, 0))
                     ' the offset copy is clamped to the band
                     F.UP偏移.Value = F.UP偏移.Maximum
                     F.UP接收频率.Value = CDec(F终止频率 - 1)

@@ -141,7 +141,11 @@ Public Class MainWindowTests
                         ' The band's defaults: byte 52 holds the band, channels lie in the band.
                         Assert.Equal(J, CInt(WW01(52)))
                         Assert.InRange(CHFreqMHz(CHDI(0), 0), BandStart(J), BandStop(J))
-                        Assert.Equal(CInt(DFFreq(J) * 1000000), D4int(DFFreqByte, 0))
+                        ' an out-of-band frequency is repaired to this band's default
+                        Dim Z As Integer = CHDI(0)
+                        FreqToCH(CH, Z, 36, 0)
+                        CHFreqMHz(Z, 36)
+                        Assert.Equal(DFFreq(J), D4double({CH(Z, 36), CH(Z, 37), CH(Z, 38), CH(Z, 39)}, 0))
                         Assert.Contains("BandIndex=" & J, IO.File.ReadAllLines(Ini))
                     Next
                 Finally
@@ -249,13 +253,11 @@ Public Class MainWindowTests
                     Assert.Equal(2, BandIndex)
                     Assert.Equal("Analog X", CHATitle)
                     Assert.Equal(450D, F起始频率)
-                    Assert.Equal(450000000, D4int(DFFreqByte, 0))
                 Finally
                     CHATitle = T0
                     Restore(Kept)
                 End Try
                 Assert.Equal(B0, BandIndex)
-                Assert.Equal(CInt(DFFreq(B0) * 1000000), D4int(DFFreqByte, 0))
             End Sub)
     End Sub
 
