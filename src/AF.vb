@@ -20,7 +20,6 @@ Public Class AF
         Lang全部刷新()
         KeyNoneCheck()
         OpenToolStripButtonClick0("", False)
-        Lang全部刷新()
         If Dir(Application.StartupPath & "\Setting.ini") = "" Then SettingINI_save()
     End Sub
 
@@ -181,8 +180,8 @@ Public Class AF
 
     ''' <summary>
     ''' Switches to band J: its limits, menu checks and title, and its built-in default data. The
-    ''' limits are set before the load, which checks channel frequencies against
-    ''' them. The current band does nothing, so AF1's combo set by BandSwitch does not switch again.
+    ''' limits are set before the load, which checks channel frequencies against them. The current
+    ''' band does nothing, so AF1's combo set by BandSwitch does not switch again.
     ''' </summary>
     Public Sub BandChange(ByVal J As Integer)
         If J = BandIndex Then Exit Sub

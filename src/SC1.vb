@@ -61,9 +61,7 @@ Module SC1
 
     Public Function Send22A(ByVal Tx() As Byte, ByVal Twait As Integer, ByVal Tout As Integer, ByVal RxLen As Integer,
                             ByVal Mark As String, ByVal Label As String, ByVal Disp As Boolean, ByVal Rx() As Byte) As Boolean
-        If SendRecv(Tx, Twait, Tout, R读取间隔, RxLen, Label, Disp, 0) = False Then Return False
-        CopyRx(Rx)
-        Return MarkOK(RxLen, Mark)
+        Return Send20(Tx, Twait, Tout, R读取间隔, RxLen, Mark, Label, Disp, Rx)
     End Function
 
     Public Function Send22B(ByVal Tx() As Byte, ByVal Twait As Integer, ByVal Tout As Integer, ByVal RxLen As Integer,
