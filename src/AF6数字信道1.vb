@@ -294,56 +294,24 @@ Public Class AF6数字信道1
     End Sub
 
     '增加 删除
+    ' New channels copy the current one and go to the end of the list, named DCHn.
     Private Sub BNAdd_Click(sender As Object, e As EventArgs) Handles BNAdd.Click
         If Skip() Then Exit Sub
-        AddCH(1)
+        CHAddN(CHDI, CHDn, 0, "DCH", Z(), 1)
+        CHListReset(CHDn - 1)
     End Sub
 
     ' AFCDN takes the amount, the start frequencies and the interval; the new channels step from
     ' the start and stop at the band's stop frequency.
     Private Sub BNaddn_Click(sender As Object, e As EventArgs) Handles BNaddn.Click
         If Skip() OrElse Not AFCDN.Ask(UPADDn, UP接收频率, UP发射频率) Then Exit Sub
-        AddCH(AFCDN.Amount(), True)
-    End Sub
-
-    ' New channels copy the current one and go to the end of the list, named DCHn with the first
-    ' free n. A slot is free when no list holds it (CHP), which FindAddrCH reads from Chz.
-    Private Sub AddCH(N As Integer, Optional Freq As Boolean = False)
-        Dim S As Integer = Z(), U(256) As Integer
-        For K As Integer = 1 To N
-            If CHDn + CHAn >= 256 Then Exit For
-            For I As Integer = 1 To 256
-                If CHP(I) = 0 Then Chz(I) = -1
-                U(I) = If(Chz(I) = -1, 0, 1)
-            Next
-            Dim A As Integer = FindAddrCH(CHDI, Chz, 256, CHDn, 0)
-            For J As Integer = 0 To 71
-                CH(A, J) = CH(S, J)
-            Next
-            CH(A, 32) = 0
-            IntToDD(CH, A, 70, A)
-            CHname(A) = NewName_CheckCH(256, CHname, "DCH", U)
-            If Freq Then AFCDN.FreqSet(A, K - 1)
-            CHP(A) = A
-            CHDn += 1
-        Next
+        CHAddN(CHDI, CHDn, 0, "DCH", Z(), AFCDN.Amount(), AddressOf AFCDN.FreqSet)
         CHListReset(CHDn - 1)
     End Sub
 
-    ' The channel leaves the zones and scan lists; its slot is emptied for FindAddrCH.
     Private Sub BNdel_Click(sender As Object, e As EventArgs) Handles BNdel.Click
         If Skip() OrElse CHDn < 2 Then Exit Sub
-        Dim A As Integer = Z()
-        移除成员(E0P, E0num, E0M, E0Mn, A)
-        移除成员(E1P, E1num, E1M, E1Mn, A)
-        For J As Integer = 0 To 71
-            CH(A, J) = 255
-        Next
-        CHname(A) = "" : Chz(A) = -1 : CHP(A) = 0
-        For I As Integer = DGV1RI To CHDn - 2
-            CHDI(I) = CHDI(I + 1)
-        Next
-        CHDn -= 1
+        CHDel(CHDI, CHDn, DGV1RI)
         CHListReset(Math.Min(DGV1RI, CHDn - 1))
     End Sub
 

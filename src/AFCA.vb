@@ -278,45 +278,16 @@ Public Class AFCA
     '增加 删除
     ' BNadd adds the channels AFCAN asks for: the amount (from UPADDn), frequencies stepped up to
     ' the band's stop frequency. New channels copy the current one and go to the end of the
-    ' list, named ACHn with the first free n. A slot is free when no list holds it (CHP), which
-    ' FindAddrCH reads from Chz.
+    ' list, named ACHn.
     Private Sub BNadd_Click(sender As Object, e As EventArgs) Handles BNadd.Click
         If Skip() OrElse Not AFCAN.Ask(UPADDn, UP接收频率, UP发射频率) Then Exit Sub
-        Dim S As Integer = Z(), U(256) As Integer
-        For K As Integer = 1 To AFCAN.Amount()
-            If CHDn + CHAn >= 256 Then Exit For
-            For I As Integer = 1 To 256
-                If CHP(I) = 0 Then Chz(I) = -1
-                U(I) = If(Chz(I) = -1, 0, 1)
-            Next
-            Dim A As Integer = FindAddrCH(CHAI, Chz, 256, CHAn, 1)
-            For J As Integer = 0 To 71
-                CH(A, J) = CH(S, J)
-            Next
-            CH(A, 32) = 1
-            IntToDD(CH, A, 70, A)
-            CHname(A) = NewName_CheckCH(256, CHname, "ACH", U)
-            AFCAN.FreqSet(A, K - 1)
-            CHP(A) = A
-            CHAn += 1
-        Next
+        CHAddN(CHAI, CHAn, 1, "ACH", Z(), AFCAN.Amount(), AddressOf AFCAN.FreqSet)
         CHListReset(CHAn - 1)
     End Sub
 
-    ' The channel leaves the zones and scan lists; its slot is emptied for FindAddrCH.
     Private Sub BNdel_Click(sender As Object, e As EventArgs) Handles BNdel.Click
         If Skip() OrElse CHAn < 2 Then Exit Sub
-        Dim A As Integer = Z()
-        移除成员(E0P, E0num, E0M, E0Mn, A)
-        移除成员(E1P, E1num, E1M, E1Mn, A)
-        For J As Integer = 0 To 71
-            CH(A, J) = 255
-        Next
-        CHname(A) = "" : Chz(A) = -1 : CHP(A) = 0
-        For I As Integer = DGV2RI To CHAn - 2
-            CHAI(I) = CHAI(I + 1)
-        Next
-        CHAn -= 1
+        CHDel(CHAI, CHAn, DGV2RI)
         CHListReset(Math.Min(DGV2RI, CHAn - 1))
     End Sub
 

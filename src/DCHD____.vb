@@ -1171,6 +1171,52 @@ Module DCHD数字信道
     End Sub '移除成员
 
     ''' <summary>
+    ''' Adds N channels of type TY (0 digital, 1 analog) to the end of list XI (Xn entries): each
+    ''' copies record S and is named Prefix with the first free number; Freq, when given, sets the
+    ''' frequencies of new channel K (from 0) in record A. A slot is free when no list holds it
+    ''' (CHP), which FindAddrCH reads from Chz. Both lists together hold at most 256.
+    ''' </summary>
+    Public Sub CHAddN(XI() As Integer, ByRef Xn As Integer, TY As Integer, Prefix As String, S As Integer, N As Integer,
+                      Optional Freq As Action(Of Integer, Integer) = Nothing)
+        Dim U(256) As Integer
+        For K As Integer = 1 To N
+            If CHDn + CHAn >= 256 Then Exit For
+            For I As Integer = 1 To 256
+                If CHP(I) = 0 Then Chz(I) = -1
+                U(I) = If(Chz(I) = -1, 0, 1)
+            Next
+            Dim A As Integer = FindAddrCH(XI, Chz, 256, Xn, TY)
+            For J As Integer = 0 To 71
+                CH(A, J) = CH(S, J)
+            Next
+            CH(A, 32) = TY
+            IntToDD(CH, A, 70, A)
+            CHname(A) = NewName_CheckCH(256, CHname, Prefix, U)
+            If Freq IsNot Nothing Then Freq(A, K - 1)
+            CHP(A) = A
+            Xn += 1
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Deletes row R of list XI (Xn entries): the channel leaves the zones and scan lists, its
+    ''' slot is emptied for FindAddrCH, and the later rows move up one.
+    ''' </summary>
+    Public Sub CHDel(XI() As Integer, ByRef Xn As Integer, R As Integer)
+        Dim A As Integer = XI(R)
+        移除成员(E0P, E0num, E0M, E0Mn, A)
+        移除成员(E1P, E1num, E1M, E1Mn, A)
+        For J As Integer = 0 To 71
+            CH(A, J) = 255
+        Next
+        CHname(A) = "" : Chz(A) = -1 : CHP(A) = 0
+        For I As Integer = R To Xn - 2
+            XI(I) = XI(I + 1)
+        Next
+        Xn -= 1
+    End Sub
+
+    ''' <summary>
     ''' Drops member P of row z by shifting the later members left one place, then clears slot
     ''' ExMn(z) and lowers the count. Example: count 4, P 1: slots 1 to 3 take the old slots 2 to 4
     ''' and the count becomes 3. DD needs a slot at index ExMn(z), because the loop reads J + 1 up
