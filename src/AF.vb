@@ -99,11 +99,17 @@ Public Class AF
         TCopen(n)
     End Sub
 
-    Private Sub CloseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CloseToolStripMenuItem.Click
-        Dim p As Integer = TC.SelectedIndex
+    ''' <summary>
+    ''' Closes tab page p and drops its caption number, so the list stays in step with the tabs.
+    ''' </summary>
+    Public Sub TCclose(ByVal p As Integer)
         If p < 0 Then Exit Sub
         TCremove(p, TCTabPages语言index(p))
         TCTabPages语言index.RemoveAt(p)
+    End Sub
+
+    Private Sub CloseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CloseToolStripMenuItem.Click
+        TCclose(TC.SelectedIndex)
     End Sub
 
     ''' <summary>

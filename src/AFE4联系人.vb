@@ -132,6 +132,6 @@ Public Class AFE4联系人
     End Sub
 
     Private Sub BN关闭_Click(sender As Object, e As EventArgs) Handles BN关闭.Click
-        TCremove(AF.TC.SelectedIndex, 23)
+        AF.TCclose(AF.TC.SelectedIndex)
     End Sub
 End Class

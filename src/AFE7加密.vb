@@ -83,6 +83,6 @@ Public Class AFE7加密
     End Sub
 
     Private Sub BN关闭_Click(sender As Object, e As EventArgs) Handles BN关闭.Click
-        TCremove(AF.TC.SelectedIndex, 22)
+        AF.TCclose(AF.TC.SelectedIndex)
     End Sub
 End Class

@@ -96,10 +96,7 @@ Public Class AF写频
 
     ' Closes this page's tab as the main window's Close does.
     Private Sub PageClose()
-        Dim p As Integer = TCcheck(LangStr(142))
-        If p < 0 Then Exit Sub
-        TCremove(p, 142)
-        TCTabPages语言index.RemoveAt(p)
+        AF.TCclose(TCcheck(LangStr(142)))
     End Sub
 
 End Class

@@ -86,10 +86,7 @@ Public Class AF读频
 
     ' Closes this page's tab as the main window's Close does.
     Private Sub PageClose()
-        Dim p As Integer = TCcheck(LangStr(141))
-        If p < 0 Then Exit Sub
-        TCremove(p, 141)
-        TCTabPages语言index.RemoveAt(p)
+        AF.TCclose(TCcheck(LangStr(141)))
     End Sub
 
 End Class

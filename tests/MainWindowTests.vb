@@ -53,6 +53,10 @@ Public Class MainWindowTests
                 ClickNode(Node("Node11"))
                 Assert.Equal(LangStr(45), TC.SelectedTab.Text)
                 Assert.Equal(CDec(ID本机), Forms.AFA.UP本机ID数字.Value)
+                ' A page's own Close button closes its tab the same way.
+                ClickNode(Node("Node12"))
+                Forms.AFE4联系人.BN关闭.PerformClick()
+                Assert.Equal(New Integer() {45}, TCTabPages语言index.ToArray())
                 ClickNode(Node("Node6"))
                 Forms.AF.Close4ToolStripMenuItem.PerformClick()
                 Assert.Equal(0, TC.TabPages.Count)
