@@ -1,16 +1,9 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Digital (17) and analog (18) channel pages: add, edit and delete through the page's controls,
 ''' pack the data (DataToWrite) and read the channel block back (DataToCH1); and the channel rules.
 ''' Each test restores the built-in defaults at the end.
 ''' </summary>
 Public Class ChannelPagesTests
-
-    ' Raises a protected On* event of a control as a user action would.
-    Private Shared Sub Raise(C As Object, Name As String, E As EventArgs)
-        C.GetType().GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {E.GetType()}, Nothing).Invoke(C, {E})
-    End Sub
 
     Private Shared Sub ClickCell(G As DataGridView, Col As Integer, Row As Integer)
         Raise(G, "OnCellClick", New DataGridViewCellEventArgs(Col, Row))

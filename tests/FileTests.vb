@@ -57,14 +57,6 @@ Public Class FileTests
         Return F
     End Function
 
-    ''' <summary>What SaveFileDialogSave runs once the dialog gave a file name.</summary>
-    Private Shared Function SaveTo(F As String) As Boolean
-        Dim jj As Integer
-        If Not DataToWrite() Then Return False
-        If Not WWxxToFILE(jj) Then Return False
-        Return FileSave11(F, WDAT, jj + 1, True)
-    End Function
-
     ''' <summary>A saved file without its write-time line, for comparing two saves.</summary>
     Private Shared Function Body(F As String) As String
         Return String.Join(vbLf, IO.File.ReadAllLines(F).Where(Function(s) Not s.StartsWith("010006")))

@@ -6,11 +6,6 @@
 ''' </summary>
 Public Class ListPagesTests
 
-    Private Shared Sub Raise(C As Object, Name As String, E As EventArgs)
-        C.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
-                              Nothing, {E.GetType()}, Nothing).Invoke(C, {E})
-    End Sub
-
     ''' <summary> A user's click: only an enabled button can be clicked. </summary>
     Private Shared Sub Click(B As Button)
         Assert.True(B.Enabled, B.Name)
@@ -35,11 +30,8 @@ Public Class ListPagesTests
     ''' <summary> File → Save to a .dat file, then File → Open of it, with no message. </summary>
     Private Shared Sub SaveOpen()
         Dim PH As String = IO.Path.Combine(IO.Path.GetTempPath(), "listpages.dat")
-        Dim jj As Integer
         Messages.Clear()
-        Assert.True(DataToWrite())
-        Assert.True(WWxxToFILE(jj))
-        Assert.True(FileSave11(PH, WDAT, jj + 1, False))
+        Assert.True(SaveTo(PH))
         Assert.True(OpenToolStripButtonClick0(PH, False))
         Assert.Equal("", String.Join("|", Messages))
     End Sub

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Pages AF1, AF2A, AF3, AF4 and AFA (J17-J21): a change made through a page's control is stored,
 ''' saved, opened again and shown on the page; plus the rules their setup routines apply.
@@ -24,11 +22,8 @@ Public Class SettingPagesTests
     ''' Packs and saves as File > Save does (without its dialog), then opens the file again.
     ''' </summary>
     Private Shared Sub SaveAndOpen()
-        Assert.True(DataToWrite())
-        Dim jj As Integer
-        Assert.True(WWxxToFILE(jj))
         Dim PH As String = Path.Combine(Path.GetTempPath(), "SettingPagesTests.dat")
-        Assert.True(FileSave11(PH, WDAT, jj + 1, False))
+        Assert.True(SaveTo(PH))
         Assert.True(OpenToolStripButtonClick0(PH, False))
     End Sub
 
@@ -36,8 +31,7 @@ Public Class SettingPagesTests
     ''' A click on a one-touch cell, as the grid raises it.
     ''' </summary>
     Private Shared Sub ClickCell(R As Integer, C As Integer)
-        Dim M As MethodInfo = GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic)
-        M.Invoke(Forms.AF3.DGV, New Object() {New DataGridViewCellEventArgs(C, R)})
+        Raise(Forms.AF3.DGV, "OnCellClick", New DataGridViewCellEventArgs(C, R))
     End Sub
 
     <Fact>
@@ -84,8 +78,7 @@ Public Class SettingPagesTests
                               ' The password is typed and set with Enter.
                               .CK读写频密码.Checked = True
                               .TT读写密码.Text = "1234"
-                              Dim M As MethodInfo = GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic)
-                              M.Invoke(.TT读写密码, New Object() {New KeyEventArgs(Keys.Enter)})
+                              Raise(.TT读写密码, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                               SaveAndOpen()
                               Assert.Equal(Rev, .CK倒放.Checked)
                               Assert.Equal(100D, .UP倒放预警时间.Value)

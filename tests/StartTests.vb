@@ -62,6 +62,20 @@ Friend Module Program
         Next
     End Sub
 
+    ''' <summary>Raises a protected On* event of a control as a user action would.</summary>
+    Public Sub Raise(C As Object, Name As String, E As EventArgs)
+        C.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
+                              Nothing, {E.GetType()}, Nothing).Invoke(C, {E})
+    End Sub
+
+    ''' <summary>What SaveFileDialogSave runs once the dialog gave a file name.</summary>
+    Public Function SaveTo(F As String) As Boolean
+        Dim jj As Integer
+        If Not DataToWrite() Then Return False
+        If Not WWxxToFILE(jj) Then Return False
+        Return FileSave11(F, WDAT, jj + 1, True)
+    End Function
+
     ''' <summary>
     ''' The text of the page shown under caption number n, as TCopen opens it.
     ''' </summary>
