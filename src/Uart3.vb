@@ -368,6 +368,8 @@ Module Uart3
                 .PortName = S
                 ComportINI = S
                 Com可用清单(0) = S
+                ' Saved only when closing and renaming succeed.
+                SettingINI_save()
                 Forminit = True
                 ' Copies the index, not the name, to the other screens, so they must list the
                 ' ports in the same order.
@@ -375,8 +377,6 @@ Module Uart3
                 AF读频.CBcomlist.SelectedIndex = X
                 AF写频.CBcomlist.SelectedIndex = X
                 AFISP.CBcomlist.SelectedIndex = X
-                ' Saved only when closing and renaming succeed.
-                SettingINI_save()
             Catch ex As Exception
             End Try
         End With

@@ -217,6 +217,19 @@ Public Class RadioTests
                    End Sub, Entry)
     End Function
 
+    ''' <summary>Lists ports in the registry (start.sh lists COM5) and rescans, as Update in AFcom does.</summary>
+    Private Shared Sub Listed(ParamArray ports() As String)
+        Using K = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("HARDWARE\DEVICEMAP\SERIALCOMM")
+            For Each n In K.GetValueNames()
+                K.DeleteValue(n)
+            Next
+            For i = 0 To ports.Length - 1
+                K.SetValue("\DEVICE\SERIAL" & i, ports(i))
+            Next
+        End Using
+        Run(Sub() Get_PortName(ComLS, Forms.AFcom.LTcom))
+    End Sub
+
     Private Shared Function Txt(n As Integer) As String
         Return LS(LangCode, n)
     End Function
@@ -239,6 +252,29 @@ Public Class RadioTests
         Assert.Equal("COM5", ComportINI)
         Assert.Equal("COM5", Com可用清单(0))
         Assert.Contains("Comport = COM5", IO.File.ReadAllText(Path.Combine(Application.StartupPath, "Setting.ini")))
+    End Sub
+
+    <Fact>
+    Public Sub PortChosenOnTheReadPageKept()
+        Dim kept As String = ComportINI
+        Listed("COM5", "COM8")
+        Act(Sub()
+                ' As after a restart with COM8 kept: the write and ISP pages' lists are still empty.
+                ComportINI = "COM8"
+                SettingINI_save()
+                Forms.AF写频.CBcomlist.Items.Clear()
+                Forms.AFISP.CBcomlist.Items.Clear()
+                Forms.AF.R读频.PerformClick()
+                Raise(Forms.AF读频.CBcomlist, "OnDropDown", EventArgs.Empty)
+                Forms.AF读频.CBcomlist.SelectedItem = "COM5"
+            End Sub)
+        Dim ini As String = IO.File.ReadAllText(Path.Combine(Application.StartupPath, "Setting.ini"))
+        Listed("COM5")
+        Run(Sub()
+                ComportINI = kept
+                SettingINI_save()
+            End Sub)
+        Assert.Contains("Comport = COM5", ini)
     End Sub
 
     '--- J12
