@@ -10,9 +10,8 @@ Imports Valredex.Csetting
 
 Module Uart
     ''' <summary>
-    ''' Arrays sized with ComMax have slots 0 to 257. Get_PortName3 and ComList_set fill Com可用清单
-    ''' from slot 1 and keep the current port in slot 0. ComListLTInit and ComListCBInit fill from
-    ''' slot 0.
+    ''' Arrays sized with ComMax have slots 0 to 257. Get_PortName3, ComList_set, ComListLTInit and
+    ''' ComListCBInit fill Com可用清单 from slot 1 and keep the current port in slot 0.
     ''' </summary>
     Public Const ComMax = 257
     Public REC() As Byte = New Byte(500000) {}
@@ -87,7 +86,7 @@ CloseKey:
         ComListLTInit(LT, LS, Com可用清单)
     End Sub
     ''' <summary>
-    ''' Fills D from slot 0 with "COMn" names in list order and selects the entry equal to
+    ''' Fills D from slot 1 with "COMn" names in list order and selects the entry equal to
     ''' ComportINI, else the first. Forminit is True while the items change and False again on both
     ''' paths.
     ''' </summary>
@@ -97,7 +96,7 @@ CloseKey:
         Dim J As Integer
         Dim S As String
         J = LS.Count
-        Array.Clear(D, 0, D.Length)
+        Array.Clear(D, 1, ComMax)
         Forminit = True
         CB.Items.Clear()
         If J = 0 Then
@@ -107,7 +106,7 @@ CloseKey:
             For i = 0 To LS.Count - 1
                 S = "COM" & LS(i)
                 CB.Items.Add(S)
-                D(i) = S
+                D(i + 1) = S
                 If ComportINI = "" Then
                 Else
                     If ComportINI = S Then
@@ -129,7 +128,7 @@ CloseKey:
         Dim J As Integer
         Dim S As String
         Forminit = True
-        Array.Clear(D, 0, D.Length)
+        Array.Clear(D, 1, ComMax)
         CB.Items.Clear()
         J = LS.Count
         If J = 0 Then
@@ -140,7 +139,7 @@ CloseKey:
         For i = 0 To LS.Count - 1
             S = "COM" & LS(i)
             CB.Items.Add(S)
-            D(i) = S
+            D(i + 1) = S
             If ComportINI = "" Then
             Else
                 If ComportINI = S Then

@@ -358,16 +358,15 @@ Public Class RadioTests
 
     <Fact>
     Public Sub IspFindsThePortTheRadioAnswersOn()
+        ' The radio's port first in the list, a port that never answers chosen.
+        Listed("COM5", "COM8")
         Dim got = Act(Sub()
                           Forms.AF.ISPMenu.PerformClick()
-                          ' A kept port that never answers, the radio's port next in the list.
-                          Com可用清单(0) = "COM8"
-                          Com可用清单(1) = "COM5"
-                          ComListn = 1
-                          TVDebug = True
+                          Raise(Forms.AFISP.CBcomlist, "OnDropDown", EventArgs.Empty)
+                          Forms.AFISP.CBcomlist.SelectedItem = "COM8"
                           Forms.AFISP.BN升级.PerformClick()
-                          TVDebug = False
                       End Sub)
+        Listed("COM5")
         Assert.Empty(got)
         Assert.Equal("COM5", ComportINI)
         Assert.Equal("COM5", Com可用清单(0))
@@ -414,10 +413,13 @@ Public Class RadioTests
     Public Sub ReadRefusedWithoutARadio()
         AFA_Setup.本机IDset1(3333333)
         Dim before = Data(3)
+        ' The search finds no radio on the ports listed.
+        Listed("COM8")
         Assert.Equal({Txt(529)}, ReadRadio("COM9"))
         Assert.Equal({Txt(549)}, ReadRadio("COM7"))
         Assert.Equal({Txt(529)}, ReadRadio("COM8"))
         Assert.Equal({Txt(529)}, WriteRadio("COM8"))
+        Listed("COM5")
         Assert.True(before.SequenceEqual(Data(3)))
         Dim got = Act(Sub()
                           Com可用清单(0) = "COM9"
