@@ -504,8 +504,6 @@ Module Z_Disp
     ''' <summary> 编程用调试显示 </summary>
     Public Sub ISPFF(ByVal B As Boolean, ByVal st As String, ByVal TT As Long)
 
-        ' Nothing is shown or logged unless TVDebug is on.
-        If Csetting.TVDebug = False Then Exit Sub
         Snow = Date.Now
         Dim sTnow As String = Format(Snow, "hh:mm:ss") + "." + Format(Snow.Millisecond, "000 ")
         ' TT = 0 prints six spaces so the message column stays aligned; otherwise the elapsed
