@@ -1,6 +1,15 @@
 Public Class AF2A
     ' Each handler stores the control back into the byte AF2setup read it from.
 
+    Public Sub New()
+        ' InitializeComponent raises the time inputs up to their minimums; Forminit keeps the
+        ' handlers from storing those over the data when the page is made again.
+        Dim F As Boolean = Forminit
+        Forminit = True
+        InitializeComponent()
+        Forminit = F
+    End Sub
+
     Private Sub CK读写频密码_CheckedChanged(sender As Object, e As EventArgs) Handles CK读写频密码.CheckedChanged
         If Forminit Then Exit Sub
         TT读写密码.Enabled = CK读写频密码.Checked

@@ -1,4 +1,13 @@
 Public Class AFA
+    Public Sub New()
+        ' InitializeComponent raises both IDs up to their minimum 1; Forminit keeps the handlers
+        ' from storing that over the data when the page is made again.
+        Dim F As Boolean = Forminit
+        Forminit = True
+        InitializeComponent()
+        Forminit = F
+    End Sub
+
     Private Sub TT本机别名_TextChanged(sender As Object, e As EventArgs) Handles TT本机别名.TextChanged
         If Forminit Then Exit Sub
         别名回存WW(WW01, 16, TT本机别名.Text)

@@ -107,6 +107,32 @@ Public Class SettingPagesTests
     End Sub
 
     <Fact>
+    Public Sub ReopenedPages_KeepTheirData()
+        RunOnDefaults(Sub()
+                          ' A page closed and made again shows and keeps what was set on it.
+                          Try
+                              OpenPage(12)
+                              Forms.AF2A.UP倒放预警时间.Value = 100
+                              Forms.AF2A.UP倒放延时.Value = 50
+                              Forms.AF2A.UP单独工作响应时间.Value = 77
+                              Forms.AF.TCclose(Forms.AF.TC.SelectedIndex)
+                              OpenPage(45)
+                              Forms.AFA.UP本机ID数字.Value = 1234567
+                              Forms.AF.TCclose(Forms.AF.TC.SelectedIndex)
+                              OpenPage(12)
+                              Assert.Equal(100D, Forms.AF2A.UP倒放预警时间.Value)
+                              Assert.Equal(50D, Forms.AF2A.UP倒放延时.Value)
+                              Assert.Equal(77D, Forms.AF2A.UP单独工作响应时间.Value)
+                              OpenPage(45)
+                              Assert.Equal(1234567D, Forms.AFA.UP本机ID数字.Value)
+                              Assert.Equal(&H67, CInt(WW03(16)))
+                          Finally
+                              Forms.AF.Close4ToolStripMenuItem.PerformClick()
+                          End Try
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AF3_KeysAndOneTouch_AreKept()
         RunOnDefaults(Sub()
                           With Forms.AF3
