@@ -19,8 +19,10 @@ Public Class AF2A
 
     Private Sub TT读写密码_KeyDown(sender As Object, e As KeyEventArgs) Handles TT读写密码.KeyDown
         ' The password is set with Enter (text 522); up to 8 digits in bytes 44 to 51, zero filled.
+        ' Only the digits are kept, as AF2setup and the radio read only digits.
         If Forminit Or e.KeyCode <> Keys.Enter Then Exit Sub
-        STRtoD(WW02, 44, Trim(TT读写密码.Text), 8, 0)
+        TT读写密码.Text = New String(TT读写密码.Text.Where(Function(c) c >= "0"c And c <= "9"c).ToArray())
+        STRtoD(WW02, 44, TT读写密码.Text, 8, 0)
         WW02(24) = 2
     End Sub
 

@@ -1,7 +1,7 @@
 Module AF2_Setup
     ''' <summary>
     ''' Turns the read/write password off: byte 24 gets &amp;HF8, the eight password bytes 44 to 51
-    ''' are zeroed and the text box shows eight spaces.
+    ''' are zeroed and the text box is emptied.
     ''' </summary>
     Public Sub CodeClear()
         Forminit = True
@@ -9,7 +9,7 @@ Module AF2_Setup
         For i As Integer = 44 To 51
             WW02(i) = 0
         Next
-        AF2A.TT读写密码.Text = "        "
+        AF2A.TT读写密码.Text = ""
 
         Forminit = False
     End Sub

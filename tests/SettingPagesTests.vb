@@ -34,6 +34,16 @@ Public Class SettingPagesTests
         Raise(Forms.AF3.DGV, "OnCellClick", New DataGridViewCellEventArgs(C, R))
     End Sub
 
+    ''' <summary>
+    ''' Types S into a text box key by key, as the keyboard sends it.
+    ''' </summary>
+    Private Shared Sub TypeKeys(TB As TextBox, S As String)
+        For Each C As Char In S
+            TB.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(TB, {Message.Create(TB.Handle, &H102, New IntPtr(AscW(C)), IntPtr.Zero)})
+        Next
+    End Sub
+
     <Fact>
     Public Sub AF1_SerialAndBand_AreKept()
         RunOnDefaults(Sub()
@@ -75,9 +85,10 @@ Public Class SettingPagesTests
                               .CB延时时间.SelectedIndex = 3
                               .CB信道模式.SelectedIndex = 1
                               .CBVcode.SelectedIndex = Vc
-                              ' The password is typed and set with Enter.
+                              ' The password is typed after ticking the box and set with Enter; only its
+                              ' digits are kept.
                               .CK读写频密码.Checked = True
-                              .TT读写密码.Text = "1234"
+                              TypeKeys(.TT读写密码, "12ab34")
                               Raise(.TT读写密码, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                               SaveAndOpen()
                               Assert.Equal(Rev, .CK倒放.Checked)
