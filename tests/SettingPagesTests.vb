@@ -34,6 +34,16 @@ Public Class SettingPagesTests
         Raise(Forms.AF3.DGV, "OnCellClick", New DataGridViewCellEventArgs(C, R))
     End Sub
 
+    ''' <summary>
+    ''' Types S into a text box key by key, as the keyboard sends it.
+    ''' </summary>
+    Private Shared Sub TypeKeys(TB As TextBox, S As String)
+        For Each C As Char In S
+            TB.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(TB, {Message.Create(TB.Handle, &H102, New IntPtr(AscW(C)), IntPtr.Zero)})
+        Next
+    End Sub
+
     <Fact>
     Public Sub AF1_SerialAndBand_AreKept()
         RunOnDefaults(Sub()
@@ -75,9 +85,10 @@ Public Class SettingPagesTests
                               .CB延时时间.SelectedIndex = 3
                               .CB信道模式.SelectedIndex = 1
                               .CBVcode.SelectedIndex = Vc
-                              ' The password is typed and set with Enter.
+                              ' The password is typed after ticking the box and set with Enter; only its
+                              ' digits are kept.
                               .CK读写频密码.Checked = True
-                              .TT读写密码.Text = "1234"
+                              TypeKeys(.TT读写密码, "12ab34")
                               Raise(.TT读写密码, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                               SaveAndOpen()
                               Assert.Equal(Rev, .CK倒放.Checked)
@@ -103,6 +114,32 @@ Public Class SettingPagesTests
                               Assert.False(.CK读写频密码.Checked)
                               Assert.Equal(&HF8, CInt(WW02(24)))
                           End With
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReopenedPages_KeepTheirData()
+        RunOnDefaults(Sub()
+                          ' A page closed and made again shows and keeps what was set on it.
+                          Try
+                              OpenPage(12)
+                              Forms.AF2A.UP倒放预警时间.Value = 100
+                              Forms.AF2A.UP倒放延时.Value = 50
+                              Forms.AF2A.UP单独工作响应时间.Value = 77
+                              Forms.AF.TCclose(Forms.AF.TC.SelectedIndex)
+                              OpenPage(45)
+                              Forms.AFA.UP本机ID数字.Value = 1234567
+                              Forms.AF.TCclose(Forms.AF.TC.SelectedIndex)
+                              OpenPage(12)
+                              Assert.Equal(100D, Forms.AF2A.UP倒放预警时间.Value)
+                              Assert.Equal(50D, Forms.AF2A.UP倒放延时.Value)
+                              Assert.Equal(77D, Forms.AF2A.UP单独工作响应时间.Value)
+                              OpenPage(45)
+                              Assert.Equal(1234567D, Forms.AFA.UP本机ID数字.Value)
+                              Assert.Equal(&H67, CInt(WW03(16)))
+                          Finally
+                              Forms.AF.Close4ToolStripMenuItem.PerformClick()
+                          End Try
                       End Sub)
     End Sub
 
