@@ -24,27 +24,28 @@ Public Class AF
     End Sub
 
     ''' <summary>
-    ''' The page shown under caption number n (the numbers TCremove uses).
+    ''' The page shown under caption number n (the numbers TCremove uses), in the current language:
+    ''' a closed page was disposed and is made again. The read/write pages label themselves on Load.
     ''' </summary>
     Private Function TCform(ByVal n As Integer) As Form
         Select Case n
-            Case 5 : Return AFsetting
-            Case 11 : Return AF1
-            Case 12 : Return AF2A
-            Case 28 : Return AF3
-            Case 32 : Return AF4
-            Case 13 : Return AFE0区域
-            Case 16 : Return AFE1扫描
-            Case 17 : Return AF6数字信道1
-            Case 18 : Return AFCA
-            Case 19 : Return AF6混合数字
+            Case 5 : AF_Lang() : Return AFsetting
+            Case 11 : AF1_Lang() : Return AF1
+            Case 12 : AF2_Lang() : Return AF2A
+            Case 28 : Lang_AF3按键() : Return AF3
+            Case 32 : AF4_Lang() : Return AF4
+            Case 13 : AFE0_Lang() : Return AFE0区域
+            Case 16 : AFE1_Lang() : Return AFE1扫描
+            Case 17 : AF数字信道_Lang() : Return AF6数字信道1
+            Case 18 : AFCHA_Lang() : Return AFCA
+            Case 19 : AFCHMD_Lang() : Return AF6混合数字
             Case 20 : Return AF6混合模拟
-            Case 45 : Return AFA
-            Case 23 : Return AFE4联系人
-            Case 24 : Return AFE5接收组
-            Case 22 : Return AFE7加密
-            Case 190 : Return AFML
-            Case 466 : Return AF5
+            Case 45 : Lang_AFADMR基本设置() : Return AFA
+            Case 23 : AFE4_Lang() : Return AFE4联系人
+            Case 24 : AFE5_Lang() : Return AFE5接收组
+            Case 22 : AFE7_Lang() : Return AFE7加密
+            Case 190 : AFML_Lang() : Return AFML
+            Case 466 : Lang_AF5数字告警() : Return AF5
             Case 141 : Return AF读频
             Case 142 : Return AF写频
         End Select

@@ -1091,6 +1091,7 @@ Module D_Lang
 
     Sub AFISP_lang()
         With AFISP
+            .Text = LangStr(133) '升级
             .BN升级.Text = LangStr(134) '"升级" 
             .CK结束后离开.Text = LangStr(175) '"结束后离开"
             .CK结束提示.Text = LangStr(186) '"结束提示"

@@ -102,6 +102,34 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub J3_PagesMadeAgainAreInTheLanguage()
+        Run(Sub()
+                Dim Kept As String = IO.File.ReadAllText(Ini)
+                Dim L0 As Integer = LangCode
+                ' With no port found the firmware page opens the port dialog; it is closed.
+                Dim T As New Timer With {.Interval = 50}
+                AddHandler T.Tick, Sub() If Forms.AFcom.Visible Then Forms.AFcom.Close()
+                T.Start()
+                Try
+                    Forms.AF.ToolEnglish.PerformClick()
+                    OpenPage(11)
+                    Forms.AF.CloseToolStripMenuItem.PerformClick()
+                    OpenPage(11)
+                    Assert.Equal(LS(1, 62), Forms.AF1.LB序列号.Text)
+                    Forms.AF.ISPMenu.PerformClick()
+                    Forms.AFISP.Close()
+                    Forms.AF.ISPMenu.PerformClick()
+                    Assert.Equal(LS(1, 133), Forms.AFISP.Text)
+                Finally
+                    T.Stop()
+                    Forms.AFISP.Close()
+                    LLang刷新(L0, False, 1)
+                    Restore(Kept)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J4_ModelMenuChoosesModel()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
