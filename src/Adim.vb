@@ -26,7 +26,7 @@ Module Adim
     Public ModelType As Integer = 10
     ' 4 = LK85/LK86 family, 7 = channel-mode combo; this model is neither.
     Public ModelTtype As Integer = 0
-    ' Model name expected at RR01 160 in loaded data.
+    ' Model name expected at RR01 160 in loaded data; the Model menu sets it with ModelName.
     Public CPSname As String = "DM-1905L"
     ' Value of the Model= line of the last loaded data.
     Public DATname As String = ""

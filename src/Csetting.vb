@@ -236,6 +236,7 @@ found:
   Public Sub OPENMenuitem_click(ByVal sender As Object, ByVal e As System.EventArgs)
     Dim tempstring As String = sender.text
     Modelname = tempstring
+    CPSname = Modelname
     LS(0, 10) = Modelname
     LS(1, 10) = Modelname
     LS(2, 10) = Modelname

@@ -151,6 +151,36 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub J4_ModelFilesOpenUnderTheirModel()
+        Run(Sub()
+                Dim Kept As String = IO.File.ReadAllText(Ini)
+                Dim F As String = Path.Combine(Path.GetTempPath(), "valredex-model-" & Process.GetCurrentProcess().Id & ".dat")
+                Dim Items = Forms.AF.ModelMenuitem.DropDownItems.Cast(Of ToolStripItem)()
+                Messages.Clear()
+                Try
+                    Items.First(Function(I) I.Text = "SH-D580A").PerformClick()
+                    Forms.AF.NewToolStrip.PerformClick()
+                    CHname(CHDI(0)) = "SAVED"
+                    Assert.True(SaveTo(F))
+                    Forms.AF.NewToolStrip.PerformClick()
+                    Assert.True(OpenToolStripButtonClick0(F, True))
+                    Assert.Equal("", String.Join("|", Messages))
+                    Assert.Equal("SAVED", CHname(CHDI(0)))
+                    ' Under the other model the file is refused.
+                    Items.First(Function(I) I.Text = "DM-1905L").PerformClick()
+                    OpenToolStripButtonClick0(F, True)
+                    Assert.Equal(LangStr(549) & vbCr, String.Join("|", Messages))
+                Finally
+                    Items.First(Function(I) I.Text = "DM-1905L").PerformClick()
+                    OpenToolStripButtonClick0("", False)
+                    Messages.Clear()
+                    IO.File.Delete(F)
+                    Restore(Kept)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J5_BandMenuSwitchesLimitsAndDefaults()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
