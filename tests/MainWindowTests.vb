@@ -102,6 +102,34 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub J3_PagesMadeAgainAreInTheLanguage()
+        Run(Sub()
+                Dim Kept As String = IO.File.ReadAllText(Ini)
+                Dim L0 As Integer = LangCode
+                ' With no port found the firmware page opens the port dialog; it is closed.
+                Dim T As New Timer With {.Interval = 50}
+                AddHandler T.Tick, Sub() If Forms.AFcom.Visible Then Forms.AFcom.Close()
+                T.Start()
+                Try
+                    Forms.AF.ToolEnglish.PerformClick()
+                    OpenPage(11)
+                    Forms.AF.CloseToolStripMenuItem.PerformClick()
+                    OpenPage(11)
+                    Assert.Equal(LS(1, 62), Forms.AF1.LB序列号.Text)
+                    Forms.AF.ISPMenu.PerformClick()
+                    Forms.AFISP.Close()
+                    Forms.AF.ISPMenu.PerformClick()
+                    Assert.Equal(LS(1, 133), Forms.AFISP.Text)
+                Finally
+                    T.Stop()
+                    Forms.AFISP.Close()
+                    LLang刷新(L0, False, 1)
+                    Restore(Kept)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J4_ModelMenuChoosesModel()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
@@ -119,6 +147,36 @@ Public Class MainWindowTests
                     Restore(Kept)
                 End Try
                 Assert.Equal(M0, Forms.AF.TreeView1.Nodes(0).Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J4_ModelFilesOpenUnderTheirModel()
+        Run(Sub()
+                Dim Kept As String = IO.File.ReadAllText(Ini)
+                Dim F As String = Path.Combine(Path.GetTempPath(), "valredex-model-" & Process.GetCurrentProcess().Id & ".dat")
+                Dim Items = Forms.AF.ModelMenuitem.DropDownItems.Cast(Of ToolStripItem)()
+                Messages.Clear()
+                Try
+                    Items.First(Function(I) I.Text = "SH-D580A").PerformClick()
+                    Forms.AF.NewToolStrip.PerformClick()
+                    CHname(CHDI(0)) = "SAVED"
+                    Assert.True(SaveTo(F))
+                    Forms.AF.NewToolStrip.PerformClick()
+                    Assert.True(OpenToolStripButtonClick0(F, True))
+                    Assert.Equal("", String.Join("|", Messages))
+                    Assert.Equal("SAVED", CHname(CHDI(0)))
+                    ' Under the other model the file is refused.
+                    Items.First(Function(I) I.Text = "DM-1905L").PerformClick()
+                    OpenToolStripButtonClick0(F, True)
+                    Assert.Equal(LangStr(549) & vbCr, String.Join("|", Messages))
+                Finally
+                    Items.First(Function(I) I.Text = "DM-1905L").PerformClick()
+                    OpenToolStripButtonClick0("", False)
+                    Messages.Clear()
+                    IO.File.Delete(F)
+                    Restore(Kept)
+                End Try
             End Sub)
     End Sub
 
