@@ -1094,14 +1094,15 @@ Module File
                 ZJ = i + 1
                 CS = WW04(P + 65)
                 PP = WW04(P + 64)
-                ' Unlike zones, an empty group (0 or 255) is skipped and the scan goes on.
+                ' An empty group (0 or 255) is skipped and the scan goes on; the next group takes
+                ' the next row, and DataToCH1 moves the channels' group numbers with it.
                 If PP = 0 Or PP = 255 Then Continue For
                 If PP > 16 Then  '真实人数扫描 实际小
                     Runng = "第" & ZJ & "列成员数>16"
                     Return False
                 End If
                 E5Namebuf(ZJ) = DDtoUniName(WW04, P, 16)
-                E5P(i) = ZJ : E5z(ZJ) = 1
+                E5P(E5num) = ZJ : E5z(ZJ) = 1
 
                 Try
                     For j As Integer = 0 To PP - 1
@@ -1370,6 +1371,8 @@ Module File
             Next
             CHName(i) = DDtoUniName(D, P, 16)
             If pb > 1 Then Continue For
+            ' A digital channel's RX group (50-51) is the group's record number, now its row.
+            If pb = 0 Then IntToDD(CHH, i, 50, Array.IndexOf(E5P, Dint(D, P + 50), 0, E5num) + 1)
             Chz(i) = pb
             ' Bytes 66-67 give the order key, which must be 0..256. Per type, the first channel
             ' with a key wins and later duplicates are only counted in Rs. Key 0 is never listed.

@@ -51,8 +51,8 @@ Module RRRR
             End Try
             If k > 0 Then Return False
             E0Mn(j) = VV
-            ' Zone numbers are 1-based, so zone j goes in E0P slot j - 1.
-            E0P(j - 1) = j
+            ' Zone j goes in the next row, so a skipped record leaves no gap.
+            E0P(E0num) = j
             E0num = E0num + 1
         Next
         If k > 0 Then Return False

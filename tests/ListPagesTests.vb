@@ -290,6 +290,39 @@ Public Class ListPagesTests
     End Sub
 
     <Fact>
+    Public Sub EmptyZoneAndRxGroupLeaveNoGapOnOpen()
+        Run(Sub()
+                Try
+                    ' Three zones and three RX groups, the middle ones without members; a channel
+                    ' on the last group.
+                    OpenPage(13)
+                    Dim Z = Forms.AFE0区域, N0 As Integer = E0num
+                    For Each M In {True, False, True}
+                        Click(Z.BNAdd)
+                        If M Then Click(Z.BNIns)
+                    Next
+                    Dim Last0 As String = E0Namebuf(E0P(N0 + 2))
+                    OpenPage(24)
+                    Dim G = Forms.AFE5接收组, N5 As Integer = E5num, D1 As Integer = CHDI(0)
+                    For Each M In {True, False, True}
+                        Click(G.BNAdd)
+                        If M Then Click(G.BNIns)
+                    Next
+                    Dim Last5 As String = E5Namebuf(E5P(N5 + 2))
+                    IntToDD(CH, D1, 50, N5 + 3)
+                    SaveOpen()
+                    Assert.Equal(N0 + 2, E0num)
+                    Assert.Equal(Last0, E0Namebuf(E0P(N0 + 1)))
+                    Assert.Equal(N5 + 2, E5num)
+                    Assert.Equal(Last5, E5Namebuf(E5P(N5 + 1)))
+                    Assert.Equal(N5 + 2, DDint(CH, D1, 50))
+                Finally
+                    Restore()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J26_KeysAddEditDelete()
         Run(Sub()
                 Try
