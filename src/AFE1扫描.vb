@@ -134,6 +134,7 @@ Public Class AFE1扫描
     Private Sub MemberButtons()
         E1DGM = DGVM.CurrentRow.Index
         E1BNupdownSet()
+        BNMove.Enabled = True
         ' Row 0 is fixed; row 1 cannot go above it.
         If E1DGM = 0 Then
             BNUP.Enabled = False

@@ -142,6 +142,13 @@ Public Class ListPagesTests
                     Assert.Equal({5, 2, 1}, {CInt(Scan(Z, 42)), CInt(Scan(Z, 40)), CInt(Scan(Z, 33))})
                     Assert.Equal(TB, (Scan(Z, 44) And 2) <> 0)
                     Assert.Equal(KP指定信道(0), DDint(Scan, Z, 34))
+                    ' A chosen member is removed.
+                    OpenPage(16)
+                    Pick(P.DGV, N, 1)
+                    Pick(P.DGVM, 1)
+                    Click(P.BNMove)
+                    Assert.Equal({0, C1}, {E1M(Z, 0), E1M(Z, 1)})
+                    Assert.Equal(2, E1Mn(Z))
                 Finally
                     Restore()
                 End Try
