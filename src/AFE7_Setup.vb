@@ -40,6 +40,7 @@ Module AFE7_Setup
             AFE7enable(CKState)
 
             .LTcode.SelectedIndex = Z_SUB.DCheck(WW02, 141, 0, 1, 0)
+            Adim.E7coden = .LTcode.SelectedIndex
 
             .DGV.Rows.Clear()
 

@@ -118,6 +118,7 @@ Partial Class AFE7加密
         '
         Me.Column2.HeaderText = "密钥长度"
         Me.Column2.Name = "Column2"
+        Me.Column2.ReadOnly = True
         Me.Column2.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Column2.Width = 110
         '
@@ -139,6 +140,7 @@ Partial Class AFE7加密
         '
         Me.Column5.HeaderText = "密钥ID"
         Me.Column5.Name = "Column5"
+        Me.Column5.ReadOnly = True
         Me.Column5.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Column5.Width = 90
         '

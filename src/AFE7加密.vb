@@ -46,6 +46,8 @@ Public Class AFE7加密
         地址删除上移1(E7P, R, E7num)
         E7num -= 1
         E7P(E7num) = -1
+        ' Channels on the deleted key lose it, the later keys move down one number.
+        CHDvalueset(61, 1, R + 1, 0, 0, "")
         If R > E7num - 1 Then R = E7num - 1
         ListShow(R)
     End Sub
@@ -67,6 +69,10 @@ Public Class AFE7加密
                     Case "AES256" : E7KTY(S) = 3
                 End Select
                 DGV(3, e.RowIndex).Value = Choose(E7KTY(S), "ARC4", "AES128", "AES256")
+            Case 4
+                ' The key is hex digits, at most the 64 its record holds (bytes 36..67).
+                If Len(TS) > 64 Or TS Like "*[!0-9A-Fa-f]*" Then TS = E7密钥List(S)
+                DGV(4, e.RowIndex).Value = TS
         End Select
         Forminit = False
         AFE7列表更新()

@@ -27,9 +27,10 @@ Public Class ListPagesTests
         G.EndEdit()
     End Sub
 
+    Private Shared ReadOnly PH As String = IO.Path.Combine(IO.Path.GetTempPath(), "listpages.dat")
+
     ''' <summary> File → Save to a .dat file, then File → Open of it, with no message. </summary>
     Private Shared Sub SaveOpen()
-        Dim PH As String = IO.Path.Combine(IO.Path.GetTempPath(), "listpages.dat")
         Messages.Clear()
         Assert.True(SaveTo(PH))
         Assert.True(OpenToolStripButtonClick0(PH, False))
@@ -344,6 +345,9 @@ Public Class ListPagesTests
                     Edit(P.DGV, 1, N, "Ops")
                     Edit(P.DGV, 3, N, "AES128")
                     Edit(P.DGV, 4, N, "0123456789")
+                    ' A key of other than hex digits, or longer than its 64, is refused.
+                    Edit(P.DGV, 4, N, "XYZ123")
+                    Edit(P.DGV, 4, N, New String("1"c, 65))
                     Edit(P.DGV, 1, N + 1, "Spare")
                     P.LTcode.SelectedIndex = 1
                     SaveOpen()
@@ -353,11 +357,20 @@ Public Class ListPagesTests
                     Assert.Equal(2, CInt(E7KTY(S)))
                     Assert.Equal("0123456789", E7密钥List(S))
                     Assert.Equal(1, CInt(WW02(141)))
+                    ' Key fill follows the file opened, whatever it was before.
+                    E7coden = 0
+                    Assert.True(OpenToolStripButtonClick0(PH, False))
+                    SaveOpen()
+                    Assert.Equal(1, CInt(WW02(141)))
+                    ' A channel on the last key stays on it when the one before goes.
+                    Dim D1 As Integer = CHDI(0)
+                    CH(D1, 61) = N + 2
                     OpenPage(22)
                     Pick(P.DGV, N, 1)
                     Click(P.BNDel)
                     Assert.Equal(N + 1, E7num)
                     Assert.Equal("Spare", E7Namebuf(E7P(N)))
+                    Assert.Equal(N + 1, CInt(CH(D1, 61)))
                 Finally
                     E7coden = 0
                     Restore()
