@@ -92,6 +92,7 @@ Partial Class AF5
         '
         Me.Column1.HeaderText = "报警系统别名"
         Me.Column1.Name = "Column1"
+        Me.Column1.ReadOnly = True
         Me.Column1.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Column1.Width = 170
         '

@@ -35,8 +35,9 @@ Module E_EM数字告警
         For I = 0 To CHDn - 1
             CHDC = CHDI(I) '获取信道序号
             CHDT = DDint(CH, CHDC, 48) '获取信道类型
-            ' Only channels whose type maps to 1 in E4TY can be alarm targets.
-            If E4TY(CHDT) = 1 Then
+            ' Only channels whose contact (row CHDT, slot E4P(CHDT - 1)) is of type 1 can be alarm
+            ' targets.
+            If CHDT > 0 AndAlso E4TY(E4P(CHDT - 1)) = 1 Then
                 报警跳转信道List(DN) = CHDC
                 DN = DN + 1
             End If

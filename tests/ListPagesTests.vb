@@ -241,6 +241,8 @@ Public Class ListPagesTests
                     Dim G As Integer = E5P(E5num - 1)
                     E5M(G, 0) = N - 1 : E5M(G, 1) = N : E5Mn(G) = 2
                     IntToDD(CH, D1, 48, N)
+                    ' The contact deleted is a private call, so the group call moves to another row.
+                    E4TY(E4P(N - 2)) = 0
                     OpenPage(23)
                     Pick(P.DGV, N - 2, 1)
                     Click(P.BNdel)
@@ -248,6 +250,9 @@ Public Class ListPagesTests
                     Assert.Equal(1, E5Mn(G))
                     Assert.Equal(N - 1, E5M(G, 0))
                     Assert.Equal(N - 1, DDint(CH, D1, 48))
+                    ' The channel still calls a group, so an alarm can jump to it.
+                    OpenPage(466)
+                    Assert.Contains(CHname(D1), Forms.AF5.CB报警跳转信道.Items.Cast(Of Object).Select(Function(x) x.ToString()))
                 Finally
                     Restore()
                 End Try
