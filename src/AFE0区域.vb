@@ -12,14 +12,15 @@ Public Class AFE0区域
     End Sub
 
     ''' <summary>
-    ''' True when NS is not empty and no other row of the list (XP, N entries) carries it.
+    ''' True when NS is not empty, fits the name field (WorkAliasLength) and no other row of the
+    ''' list (XP, N entries) carries it.
     ''' </summary>
     Friend Shared Function NameFree(Namebuf() As String, XP() As Integer, N As Integer, Row As Integer, NS As String) As Boolean
         Dim D(N) As String
         For r = 0 To N - 1
             If r <> Row Then D(r) = Namebuf(XP(r))
         Next
-        Return NS <> "" AndAlso NSname_Check(D, NS, N)
+        Return NS <> "" AndAlso Len(NS) <= WorkAliasLength AndAlso NSname_Check(D, NS, N)
     End Function
 
     ''' <summary> Drops member K of list Z; the later members move up one place. </summary>

@@ -63,6 +63,9 @@ Public Class ListPagesTests
                     ' A name another zone carries is refused.
                     Edit(P.DGV, 1, 0, "Roof")
                     Assert.NotEqual("Roof", E0Namebuf(E0P(0)))
+                    ' So is a name longer than the field.
+                    Edit(P.DGV, 1, N, "Roof" & New String("x"c, 15))
+                    Assert.Equal("Roof", E0Namebuf(E0P(N)))
                     ' Two channels into the new zone, then the second moved up.
                     Pick(P.DGV, N, 1)
                     Dim C1 As Integer = E0UP(0), C2 As Integer = E0UP(1)
