@@ -71,7 +71,6 @@ Partial Class AFML
         'Column1
         '
         Me.Column1.HeaderText = "短信"
-        Me.Column1.MaxInputLength = 256
         Me.Column1.Name = "Column1"
         Me.Column1.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Column1.Width = 560

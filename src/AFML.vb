@@ -27,7 +27,9 @@ Public Class AFML
 
     Private Sub DGV_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DGV.CellEndEdit
         If Forminit Or e.ColumnIndex <> 1 Then Exit Sub
-        EMLNamebuf(EMLP(e.RowIndex)) = DGV(1, e.RowIndex).Value & ""
+        ' The record holds at most 256 characters.
+        EMLNamebuf(EMLP(e.RowIndex)) = Mid(DGV(1, e.RowIndex).Value & "", 1, 256)
+        DGV(1, e.RowIndex).Value = EMLNamebuf(EMLP(e.RowIndex))
     End Sub
 
     Private Sub BNAdd_Click(sender As Object, e As EventArgs) Handles BNAdd.Click

@@ -443,6 +443,9 @@ Public Class ListPagesTests
                     OpenPage(190)
                     Dim P = Forms.AFML, N As Integer = EMLnum
                     Click(P.BNAdd)
+                    ' A text longer than its record's 256 characters is cut to them.
+                    Edit(P.DGV, 1, N, New String("m"c, 300))
+                    Assert.Equal(256, Len(EMLNamebuf(EMLP(N))))
                     Edit(P.DGV, 1, N, "On my way")
                     SaveOpen()
                     Assert.Equal(N + 1, EMLnum)
