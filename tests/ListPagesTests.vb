@@ -27,9 +27,10 @@ Public Class ListPagesTests
         G.EndEdit()
     End Sub
 
+    Private Shared ReadOnly PH As String = IO.Path.Combine(IO.Path.GetTempPath(), "listpages.dat")
+
     ''' <summary> File → Save to a .dat file, then File → Open of it, with no message. </summary>
     Private Shared Sub SaveOpen()
-        Dim PH As String = IO.Path.Combine(IO.Path.GetTempPath(), "listpages.dat")
         Messages.Clear()
         Assert.True(SaveTo(PH))
         Assert.True(OpenToolStripButtonClick0(PH, False))
@@ -62,6 +63,9 @@ Public Class ListPagesTests
                     ' A name another zone carries is refused.
                     Edit(P.DGV, 1, 0, "Roof")
                     Assert.NotEqual("Roof", E0Namebuf(E0P(0)))
+                    ' So is a name longer than the field.
+                    Edit(P.DGV, 1, N, "Roof" & New String("x"c, 15))
+                    Assert.Equal("Roof", E0Namebuf(E0P(N)))
                     ' Two channels into the new zone, then the second moved up.
                     Pick(P.DGV, N, 1)
                     Dim C1 As Integer = E0UP(0), C2 As Integer = E0UP(1)
@@ -142,6 +146,13 @@ Public Class ListPagesTests
                     Assert.Equal({5, 2, 1}, {CInt(Scan(Z, 42)), CInt(Scan(Z, 40)), CInt(Scan(Z, 33))})
                     Assert.Equal(TB, (Scan(Z, 44) And 2) <> 0)
                     Assert.Equal(KP指定信道(0), DDint(Scan, Z, 34))
+                    ' A chosen member is removed.
+                    OpenPage(16)
+                    Pick(P.DGV, N, 1)
+                    Pick(P.DGVM, 1)
+                    Click(P.BNMove)
+                    Assert.Equal({0, C1}, {E1M(Z, 0), E1M(Z, 1)})
+                    Assert.Equal(2, E1Mn(Z))
                 Finally
                     Restore()
                 End Try
@@ -233,6 +244,8 @@ Public Class ListPagesTests
                     Dim G As Integer = E5P(E5num - 1)
                     E5M(G, 0) = N - 1 : E5M(G, 1) = N : E5Mn(G) = 2
                     IntToDD(CH, D1, 48, N)
+                    ' The contact deleted is a private call, so the group call moves to another row.
+                    E4TY(E4P(N - 2)) = 0
                     OpenPage(23)
                     Pick(P.DGV, N - 2, 1)
                     Click(P.BNdel)
@@ -240,6 +253,9 @@ Public Class ListPagesTests
                     Assert.Equal(1, E5Mn(G))
                     Assert.Equal(N - 1, E5M(G, 0))
                     Assert.Equal(N - 1, DDint(CH, D1, 48))
+                    ' The channel still calls a group, so an alarm can jump to it.
+                    OpenPage(466)
+                    Assert.Contains(CHname(D1), Forms.AF5.CB报警跳转信道.Items.Cast(Of Object).Select(Function(x) x.ToString()))
                 Finally
                     Restore()
                 End Try
@@ -290,6 +306,39 @@ Public Class ListPagesTests
     End Sub
 
     <Fact>
+    Public Sub EmptyZoneAndRxGroupLeaveNoGapOnOpen()
+        Run(Sub()
+                Try
+                    ' Three zones and three RX groups, the middle ones without members; a channel
+                    ' on the last group.
+                    OpenPage(13)
+                    Dim Z = Forms.AFE0区域, N0 As Integer = E0num
+                    For Each M In {True, False, True}
+                        Click(Z.BNAdd)
+                        If M Then Click(Z.BNIns)
+                    Next
+                    Dim Last0 As String = E0Namebuf(E0P(N0 + 2))
+                    OpenPage(24)
+                    Dim G = Forms.AFE5接收组, N5 As Integer = E5num, D1 As Integer = CHDI(0)
+                    For Each M In {True, False, True}
+                        Click(G.BNAdd)
+                        If M Then Click(G.BNIns)
+                    Next
+                    Dim Last5 As String = E5Namebuf(E5P(N5 + 2))
+                    IntToDD(CH, D1, 50, N5 + 3)
+                    SaveOpen()
+                    Assert.Equal(N0 + 2, E0num)
+                    Assert.Equal(Last0, E0Namebuf(E0P(N0 + 1)))
+                    Assert.Equal(N5 + 2, E5num)
+                    Assert.Equal(Last5, E5Namebuf(E5P(N5 + 1)))
+                    Assert.Equal(N5 + 2, DDint(CH, D1, 50))
+                Finally
+                    Restore()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J26_KeysAddEditDelete()
         Run(Sub()
                 Try
@@ -304,6 +353,9 @@ Public Class ListPagesTests
                     Edit(P.DGV, 1, N, "Ops")
                     Edit(P.DGV, 3, N, "AES128")
                     Edit(P.DGV, 4, N, "0123456789")
+                    ' A key of other than hex digits, or longer than its 64, is refused.
+                    Edit(P.DGV, 4, N, "XYZ123")
+                    Edit(P.DGV, 4, N, New String("1"c, 65))
                     Edit(P.DGV, 1, N + 1, "Spare")
                     P.LTcode.SelectedIndex = 1
                     SaveOpen()
@@ -313,11 +365,20 @@ Public Class ListPagesTests
                     Assert.Equal(2, CInt(E7KTY(S)))
                     Assert.Equal("0123456789", E7密钥List(S))
                     Assert.Equal(1, CInt(WW02(141)))
+                    ' Key fill follows the file opened, whatever it was before.
+                    E7coden = 0
+                    Assert.True(OpenToolStripButtonClick0(PH, False))
+                    SaveOpen()
+                    Assert.Equal(1, CInt(WW02(141)))
+                    ' A channel on the last key stays on it when the one before goes.
+                    Dim D1 As Integer = CHDI(0)
+                    CH(D1, 61) = N + 2
                     OpenPage(22)
                     Pick(P.DGV, N, 1)
                     Click(P.BNDel)
                     Assert.Equal(N + 1, E7num)
                     Assert.Equal("Spare", E7Namebuf(E7P(N)))
+                    Assert.Equal(N + 1, CInt(CH(D1, 61)))
                 Finally
                     E7coden = 0
                     Restore()
@@ -382,6 +443,9 @@ Public Class ListPagesTests
                     OpenPage(190)
                     Dim P = Forms.AFML, N As Integer = EMLnum
                     Click(P.BNAdd)
+                    ' A text longer than its record's 256 characters is cut to them.
+                    Edit(P.DGV, 1, N, New String("m"c, 300))
+                    Assert.Equal(256, Len(EMLNamebuf(EMLP(N))))
                     Edit(P.DGV, 1, N, "On my way")
                     SaveOpen()
                     Assert.Equal(N + 1, EMLnum)
