@@ -86,6 +86,7 @@ Public Class AFE7加密
     Private Sub LTcode_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LTcode.SelectedIndexChanged
         If Forminit Or LTcode.SelectedIndex < 0 Then Exit Sub
         E7coden = LTcode.SelectedIndex
+        WW02(141) = E7coden
     End Sub
 
     Private Sub BN关闭_Click(sender As Object, e As EventArgs) Handles BN关闭.Click

@@ -344,6 +344,8 @@ Public Class ListPagesTests
                 Try
                     OpenPage(22)
                     Dim P = Forms.AFE7加密
+                    ' Key fill chosen first stays chosen through the adds and deletes after it.
+                    P.LTcode.SelectedIndex = 1
                     Click(P.BNAdd)
                     Click(P.BNAdd)
                     ' The first key goes, so the rows no longer sit in slots 1, 2, ...
@@ -357,7 +359,6 @@ Public Class ListPagesTests
                     Edit(P.DGV, 4, N, "XYZ123")
                     Edit(P.DGV, 4, N, New String("1"c, 65))
                     Edit(P.DGV, 1, N + 1, "Spare")
-                    P.LTcode.SelectedIndex = 1
                     SaveOpen()
                     Assert.Equal(N + 2, E7num)
                     Dim S As Integer = E7P(N)
