@@ -87,7 +87,7 @@ CloseKey:
     End Sub
     ''' <summary>
     ''' Fills D from slot 1 with "COMn" names in list order and selects the entry equal to
-    ''' ComportINI, else the first. Forminit is True while the items change and False again on both
+    ''' ComportINI, else the first, which then also goes in slot 0. Forminit is True while the items change and False again on both
     ''' paths.
     ''' </summary>
     Sub ComListLTInit(CB As ListBox, LS As List(Of String), ByRef D() As String) '初始化通信端口号
@@ -114,6 +114,8 @@ CloseKey:
                     End If
                 End If
             Next
+            ' With no port kept yet, the first listed is the current one.
+            If ComportINI = "" Then D(0) = D(1)
             Try
                 CB.SelectedIndex = ICount
             Catch ex As Exception

@@ -345,8 +345,10 @@ Public Class RadioTests
     Public Sub ClockSetToNow()
         WWT1(16) = 0 : WWT1(17) = 0
         Dim t0 As Date = Now
+        ' As on a first start: no port kept, the start lists the ports (COM5).
         Dim got = Act(Sub()
-                          Com可用清单(0) = "COM5"
+                          ComportINI = "" : Com可用清单(0) = ""
+                          Get_PortName(ComLS, Forms.AFcom.LTcom)
                           Forms.AF.ClockMenu.PerformClick()
                       End Sub)
         Assert.Equal({Txt(520)}, got)
