@@ -23,6 +23,19 @@ Public Class AFE0区域
         Return NS <> "" AndAlso Len(NS) <= WorkAliasLength AndAlso NSname_Check(D, NS, N)
     End Function
 
+    ''' <summary>
+    ''' Adds the member UP(r) of each row r chosen in G to list Z, while it has fewer than 16.
+    ''' </summary>
+    Friend Shared Sub MemberIns(G As DataGridView, UP() As Integer, MM(,) As Integer, MMn() As Integer, Z As Integer)
+        Dim D(G.Rows.Count) As Integer
+        DGVSelectN(G, D)
+        For R = 0 To G.Rows.Count - 1
+            If D(R) = -1 Or MMn(Z) >= 16 Then Continue For
+            MM(Z, MMn(Z)) = UP(R)
+            MMn(Z) += 1
+        Next
+    End Sub
+
     ''' <summary> Drops member K of list Z; the later members move up one place. </summary>
     Friend Shared Sub MemberDel(MM(,) As Integer, MMn() As Integer, Z As Integer, K As Integer)
         For J = K To MMn(Z) - 2
@@ -99,14 +112,7 @@ Public Class AFE0区域
 
     Private Sub BNIns_Click(sender As Object, e As EventArgs) Handles BNIns.Click
         If Forminit Then Exit Sub
-        Dim Z As Integer = E0P(E0DGV)
-        Dim D(256) As Integer
-        DGVSelectN(DGVU, D)
-        For R = 0 To DGVU.Rows.Count - 1
-            If D(R) = -1 Or E0Mn(Z) >= 16 Then Continue For
-            E0M(Z, E0Mn(Z)) = E0UP(R)
-            E0Mn(Z) += 1
-        Next
+        MemberIns(DGVU, E0UP, E0M, E0Mn, E0P(E0DGV))
         AFE0setup(False, E0DGV)
     End Sub
 

@@ -82,13 +82,7 @@ Public Class AFE1扫描
 
     Private Sub BNIns_Click(sender As Object, e As EventArgs) Handles BNIns.Click
         If Forminit Then Exit Sub
-        Dim D(256) As Integer
-        DGVSelectN(DGVU, D)
-        For R = 0 To DGVU.Rows.Count - 1
-            If D(R) = -1 Or E1Mn(Z) >= 16 Then Continue For
-            E1M(Z, E1Mn(Z)) = E1UP(R)
-            E1Mn(Z) += 1
-        Next
+        AFE0区域.MemberIns(DGVU, E1UP, E1M, E1Mn, Z)
         AFE1setup1(False, E1DGV)
         E1BN控件状态更新(16)
     End Sub

@@ -64,13 +64,7 @@ Public Class AFE5接收组
 
     Private Sub BNIns_Click(sender As Object, e As EventArgs) Handles BNIns.Click
         If Forminit Then Exit Sub
-        Dim D(200) As Integer
-        DGVSelectN(DGVU, D)
-        For R = 0 To DGVU.Rows.Count - 1
-            If D(R) = -1 Or E5Mn(Z) >= 16 Then Continue For
-            E5M(Z, E5Mn(Z)) = E4UP(R)
-            E5Mn(Z) += 1
-        Next
+        AFE0区域.MemberIns(DGVU, E4UP, E5M, E5Mn, Z)
         AFE5setup(False, E5DGV)
         BN控件状态更新(16)
     End Sub
