@@ -125,12 +125,14 @@ Public Class AF6数字信道1
         FreqToCH(CH, Z, 36, UP接收频率.Value)
         DGV1(2, DGV1RI).Value = CDbl(UP接收频率.Value)
         If CK频率同步.Checked Then UP发射频率.Value = UP接收频率.Value
+        TalkaroundSet(CK脱网, UP接收频率, UP发射频率)
     End Sub
 
     Private Sub UP发射频率_ValueChanged(sender As Object, e As EventArgs) Handles UP发射频率.ValueChanged
         If Skip() Then Exit Sub
         FreqToCH(CH, Z, 40, UP发射频率.Value)
         DGV1(3, DGV1RI).Value = CDbl(UP发射频率.Value)
+        TalkaroundSet(CK脱网, UP接收频率, UP发射频率)
     End Sub
 
     Private Sub CK频率同步_CheckedChanged(sender As Object, e As EventArgs) Handles CK频率同步.CheckedChanged
@@ -301,11 +303,18 @@ Public Class AF6数字信道1
         CHListReset(CHDn - 1)
     End Sub
 
-    ' AFCDN takes the amount, the start frequencies and the interval; the new channels step from
-    ' the start and stop at the band's stop frequency.
+    ' AFCDN takes the amount, the start frequencies, the interval and the settings; the new
+    ' channels step from the start, stop at the band's stop frequency, and take the settings
+    ' through this page's editors.
     Private Sub BNaddn_Click(sender As Object, e As EventArgs) Handles BNaddn.Click
         If Skip() OrElse Not AFCDN.Ask(UPADDn, UP接收频率, UP发射频率) Then Exit Sub
+        Dim N0 As Integer = CHDn
         CHAddN(CHDI, CHDn, 0, "DCH", Z(), AFCDN.Amount(), AddressOf AFCDN.FreqSet)
+        CHListReset(CHDn - 1)
+        For DGV1RI = N0 To CHDn - 1
+            AF6CHDsetup(DGV1RI)
+            EditorsCopy(AFCDN, Me, False, UP接收频率.Name, UP发射频率.Name, CK频率同步.Name)
+        Next
         CHListReset(CHDn - 1)
     End Sub
 

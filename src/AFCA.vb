@@ -124,12 +124,14 @@ Public Class AFCA
         FreqToCH(CH, Z, 36, UP接收频率.Value)
         DGV(2, DGV2RI).Value = CDbl(UP接收频率.Value)
         If CK频率同步.Checked Then UP发射频率.Value = UP接收频率.Value
+        TalkaroundSet(CK脱网, UP接收频率, UP发射频率)
     End Sub
 
     Private Sub UP发射频率_ValueChanged(sender As Object, e As EventArgs) Handles UP发射频率.ValueChanged
         If Skip() Then Exit Sub
         FreqToCH(CH, Z, 40, UP发射频率.Value)
         DGV(3, DGV2RI).Value = CDbl(UP发射频率.Value)
+        TalkaroundSet(CK脱网, UP接收频率, UP发射频率)
     End Sub
 
     Private Sub CK频率同步_CheckedChanged(sender As Object, e As EventArgs) Handles CK频率同步.CheckedChanged
@@ -277,11 +279,17 @@ Public Class AFCA
 
     '增加 删除
     ' BNadd adds the channels AFCAN asks for: the amount (from UPADDn), frequencies stepped up to
-    ' the band's stop frequency. New channels copy the current one and go to the end of the
-    ' list, named ACHn.
+    ' the band's stop frequency. New channels copy the current one, take the dialog's settings
+    ' through this page's editors and go to the end of the list, named ACHn.
     Private Sub BNadd_Click(sender As Object, e As EventArgs) Handles BNadd.Click
         If Skip() OrElse Not AFCAN.Ask(UPADDn, UP接收频率, UP发射频率) Then Exit Sub
+        Dim N0 As Integer = CHAn
         CHAddN(CHAI, CHAn, 1, "ACH", Z(), AFCAN.Amount(), AddressOf AFCAN.FreqSet)
+        CHListReset(CHAn - 1)
+        For DGV2RI = N0 To CHAn - 1
+            AF6CHAsetup(DGV2RI)
+            EditorsCopy(AFCAN, Me, False, UP接收频率.Name, UP发射频率.Name, CK频率同步.Name)
+        Next
         CHListReset(CHAn - 1)
     End Sub
 

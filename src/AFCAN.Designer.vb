@@ -64,6 +64,11 @@ Partial Class AFCAN
         Me.CK尾音消除 = New System.Windows.Forms.CheckBox()
         Me.LB亚音频尾音消除 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
+        Me.CB信道间隔 = New System.Windows.Forms.ComboBox()
+        Me.UP预告警时间 = New System.Windows.Forms.NumericUpDown()
+        Me.UP再按键时间 = New System.Windows.Forms.NumericUpDown()
+        Me.CB亚音频尾音消除 = New System.Windows.Forms.ComboBox()
+        Me.CBTailHZ = New System.Windows.Forms.ComboBox()
         Me.GroupBox1.SuspendLayout()
         Me.GB2.SuspendLayout()
         Me.GB1.SuspendLayout()
@@ -72,6 +77,8 @@ Partial Class AFCAN
         CType(Me.UP接收频率, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UP发射频率, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UP频率间隔, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP预告警时间, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP再按键时间, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'LB模式
@@ -257,8 +264,11 @@ Partial Class AFCAN
         Me.GB1.Controls.Add(Me.LB扫描漫游列表)
         Me.GB1.Controls.Add(Me.CK只接收)
         Me.GB1.Controls.Add(Me.LB信道间隔)
+        Me.GB1.Controls.Add(Me.CB信道间隔)
+        Me.GB1.Controls.Add(Me.UP预告警时间)
+        Me.GB1.Controls.Add(Me.UP再按键时间)
         Me.GB1.Name = "GB1"
-        Me.GB1.Size = New System.Drawing.Size(322, 273)
+        Me.GB1.Size = New System.Drawing.Size(322, 327)
         Me.GB1.TabIndex = 13
         Me.GB1.Text = "接收"
         '
@@ -272,7 +282,7 @@ Partial Class AFCAN
         '
         'CK只接收
         '
-        Me.CK只接收.Location = New System.Drawing.Point(158, 22)
+        Me.CK只接收.Location = New System.Drawing.Point(8, 265)
         Me.CK只接收.AutoSize = True
         Me.CK只接收.Name = "CK只接收"
         Me.CK只接收.TabIndex = 15
@@ -299,7 +309,7 @@ Partial Class AFCAN
         '
         'CK自动开始扫描
         '
-        Me.CK自动开始扫描.Location = New System.Drawing.Point(8, 76)
+        Me.CK自动开始扫描.Location = New System.Drawing.Point(8, 292)
         Me.CK自动开始扫描.AutoSize = True
         Me.CK自动开始扫描.Name = "CK自动开始扫描"
         Me.CK自动开始扫描.TabIndex = 18
@@ -308,7 +318,7 @@ Partial Class AFCAN
         '
         'CK脱网
         '
-        Me.CK脱网.Location = New System.Drawing.Point(158, 76)
+        Me.CK脱网.Location = New System.Drawing.Point(158, 265)
         Me.CK脱网.AutoSize = True
         Me.CK脱网.Name = "CK脱网"
         Me.CK脱网.TabIndex = 19
@@ -317,7 +327,7 @@ Partial Class AFCAN
         '
         'LB亚音解码
         '
-        Me.LB亚音解码.Location = New System.Drawing.Point(8, 106)
+        Me.LB亚音解码.Location = New System.Drawing.Point(8, 79)
         Me.LB亚音解码.AutoSize = True
         Me.LB亚音解码.Name = "LB亚音解码"
         Me.LB亚音解码.TabIndex = 20
@@ -350,14 +360,14 @@ Partial Class AFCAN
             "D452I", "D454I", "D455I", "D462I", "D464I", "D465I", "D466I", "D503I", "D506I", "D516I", "D523I", _
             "D526I", "D532I", "D546I", "D565I", "D606I", "D612I", "D624I", "D627I", "D631I", "D632I", "D645I", _
             "D654I", "D662I", "D664I", "D703I", "D712I", "D723I", "D731I", "D732I", "D734I", "D743I", "D754I"})
-        Me.CB亚音解码.Location = New System.Drawing.Point(158, 103)
+        Me.CB亚音解码.Location = New System.Drawing.Point(158, 76)
         Me.CB亚音解码.Name = "CB亚音解码"
         Me.CB亚音解码.Size = New System.Drawing.Size(154, 23)
         Me.CB亚音解码.TabIndex = 21
         '
         'LB亚音编码
         '
-        Me.LB亚音编码.Location = New System.Drawing.Point(8, 133)
+        Me.LB亚音编码.Location = New System.Drawing.Point(8, 106)
         Me.LB亚音编码.AutoSize = True
         Me.LB亚音编码.Name = "LB亚音编码"
         Me.LB亚音编码.TabIndex = 22
@@ -390,14 +400,14 @@ Partial Class AFCAN
             "D452I", "D454I", "D455I", "D462I", "D464I", "D465I", "D466I", "D503I", "D506I", "D516I", "D523I", _
             "D526I", "D532I", "D546I", "D565I", "D606I", "D612I", "D624I", "D627I", "D631I", "D632I", "D645I", _
             "D654I", "D662I", "D664I", "D703I", "D712I", "D723I", "D731I", "D732I", "D734I", "D743I", "D754I"})
-        Me.CB亚音编码.Location = New System.Drawing.Point(158, 130)
+        Me.CB亚音编码.Location = New System.Drawing.Point(158, 103)
         Me.CB亚音编码.Name = "CB亚音编码"
         Me.CB亚音编码.Size = New System.Drawing.Size(154, 23)
         Me.CB亚音编码.TabIndex = 23
         '
         'LB发射允许条件
         '
-        Me.LB发射允许条件.Location = New System.Drawing.Point(8, 160)
+        Me.LB发射允许条件.Location = New System.Drawing.Point(8, 133)
         Me.LB发射允许条件.AutoSize = True
         Me.LB发射允许条件.Name = "LB发射允许条件"
         Me.LB发射允许条件.TabIndex = 24
@@ -408,14 +418,14 @@ Partial Class AFCAN
         Me.CB发射允许条件.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CB发射允许条件.FormattingEnabled = True
         Me.CB发射允许条件.Items.AddRange(New Object() {"永远允许", "信道空闲"})
-        Me.CB发射允许条件.Location = New System.Drawing.Point(158, 157)
+        Me.CB发射允许条件.Location = New System.Drawing.Point(158, 130)
         Me.CB发射允许条件.Name = "CB发射允许条件"
         Me.CB发射允许条件.Size = New System.Drawing.Size(154, 23)
         Me.CB发射允许条件.TabIndex = 25
         '
         'LB功率级别
         '
-        Me.LB功率级别.Location = New System.Drawing.Point(8, 187)
+        Me.LB功率级别.Location = New System.Drawing.Point(8, 160)
         Me.LB功率级别.AutoSize = True
         Me.LB功率级别.Name = "LB功率级别"
         Me.LB功率级别.TabIndex = 26
@@ -426,14 +436,14 @@ Partial Class AFCAN
         Me.CB功率级别A.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CB功率级别A.FormattingEnabled = True
         Me.CB功率级别A.Items.AddRange(New Object() {"高", "低"})
-        Me.CB功率级别A.Location = New System.Drawing.Point(158, 184)
+        Me.CB功率级别A.Location = New System.Drawing.Point(158, 157)
         Me.CB功率级别A.Name = "CB功率级别A"
         Me.CB功率级别A.Size = New System.Drawing.Size(154, 23)
         Me.CB功率级别A.TabIndex = 27
         '
         'LB超时禁发时间
         '
-        Me.LB超时禁发时间.Location = New System.Drawing.Point(8, 214)
+        Me.LB超时禁发时间.Location = New System.Drawing.Point(8, 187)
         Me.LB超时禁发时间.AutoSize = True
         Me.LB超时禁发时间.Name = "LB超时禁发时间"
         Me.LB超时禁发时间.TabIndex = 28
@@ -449,14 +459,14 @@ Partial Class AFCAN
             "54", "55", "56", "57", "58", "59", "60", "61", "62", "63", "64", "65", "66", "67", "68", "69", "70", _
             "71", "72", "73", "74", "75", "76", "77", "78", "79", "80", "81", "82", "83", "84", "85", "86", "87", _
             "88", "89", "90", "91", "92", "93", "94", "95", "96", "97", "98", "99"})
-        Me.CB超时禁发时间.Location = New System.Drawing.Point(158, 211)
+        Me.CB超时禁发时间.Location = New System.Drawing.Point(158, 184)
         Me.CB超时禁发时间.Name = "CB超时禁发时间"
         Me.CB超时禁发时间.Size = New System.Drawing.Size(154, 23)
         Me.CB超时禁发时间.TabIndex = 29
         '
         'LB预告警时间
         '
-        Me.LB预告警时间.Location = New System.Drawing.Point(8, 241)
+        Me.LB预告警时间.Location = New System.Drawing.Point(8, 214)
         Me.LB预告警时间.AutoSize = True
         Me.LB预告警时间.Name = "LB预告警时间"
         Me.LB预告警时间.TabIndex = 30
@@ -464,7 +474,7 @@ Partial Class AFCAN
         '
         'LB再按键时间
         '
-        Me.LB再按键时间.Location = New System.Drawing.Point(158, 241)
+        Me.LB再按键时间.Location = New System.Drawing.Point(8, 241)
         Me.LB再按键时间.AutoSize = True
         Me.LB再按键时间.Name = "LB再按键时间"
         Me.LB再按键时间.TabIndex = 31
@@ -476,6 +486,8 @@ Partial Class AFCAN
         Me.GroupBox2.Controls.Add(Me.Label2)
         Me.GroupBox2.Controls.Add(Me.LB亚音频尾音消除)
         Me.GroupBox2.Controls.Add(Me.CK尾音消除)
+        Me.GroupBox2.Controls.Add(Me.CB亚音频尾音消除)
+        Me.GroupBox2.Controls.Add(Me.CBTailHZ)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(322, 111)
         Me.GroupBox2.TabIndex = 32
@@ -506,10 +518,53 @@ Partial Class AFCAN
         Me.Label2.TabIndex = 35
         Me.Label2.Text = "频率(Hz)"
         '
+        'CB信道间隔
+        '
+        Me.CB信道间隔.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB信道间隔.FormattingEnabled = True
+        Me.CB信道间隔.Location = New System.Drawing.Point(158, 22)
+        Me.CB信道间隔.Name = "CB信道间隔"
+        Me.CB信道间隔.Size = New System.Drawing.Size(154, 23)
+        Me.CB信道间隔.TabIndex = 110
+        '
+        'UP预告警时间
+        '
+        Me.UP预告警时间.Location = New System.Drawing.Point(158, 211)
+        Me.UP预告警时间.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.UP预告警时间.Name = "UP预告警时间"
+        Me.UP预告警时间.Size = New System.Drawing.Size(154, 23)
+        Me.UP预告警时间.TabIndex = 111
+        '
+        'UP再按键时间
+        '
+        Me.UP再按键时间.Location = New System.Drawing.Point(158, 238)
+        Me.UP再按键时间.Maximum = New Decimal(New Integer() {60, 0, 0, 0})
+        Me.UP再按键时间.Name = "UP再按键时间"
+        Me.UP再按键时间.Size = New System.Drawing.Size(154, 23)
+        Me.UP再按键时间.TabIndex = 112
+        '
+        'CB亚音频尾音消除
+        '
+        Me.CB亚音频尾音消除.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB亚音频尾音消除.FormattingEnabled = True
+        Me.CB亚音频尾音消除.Location = New System.Drawing.Point(180, 49)
+        Me.CB亚音频尾音消除.Name = "CB亚音频尾音消除"
+        Me.CB亚音频尾音消除.Size = New System.Drawing.Size(132, 23)
+        Me.CB亚音频尾音消除.TabIndex = 113
+        '
+        'CBTailHZ
+        '
+        Me.CBTailHZ.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CBTailHZ.FormattingEnabled = True
+        Me.CBTailHZ.Location = New System.Drawing.Point(180, 76)
+        Me.CBTailHZ.Name = "CBTailHZ"
+        Me.CBTailHZ.Size = New System.Drawing.Size(132, 23)
+        Me.CBTailHZ.TabIndex = 114
+        '
         'BNok
         '
         Me.BNok.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.BNok.Location = New System.Drawing.Point(484, 370)
+        Me.BNok.Location = New System.Drawing.Point(484, 435)
         Me.BNok.Name = "BNok"
         Me.BNok.Size = New System.Drawing.Size(80, 27)
         Me.BNok.TabIndex = 104
@@ -519,7 +574,7 @@ Partial Class AFCAN
         'BNcancel
         '
         Me.BNcancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.BNcancel.Location = New System.Drawing.Point(574, 370)
+        Me.BNcancel.Location = New System.Drawing.Point(574, 435)
         Me.BNcancel.Name = "BNcancel"
         Me.BNcancel.Size = New System.Drawing.Size(80, 27)
         Me.BNcancel.TabIndex = 105
@@ -532,7 +587,7 @@ Partial Class AFCAN
         Me.CancelButton = Me.BNcancel
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(674, 410)
+        Me.ClientSize = New System.Drawing.Size(674, 472)
         Me.Controls.Add(Me.LB模式)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GB2)
@@ -552,6 +607,8 @@ Partial Class AFCAN
         CType(Me.UP接收频率, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.UP发射频率, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.UP频率间隔, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP预告警时间, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP再按键时间, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GB2.ResumeLayout(False)
@@ -607,4 +664,9 @@ Partial Class AFCAN
     Friend WithEvents UP频率间隔 As System.Windows.Forms.NumericUpDown
     Friend WithEvents BNok As System.Windows.Forms.Button
     Friend WithEvents BNcancel As System.Windows.Forms.Button
+    Friend WithEvents CB信道间隔 As System.Windows.Forms.ComboBox
+    Friend WithEvents UP预告警时间 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UP再按键时间 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CB亚音频尾音消除 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBTailHZ As System.Windows.Forms.ComboBox
 End Class

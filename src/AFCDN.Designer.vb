@@ -75,6 +75,16 @@ Partial Class AFCDN
         Me.LB基本加密密钥 = New System.Windows.Forms.Label()
         Me.CK随机密钥加密 = New System.Windows.Forms.CheckBox()
         Me.CK多密钥解密 = New System.Windows.Forms.CheckBox()
+        Me.CB色码 = New System.Windows.Forms.ComboBox()
+        Me.CB时隙 = New System.Windows.Forms.ComboBox()
+        Me.CB接收组列表 = New System.Windows.Forms.ComboBox()
+        Me.CB扫描列表 = New System.Windows.Forms.ComboBox()
+        Me.CB发射联系人 = New System.Windows.Forms.ComboBox()
+        Me.UP预告警时间 = New System.Windows.Forms.NumericUpDown()
+        Me.UP再按键时间 = New System.Windows.Forms.NumericUpDown()
+        Me.CB短消息格式 = New System.Windows.Forms.ComboBox()
+        Me.CK加密 = New System.Windows.Forms.CheckBox()
+        Me.CB加密密钥 = New System.Windows.Forms.ComboBox()
         Me.GroupBox1.SuspendLayout()
         Me.GB2.SuspendLayout()
         Me.GB接收.SuspendLayout()
@@ -84,6 +94,8 @@ Partial Class AFCDN
         CType(Me.UP接收频率, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UP发射频率, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UP频率间隔, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP预告警时间, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UP再按键时间, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'LB模式
@@ -265,8 +277,12 @@ Partial Class AFCDN
         Me.GB接收.Controls.Add(Me.CK只接收)
         Me.GB接收.Controls.Add(Me.LB时隙)
         Me.GB接收.Controls.Add(Me.LB色码)
+        Me.GB接收.Controls.Add(Me.CB色码)
+        Me.GB接收.Controls.Add(Me.CB时隙)
+        Me.GB接收.Controls.Add(Me.CB接收组列表)
+        Me.GB接收.Controls.Add(Me.CB扫描列表)
         Me.GB接收.Name = "GB接收"
-        Me.GB接收.Size = New System.Drawing.Size(322, 219)
+        Me.GB接收.Size = New System.Drawing.Size(322, 273)
         Me.GB接收.TabIndex = 13
         Me.GB接收.Text = "接收"
         '
@@ -280,7 +296,7 @@ Partial Class AFCDN
         '
         'LB时隙
         '
-        Me.LB时隙.Location = New System.Drawing.Point(158, 25)
+        Me.LB时隙.Location = New System.Drawing.Point(8, 52)
         Me.LB时隙.AutoSize = True
         Me.LB时隙.Name = "LB时隙"
         Me.LB时隙.TabIndex = 15
@@ -288,7 +304,7 @@ Partial Class AFCDN
         '
         'CK只接收
         '
-        Me.CK只接收.Location = New System.Drawing.Point(8, 49)
+        Me.CK只接收.Location = New System.Drawing.Point(8, 157)
         Me.CK只接收.AutoSize = True
         Me.CK只接收.Name = "CK只接收"
         Me.CK只接收.TabIndex = 16
@@ -297,7 +313,7 @@ Partial Class AFCDN
         '
         'CK脱网
         '
-        Me.CK脱网.Location = New System.Drawing.Point(158, 49)
+        Me.CK脱网.Location = New System.Drawing.Point(158, 157)
         Me.CK脱网.AutoSize = True
         Me.CK脱网.Name = "CK脱网"
         Me.CK脱网.TabIndex = 17
@@ -306,7 +322,7 @@ Partial Class AFCDN
         '
         'CK直通双时隙
         '
-        Me.CK直通双时隙.Location = New System.Drawing.Point(8, 76)
+        Me.CK直通双时隙.Location = New System.Drawing.Point(8, 184)
         Me.CK直通双时隙.AutoSize = True
         Me.CK直通双时隙.Name = "CK直通双时隙"
         Me.CK直通双时隙.TabIndex = 18
@@ -315,7 +331,7 @@ Partial Class AFCDN
         '
         'LB扫描列表
         '
-        Me.LB扫描列表.Location = New System.Drawing.Point(158, 79)
+        Me.LB扫描列表.Location = New System.Drawing.Point(8, 106)
         Me.LB扫描列表.AutoSize = True
         Me.LB扫描列表.Name = "LB扫描列表"
         Me.LB扫描列表.TabIndex = 19
@@ -323,7 +339,7 @@ Partial Class AFCDN
         '
         'LB定时前导首选项
         '
-        Me.LB定时前导首选项.Location = New System.Drawing.Point(8, 106)
+        Me.LB定时前导首选项.Location = New System.Drawing.Point(8, 133)
         Me.LB定时前导首选项.AutoSize = True
         Me.LB定时前导首选项.Name = "LB定时前导首选项"
         Me.LB定时前导首选项.TabIndex = 20
@@ -334,14 +350,14 @@ Partial Class AFCDN
         Me.CB定时前导首选项.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CB定时前导首选项.FormattingEnabled = True
         Me.CB定时前导首选项.Items.AddRange(New Object() {"不合格的", "合格", "首选的"})
-        Me.CB定时前导首选项.Location = New System.Drawing.Point(158, 103)
+        Me.CB定时前导首选项.Location = New System.Drawing.Point(158, 130)
         Me.CB定时前导首选项.Name = "CB定时前导首选项"
         Me.CB定时前导首选项.Size = New System.Drawing.Size(154, 23)
         Me.CB定时前导首选项.TabIndex = 21
         '
         'CK自动开始扫描
         '
-        Me.CK自动开始扫描.Location = New System.Drawing.Point(8, 130)
+        Me.CK自动开始扫描.Location = New System.Drawing.Point(158, 184)
         Me.CK自动开始扫描.AutoSize = True
         Me.CK自动开始扫描.Name = "CK自动开始扫描"
         Me.CK自动开始扫描.TabIndex = 22
@@ -350,7 +366,7 @@ Partial Class AFCDN
         '
         'CK单独工作
         '
-        Me.CK单独工作.Location = New System.Drawing.Point(158, 130)
+        Me.CK单独工作.Location = New System.Drawing.Point(8, 211)
         Me.CK单独工作.AutoSize = True
         Me.CK单独工作.Name = "CK单独工作"
         Me.CK单独工作.TabIndex = 23
@@ -359,7 +375,7 @@ Partial Class AFCDN
         '
         'LB接收组列表
         '
-        Me.LB接收组列表.Location = New System.Drawing.Point(8, 160)
+        Me.LB接收组列表.Location = New System.Drawing.Point(8, 79)
         Me.LB接收组列表.AutoSize = True
         Me.LB接收组列表.Name = "LB接收组列表"
         Me.LB接收组列表.TabIndex = 24
@@ -367,7 +383,7 @@ Partial Class AFCDN
         '
         'CK紧急呼叫指示
         '
-        Me.CK紧急呼叫指示.Location = New System.Drawing.Point(158, 157)
+        Me.CK紧急呼叫指示.Location = New System.Drawing.Point(158, 211)
         Me.CK紧急呼叫指示.AutoSize = True
         Me.CK紧急呼叫指示.Name = "CK紧急呼叫指示"
         Me.CK紧急呼叫指示.TabIndex = 25
@@ -376,7 +392,7 @@ Partial Class AFCDN
         '
         'CK紧急警报指示
         '
-        Me.CK紧急警报指示.Location = New System.Drawing.Point(8, 184)
+        Me.CK紧急警报指示.Location = New System.Drawing.Point(8, 238)
         Me.CK紧急警报指示.AutoSize = True
         Me.CK紧急警报指示.Name = "CK紧急警报指示"
         Me.CK紧急警报指示.TabIndex = 26
@@ -385,7 +401,7 @@ Partial Class AFCDN
         '
         'CK紧急警报回复
         '
-        Me.CK紧急警报回复.Location = New System.Drawing.Point(158, 184)
+        Me.CK紧急警报回复.Location = New System.Drawing.Point(158, 238)
         Me.CK紧急警报回复.AutoSize = True
         Me.CK紧急警报回复.Name = "CK紧急警报回复"
         Me.CK紧急警报回复.TabIndex = 27
@@ -409,8 +425,12 @@ Partial Class AFCDN
         Me.GB发射.Controls.Add(Me.LB发射允许条件)
         Me.GB发射.Controls.Add(Me.CK个呼确认)
         Me.GB发射.Controls.Add(Me.LB发射联系人)
+        Me.GB发射.Controls.Add(Me.CB发射联系人)
+        Me.GB发射.Controls.Add(Me.UP预告警时间)
+        Me.GB发射.Controls.Add(Me.UP再按键时间)
+        Me.GB发射.Controls.Add(Me.CB短消息格式)
         Me.GB发射.Name = "GB发射"
-        Me.GB发射.Size = New System.Drawing.Size(322, 219)
+        Me.GB发射.Size = New System.Drawing.Size(322, 273)
         Me.GB发射.TabIndex = 28
         Me.GB发射.Text = "发射"
         '
@@ -424,7 +444,7 @@ Partial Class AFCDN
         '
         'CK个呼确认
         '
-        Me.CK个呼确认.Location = New System.Drawing.Point(158, 22)
+        Me.CK个呼确认.Location = New System.Drawing.Point(8, 238)
         Me.CK个呼确认.AutoSize = True
         Me.CK个呼确认.Name = "CK个呼确认"
         Me.CK个呼确认.TabIndex = 30
@@ -518,7 +538,7 @@ Partial Class AFCDN
         '
         'LB再按键时间
         '
-        Me.LB再按键时间.Location = New System.Drawing.Point(158, 160)
+        Me.LB再按键时间.Location = New System.Drawing.Point(8, 187)
         Me.LB再按键时间.AutoSize = True
         Me.LB再按键时间.Name = "LB再按键时间"
         Me.LB再按键时间.TabIndex = 40
@@ -526,7 +546,7 @@ Partial Class AFCDN
         '
         'CK短消息确认
         '
-        Me.CK短消息确认.Location = New System.Drawing.Point(8, 184)
+        Me.CK短消息确认.Location = New System.Drawing.Point(158, 238)
         Me.CK短消息确认.AutoSize = True
         Me.CK短消息确认.Name = "CK短消息确认"
         Me.CK短消息确认.TabIndex = 41
@@ -535,7 +555,7 @@ Partial Class AFCDN
         '
         'LB短消息格式
         '
-        Me.LB短消息格式.Location = New System.Drawing.Point(158, 187)
+        Me.LB短消息格式.Location = New System.Drawing.Point(8, 214)
         Me.LB短消息格式.AutoSize = True
         Me.LB短消息格式.Name = "LB短消息格式"
         Me.LB短消息格式.TabIndex = 42
@@ -543,18 +563,20 @@ Partial Class AFCDN
         '
         'UG加密
         '
-        Me.UG加密.Location = New System.Drawing.Point(10, 354)
+        Me.UG加密.Location = New System.Drawing.Point(10, 408)
         Me.UG加密.Controls.Add(Me.CK多密钥解密)
         Me.UG加密.Controls.Add(Me.CK随机密钥加密)
         Me.UG加密.Controls.Add(Me.LB基本加密密钥)
+        Me.UG加密.Controls.Add(Me.CK加密)
+        Me.UG加密.Controls.Add(Me.CB加密密钥)
         Me.UG加密.Name = "UG加密"
-        Me.UG加密.Size = New System.Drawing.Size(322, 84)
+        Me.UG加密.Size = New System.Drawing.Size(322, 111)
         Me.UG加密.TabIndex = 43
         Me.UG加密.Text = "语音加密"
         '
         'LB基本加密密钥
         '
-        Me.LB基本加密密钥.Location = New System.Drawing.Point(8, 25)
+        Me.LB基本加密密钥.Location = New System.Drawing.Point(8, 52)
         Me.LB基本加密密钥.AutoSize = True
         Me.LB基本加密密钥.Name = "LB基本加密密钥"
         Me.LB基本加密密钥.TabIndex = 44
@@ -571,17 +593,105 @@ Partial Class AFCDN
         '
         'CK多密钥解密
         '
-        Me.CK多密钥解密.Location = New System.Drawing.Point(8, 49)
+        Me.CK多密钥解密.Location = New System.Drawing.Point(8, 76)
         Me.CK多密钥解密.AutoSize = True
         Me.CK多密钥解密.Name = "CK多密钥解密"
         Me.CK多密钥解密.TabIndex = 46
         Me.CK多密钥解密.Text = "多密钥解密"
         Me.CK多密钥解密.UseVisualStyleBackColor = True
         '
+        'CB色码
+        '
+        Me.CB色码.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB色码.FormattingEnabled = True
+        Me.CB色码.Location = New System.Drawing.Point(158, 22)
+        Me.CB色码.Name = "CB色码"
+        Me.CB色码.Size = New System.Drawing.Size(154, 23)
+        Me.CB色码.TabIndex = 110
+        '
+        'CB时隙
+        '
+        Me.CB时隙.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB时隙.FormattingEnabled = True
+        Me.CB时隙.Location = New System.Drawing.Point(158, 49)
+        Me.CB时隙.Name = "CB时隙"
+        Me.CB时隙.Size = New System.Drawing.Size(154, 23)
+        Me.CB时隙.TabIndex = 111
+        '
+        'CB接收组列表
+        '
+        Me.CB接收组列表.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB接收组列表.FormattingEnabled = True
+        Me.CB接收组列表.Location = New System.Drawing.Point(158, 76)
+        Me.CB接收组列表.Name = "CB接收组列表"
+        Me.CB接收组列表.Size = New System.Drawing.Size(154, 23)
+        Me.CB接收组列表.TabIndex = 112
+        '
+        'CB扫描列表
+        '
+        Me.CB扫描列表.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB扫描列表.FormattingEnabled = True
+        Me.CB扫描列表.Location = New System.Drawing.Point(158, 103)
+        Me.CB扫描列表.Name = "CB扫描列表"
+        Me.CB扫描列表.Size = New System.Drawing.Size(154, 23)
+        Me.CB扫描列表.TabIndex = 113
+        '
+        'CB发射联系人
+        '
+        Me.CB发射联系人.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB发射联系人.FormattingEnabled = True
+        Me.CB发射联系人.Location = New System.Drawing.Point(158, 22)
+        Me.CB发射联系人.Name = "CB发射联系人"
+        Me.CB发射联系人.Size = New System.Drawing.Size(154, 23)
+        Me.CB发射联系人.TabIndex = 114
+        '
+        'UP预告警时间
+        '
+        Me.UP预告警时间.Location = New System.Drawing.Point(158, 157)
+        Me.UP预告警时间.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.UP预告警时间.Name = "UP预告警时间"
+        Me.UP预告警时间.Size = New System.Drawing.Size(154, 23)
+        Me.UP预告警时间.TabIndex = 115
+        '
+        'UP再按键时间
+        '
+        Me.UP再按键时间.Location = New System.Drawing.Point(158, 184)
+        Me.UP再按键时间.Maximum = New Decimal(New Integer() {60, 0, 0, 0})
+        Me.UP再按键时间.Name = "UP再按键时间"
+        Me.UP再按键时间.Size = New System.Drawing.Size(154, 23)
+        Me.UP再按键时间.TabIndex = 116
+        '
+        'CB短消息格式
+        '
+        Me.CB短消息格式.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB短消息格式.FormattingEnabled = True
+        Me.CB短消息格式.Location = New System.Drawing.Point(158, 211)
+        Me.CB短消息格式.Name = "CB短消息格式"
+        Me.CB短消息格式.Size = New System.Drawing.Size(154, 23)
+        Me.CB短消息格式.TabIndex = 117
+        '
+        'CK加密
+        '
+        Me.CK加密.AutoSize = True
+        Me.CK加密.Location = New System.Drawing.Point(8, 22)
+        Me.CK加密.Text = "加密"
+        Me.CK加密.Name = "CK加密"
+        Me.CK加密.TabIndex = 118
+        Me.CK加密.UseVisualStyleBackColor = True
+        '
+        'CB加密密钥
+        '
+        Me.CB加密密钥.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CB加密密钥.FormattingEnabled = True
+        Me.CB加密密钥.Location = New System.Drawing.Point(158, 49)
+        Me.CB加密密钥.Name = "CB加密密钥"
+        Me.CB加密密钥.Size = New System.Drawing.Size(154, 23)
+        Me.CB加密密钥.TabIndex = 119
+        '
         'BNok
         '
         Me.BNok.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.BNok.Location = New System.Drawing.Point(484, 410)
+        Me.BNok.Location = New System.Drawing.Point(484, 492)
         Me.BNok.Name = "BNok"
         Me.BNok.Size = New System.Drawing.Size(80, 27)
         Me.BNok.TabIndex = 104
@@ -591,7 +701,7 @@ Partial Class AFCDN
         'BNcancel
         '
         Me.BNcancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.BNcancel.Location = New System.Drawing.Point(574, 410)
+        Me.BNcancel.Location = New System.Drawing.Point(574, 492)
         Me.BNcancel.Name = "BNcancel"
         Me.BNcancel.Size = New System.Drawing.Size(80, 27)
         Me.BNcancel.TabIndex = 105
@@ -604,7 +714,7 @@ Partial Class AFCDN
         Me.CancelButton = Me.BNcancel
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(674, 448)
+        Me.ClientSize = New System.Drawing.Size(674, 530)
         Me.Controls.Add(Me.LB模式)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GB2)
@@ -625,6 +735,8 @@ Partial Class AFCDN
         CType(Me.UP接收频率, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.UP发射频率, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.UP频率间隔, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP预告警时间, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UP再按键时间, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.GB2.ResumeLayout(False)
@@ -693,4 +805,14 @@ Partial Class AFCDN
     Friend WithEvents UP频率间隔 As System.Windows.Forms.NumericUpDown
     Friend WithEvents BNok As System.Windows.Forms.Button
     Friend WithEvents BNcancel As System.Windows.Forms.Button
+    Friend WithEvents CB色码 As System.Windows.Forms.ComboBox
+    Friend WithEvents CB时隙 As System.Windows.Forms.ComboBox
+    Friend WithEvents CB接收组列表 As System.Windows.Forms.ComboBox
+    Friend WithEvents CB扫描列表 As System.Windows.Forms.ComboBox
+    Friend WithEvents CB发射联系人 As System.Windows.Forms.ComboBox
+    Friend WithEvents UP预告警时间 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UP再按键时间 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CB短消息格式 As System.Windows.Forms.ComboBox
+    Friend WithEvents CK加密 As System.Windows.Forms.CheckBox
+    Friend WithEvents CB加密密钥 As System.Windows.Forms.ComboBox
 End Class

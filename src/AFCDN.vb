@@ -1,8 +1,9 @@
 Public Class AFCDN
 
-    ' Shows the dialog with the page's amount and the current channel's frequencies (band limits
-    ' as the page's editors); True when closed with OK.
+    ' Shows the dialog with the page's amount, the current channel's settings and frequencies
+    ' (band limits as the page's editors); True when closed with OK.
     Public Function Ask(N As NumericUpDown, RX As NumericUpDown, TX As NumericUpDown) As Boolean
+        EditorsCopy(AF6数字信道1, Me, True)
         UP数量.Maximum = N.Maximum
         UP数量.Value = N.Value
         UP接收频率.Minimum = F起始频率 : UP接收频率.Maximum = F终止频率
@@ -11,6 +12,12 @@ Public Class AFCDN
         UP发射频率.Value = TX.Value
         Return ShowDialog() = DialogResult.OK
     End Function
+
+    ' Synchronize keeps Tx equal to Rx; Talkaround is offered only while they differ.
+    Private Sub Freq_Changed(sender As Object, e As EventArgs) Handles CK频率同步.CheckedChanged, UP接收频率.ValueChanged, UP发射频率.ValueChanged
+        If CK频率同步.Checked Then UP发射频率.Value = UP接收频率.Value
+        TalkaroundSet(CK脱网, UP接收频率, UP发射频率)
+    End Sub
 
     ' The amount, less the channels whose frequencies would pass the band's stop frequency.
     Public Function Amount() As Integer

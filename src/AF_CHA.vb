@@ -61,6 +61,7 @@ Module DCHA模拟信道
             .LB再按键时间.Text = LangStr(236)
             .GB1.Text = LangStr(215)
             .GB2.Text = LangStr(443)
+            .BNok.Text = LangStr(171) : .BNcancel.Text = LangStr(173)
             Try
                 ' Items(0) throws on an empty list, so the try block covers combos that may not be
                 ' filled yet.
@@ -80,6 +81,10 @@ Module DCHA模拟信道
         Forminit = True
         Freqrange(F终止频率, F起始频率)
         Dim CI As Integer
+        ' The scan-list and alarm choices list the scan and alarm pages' entries as they are now.
+        AScan_listINIT(False)
+        ComboBox刷新1(AFCA.CB紧急报警系统, LangNone, EMP, EMNamebuf, EMnum)
+        Forminit = True
         With AFCA
             .DGV.Rows.Clear()
             .CB信道编号.Items.Clear()
@@ -352,8 +357,9 @@ Module DCHA模拟信道
             Catch ex As Exception
             End Try
 
-            ' Emergency alarm byte 52 is limited to 0..16, and squelch byte 62 above to 0..1.
-            A2 = DDCheck(CH, S, 52, 0, 16, 0, "紧急报警系统") ' "0"
+            ' Emergency alarm byte 52 is limited to 0..EMnum (None and the alarm page's entries),
+            ' and squelch byte 62 above to 0..1.
+            A2 = DDCheck(CH, S, 52, 0, EMnum, 0, "紧急报警系统") ' "0"
             .CB紧急报警系统.SelectedIndex = A2
 
             Select Case ModelType

@@ -57,6 +57,8 @@ Module DCHD数字信道
             .UG加密.Text = LangStr(221)
 
             .CK短消息确认.Text = LangStr(191) : .LB短消息格式.Text = LangStr(192)
+            .CK加密.Text = LangStr(222)
+            .BNok.Text = LangStr(171) : .BNcancel.Text = LangStr(173)
         End With
         Forminit = False
     End Sub
@@ -1195,6 +1197,37 @@ Module DCHD数字信道
             If Freq IsNot Nothing Then Freq(A, K - 1)
             CHP(A) = A
             Xn += 1
+        Next
+    End Sub
+
+    ''' <summary>Talkaround (CK) is offered only while Rx and Tx differ; it is cleared when they are equal.</summary>
+    Public Sub TalkaroundSet(CK As CheckBox, RX As NumericUpDown, TX As NumericUpDown)
+        CK.Enabled = RX.Value <> TX.Value
+        If Not CK.Enabled Then CK.Checked = False
+    End Sub
+
+    ''' <summary>
+    ''' Sets every tick box, choice and number of From on the control of the same name in Into,
+    ''' with the choices' items and the numbers' limits too when Lists is True; Leave names those
+    ''' passed over. The add-N dialogs open on a channel page's editors this way, and the page's
+    ''' editors store the dialog's settings into a new channel.
+    ''' </summary>
+    Public Sub EditorsCopy(From As Control, Into As Control, Lists As Boolean, ParamArray Leave() As String)
+        For Each C As Control In From.Controls
+            EditorsCopy(C, Into, Lists, Leave)
+            If String.IsNullOrEmpty(C.Name) OrElse Leave.Contains(C.Name) Then Continue For
+            Dim Found() As Control = Into.Controls.Find(C.Name, True)
+            If Found.Length = 0 Then Continue For
+            Dim F As Object = C, T As Object = Found(0)
+            If TypeOf C Is CheckBox Then
+                T.Checked = F.Checked
+            ElseIf TypeOf C Is ComboBox Then
+                If Lists Then T.Items.Clear() : T.Items.AddRange(CType(C, ComboBox).Items.Cast(Of Object).ToArray())
+                T.SelectedIndex = Math.Min(F.SelectedIndex, T.Items.Count - 1)
+            ElseIf TypeOf C Is NumericUpDown Then
+                If Lists Then T.Minimum = F.Minimum : T.Maximum = F.Maximum
+                T.Value = F.Value
+            End If
         Next
     End Sub
 

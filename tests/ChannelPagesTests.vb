@@ -227,22 +227,34 @@ Public Class ChannelPagesTests
                 Try
                     OpenPage(17)
                     Dim F = Forms.AF6数字信道1, D = Forms.AFCDN, N0 As Integer = CHDn, Rx As Decimal, Rx0 As Decimal = F.UP接收频率.Value
+                    Dim S As Integer = CHDI(F.CB信道编号.SelectedIndex), S33 As Byte = CH(S, 33), P0 As Integer = -1
                     F.UPADDn.Value = 4
                     Accept(D, D.BNok, Sub()
                                           Rx = D.UP接收频率.Value
+                                          P0 = D.CB功率级别.SelectedIndex
                                           D.UP数量.Value -= 1
                                           D.UP接收频率.Value = CDec(F起始频率 + 1)
                                           D.UP发射频率.Value = CDec(F起始频率 + 2)
                                           D.UP频率间隔.Value = 25
+                                          D.CB功率级别.SelectedIndex = 1 - P0
+                                          D.CK只接收.Checked = True
                                       End Sub)
                     Click(F.BNaddn)
                     Assert.Equal(Rx0, Rx)
+                    ' The dialog opened on the copied channel's settings; the new channels take its own.
+                    Assert.Equal(If((S33 And 2) > 0, 1, 0), P0)
+                    Assert.Equal(S33, CH(S, 33))
                     Assert.Equal(N0 + 3, CHDn)
                     Assert.Equal(CHDn, F.DGV1.Rows.Count)
                     For K As Integer = 0 To 2
                         Assert.Equal(F起始频率 + 1 + K * 0.025, CHFreqMHz(CHDI(N0 + K), 36), 5)
                         Assert.Equal(F起始频率 + 2 + K * 0.025, CHFreqMHz(CHDI(N0 + K), 40), 5)
+                        Assert.Equal((1 - P0) * 2 + &H40, CH(CHDI(N0 + K), 33) And &H43)
                     Next
+                    ' Talkaround follows the frequencies.
+                    Assert.True(F.CK脱网.Enabled)
+                    F.UP发射频率.Value = F.UP接收频率.Value
+                    Assert.False(F.CK脱网.Enabled)
                     ' the band's stop frequency ends the add: 3 of 5 fit
                     Accept(D, D.BNok, Sub()
                                           D.UP数量.Value = 5
@@ -264,20 +276,47 @@ Public Class ChannelPagesTests
                 Try
                     OpenPage(18)
                     Dim F = Forms.AFCA, D = Forms.AFCAN, N0 As Integer = CHAn
+                    Dim P As Integer = 1 - F.CB功率级别A.SelectedIndex
                     Accept(D, D.BNok, Sub()
                                           D.UP数量.Value = 4
                                           D.UP接收频率.Value = CDec(F终止频率 - 1)
                                           D.UP发射频率.Value = CDec(F终止频率 - 2)
                                           D.UP频率间隔.Value = 12.5
+                                          D.CB功率级别A.SelectedIndex = P
+                                          D.CK只接收.Checked = True
                                       End Sub)
                     Click(F.BNadd)
                     Assert.Equal(N0 + 4, CHAn)
                     Assert.Equal(CHAn, F.DGV.Rows.Count)
                     For K As Integer = 0 To 3
                         Assert.Equal(1, CInt(CH(CHAI(N0 + K), 32)))
+                        Assert.Equal(P * 2 + &H40, CH(CHAI(N0 + K), 33) And &H43)
                         Assert.Equal(F终止频率 - 1 + K * 0.0125, CHFreqMHz(CHAI(N0 + K), 36), 5)
                         Assert.Equal(F终止频率 - 2 + K * 0.0125, CHFreqMHz(CHAI(N0 + K), 40), 5)
                     Next
+                Finally
+                    Restore()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnalogPageOffersTheScanListsAndAlarms()
+        Run(Sub()
+                Try
+                    OpenPage(18)
+                    OpenPage(16)
+                    Click(Forms.AFE1扫描.BNAdd)
+                    OpenPage(466)
+                    Click(Forms.AF5.BNAdd)
+                    OpenPage(18)
+                    Dim F = Forms.AFCA
+                    Assert.Equal(E1num + 1, F.CB扫描列表A.Items.Count)
+                    Assert.Equal(E1Namebuf(E1P(E1num - 1)), F.CB扫描列表A.Items(E1num))
+                    Assert.Equal(EMnum + 1, F.CB紧急报警系统.Items.Count)
+                    Assert.Equal(EMNamebuf(EMP(EMnum - 1)), F.CB紧急报警系统.Items(EMnum))
+                    F.CB紧急报警系统.SelectedIndex = EMnum
+                    Assert.Equal(EMnum, CInt(CH(CHAI(F.CB信道编号.SelectedIndex), 52)))
                 Finally
                     Restore()
                 End Try

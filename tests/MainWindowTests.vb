@@ -88,6 +88,8 @@ Public Class MainWindowTests
                     Forms.AF.ToolEnglish.PerformClick()
                     Assert.Equal(1, LangCode)
                     Assert.Equal(LS(1, 11), Forms.AF.TC.SelectedTab.Text)
+                    Assert.Equal(LS(1, 171), Forms.AFCDN.BNok.Text)
+                    Assert.Equal(LS(1, 173), Forms.AFCAN.BNcancel.Text)
                     Assert.Contains("Language = English", IO.File.ReadAllLines(Ini))
                     ' Korean relabels but is not kept (it has no Langss).
                     Forms.AF.L韩文.PerformClick()
