@@ -26,27 +26,36 @@ Friend Module Program
     End Sub
 
     Private Sub Start()
-        If UI IsNot Nothing Then Return
-        Dim Ready As New ManualResetEvent(False)
-        UI = New Thread(AddressOf UIMain)
-        UI.IsBackground = True
-        UI.Start(Ready)
-        Ready.WaitOne()
+        If UI Is Nothing Then
+            Dim Ready As New ManualResetEvent(False)
+            UI = New Thread(AddressOf UIMain)
+            UI.IsBackground = True
+            UI.Start(Ready)
+            Ready.WaitOne()
+        End If
+        If StartError IsNot Nothing Then Throw New Exception("The main window did not start", StartError)
     End Sub
 
+    ' A start that fails (no display, say) is reported by every test instead of leaving them waiting.
+    Private StartError As Exception
+
     Private Sub UIMain(Ready As Object)
-        Host = New Control()
-        Host.CreateControl()
-        Dim T As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler T.Tick, AddressOf Answer
-        T.Start()
-        ' Under dotnet test the program's folder is the test host's, shared by every run: each run
-        ' starts as a first start, without the Setting.ini an earlier run left (band, language).
-        IO.File.Delete(Path.Combine(Application.StartupPath, "Setting.ini"))
-        Forms.AF.Show()
-        StartMessages = Messages.ToList()
+        Try
+            Host = New Control()
+            Host.CreateControl()
+            Dim T As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler T.Tick, AddressOf Answer
+            T.Start()
+            ' Under dotnet test the program's folder is the test host's, shared by every run: each run
+            ' starts as a first start, without the Setting.ini an earlier run left (band, language).
+            IO.File.Delete(Path.Combine(Application.StartupPath, "Setting.ini"))
+            Forms.AF.Show()
+            StartMessages = Messages.ToList()
+        Catch ex As Exception
+            StartError = ex
+        End Try
         CType(Ready, ManualResetEvent).Set()
-        Application.Run()
+        If StartError Is Nothing Then Application.Run()
     End Sub
 
     Public Function Forms() As Valredex.My.MyProject.MyForms
