@@ -79,7 +79,7 @@ Public Class AF读频
             If Runcode = False Then Return 505
         Next
         If 读频RR转WW数组() = False Then Return 505
-        WW转列表数组()
+        If WW转列表数组() = False Then Return 505
         ALL_LoadformOP()
         Return 504
     End Function

@@ -47,10 +47,10 @@ Module C_DataLoad
             ' neither copied nor counted. Any other value is logged and stops the scan.
             Select Case (local)
                 Case 0
-                    Runcode = TrsCHRRtoDD(SC.RR08, CopyCH, 1, CHRECnumber)
+                    Runcode = TrsCHRRtoDD(SC.RR08, CopyCH, 1, CHRECnumber, A)
                     Copy信道数(1) += 1
                 Case 1
-                    Runcode = TrsCHRRtoDD(SC.RR08, CopyCH, 2, CHRECnumber)
+                    Runcode = TrsCHRRtoDD(SC.RR08, CopyCH, 2, CHRECnumber, A)
                     Copy信道数(2) += 1
                 Case 2
                 Case 3
@@ -63,13 +63,13 @@ Module C_DataLoad
 
         ' Exit Function without a value returns False, the default for Boolean.
         If (Runcode = False) Then Exit Function
-        ' The n-th copied channel of each type must carry list number n. A mismatch is only
-        ' logged, and the function still returns True.
+        ' Rows are filled by list number, so rows 1 to n must each carry their own number. A
+        ' mismatch is only logged, and the function still returns True.
         For tt = 1 To 2    '检查 信道数据 列号，数量，有无跳号
             CH条数 = Copy信道数(tt)
             If (CH条数 > 0) Then
                 For Y As Object = 0 To CH条数 - 1
-                    CH列号 = DDDint(CopyCH, tt, Y, 70)
+                    CH列号 = DDDint(CopyCH, tt, Y + 1, 70)
                     If (CH列号 <> Y + 1) Then DSTFF(LogonLoad, False, "数据异常=信道列号不一致或跳号 ", 0)
                 Next
             End If
@@ -78,12 +78,11 @@ Module C_DataLoad
         Copy信道总数 = Copy信道数(1) + Copy信道数(2)
         Return (True)
     End Function
-    Function TrsCHRRtoDD(CHRR As Byte(), DD(,,) As Byte, TY As Integer, Z As Integer) As Boolean
+    Function TrsCHRRtoDD(CHRR As Byte(), DD(,,) As Byte, TY As Integer, Z As Integer, A As Integer) As Boolean
         Try
-            ' The source offset comes from Z, the list number, so Z=3 copies the record at byte
-            ' 232.
-            Adim.P = 16 + Z * 72
-            For YB = 0 To 72
+            ' The 72-byte record A is copied into row Z, its list number; A=2 copies from byte 160.
+            Adim.P = 16 + A * 72
+            For YB = 0 To 71
                 DD(TY, Z, YB) = CHRR(P + YB)
             Next
         Catch ex As Exception
@@ -121,13 +120,13 @@ Module C_DataLoad
                     DSTFF(LogonLoad, False, "数据异常=区域列号不一致或跳号 ", 0)
                     Return (False)
                 End If
-                QU成员数 = CopyD(Y, P + 34)
+                QU成员数 = CopyD(Y + 1, 34)
                 If (QU成员数 > 34) Then
                     DSTFF(LogonLoad, False, "数据出界=区域成员数超出上限" + CStr(CHindex), 0)
                     Return (False)
                 End If
                 For y2 = 0 To QU成员数 - 1
-                    CHindex = DDint(CopyD, Y, 36 + y2 * 2)
+                    CHindex = DDint(CopyD, Y + 1, 36 + y2 * 2)
                     ' Each member is a 2-byte channel index at 36+2k and must not exceed CHmaxNow.
                     If (CHindex > CHmaxNow) Then
                         DSTFF(LogonLoad, False, "数据出界=区域成员的信道列表序号出界" + CStr(CHindex), 0)
@@ -167,13 +166,13 @@ Module C_DataLoad
                     DSTFF(LogonLoad, False, "数据异常=扫描列号不一致或跳号 ", 0)
                     Return (False)
                 End If
-                ScanCHNumber = CopyD(Y, P + 56)
+                ScanCHNumber = CopyD(Y + 1, 56)
                 If (ScanCHNumber > 16) Then
                     DSTFF(LogonLoad, False, "数据出界=扫描成员数超出上限" + CStr(CHindex), 0)
                     Return (False)
                 End If
                 For y2 = 0 To ScanCHNumber - 1
-                    CHindex = DDint(CopyD, Y, 58 + y2 * 2)
+                    CHindex = DDint(CopyD, Y + 1, 58 + y2 * 2)
                     If (CHindex > CHmaxNow) Then
                         DSTFF(LogonLoad, False, "数据出界=扫描成员的信道列表序号出界" + CStr(CHindex), 0)
                         Return (False)
@@ -325,12 +324,15 @@ Module C_DataLoad
                 If (ChengYuanCounterTotle <> Counter) Then 成员数异常 = True
             End If
             ' If the total differs from Counter, the kept numbers are written back from the first
-            ' slot in first-seen order. Slots after Counter keep their old values, so 3,0,3,5
-            ' becomes 3,5,3,5.
+            ' slot in first-seen order and the slots after them are marked unused, so 3,0,3,5
+            ' becomes 3,5,FFFF,FFFF.
             If (成员数异常 = True) Then
                 For Y2 = 0 To Counter - 1
                     Pointer = P + P成员清单 + Y2 * 2
                     IntToD(D, Pointer, ChengYuanlbQ(Y2 + 1))
+                Next
+                For Y2 = Counter To ChengYuanCounterTotle - 1
+                    IntToD(D, P + P成员清单 + Y2 * 2, &HFFFF)
                 Next
                 D(P + P成员数) = Counter  ' 若前面发现有ID重复，则 就把有效数赋值给设定好的成员数，
             End If

@@ -81,17 +81,17 @@ Module File
         Try
             ' DAT has 3001 slots, so a file of more than 3000 lines raises and the load returns
             ' False.
-            Dim Sr As IO.StreamReader = New IO.StreamReader(PH)
-            N = 0
-            Do
-                ' ReadLine returns Nothing at end of file. That Nothing is stored in D(N) and then
-                ' left out of the count. Example: a 3-line file gives D(0..2), D(3) = Nothing, N =
-                ' 3.
-                D(N) = Sr.ReadLine
-                N = N + 1
-            Loop Until D(N - 1) Is Nothing
-            N = N - 1
-            Sr.Close()
+            Using Sr As IO.StreamReader = New IO.StreamReader(PH)
+                N = 0
+                Do
+                    ' ReadLine returns Nothing at end of file. That Nothing is stored in D(N) and then
+                    ' left out of the count. Example: a 3-line file gives D(0..2), D(3) = Nothing, N =
+                    ' 3.
+                    D(N) = Sr.ReadLine
+                    N = N + 1
+                Loop Until D(N - 1) Is Nothing
+                N = N - 1
+            End Using
             Runcode = True
         Catch
             Runcode = False
@@ -371,7 +371,7 @@ Module File
                 Exit For
             End If
         Next
-        Return True
+        Return Runcode
     End Function
 
     ''' <summary>
@@ -570,8 +570,7 @@ Module File
             DSTFF(TVDebug, True, "RR to WW 移转失败!", 0)
             Return False
         End Try
-        WW转列表数组()
-        Return True
+        Return WW转列表数组()
     End Function
     Public Function DataFile_load1(Filename As String) As Boolean
         '装入档案 处理
@@ -970,23 +969,32 @@ Module File
     ''' </summary>
     Public Function WW转列表数组() As Boolean
         Try
-            Call DataTo成员数组E0() 'SCAN区域
+            Runcode = DataTo成员数组E0() 'SCAN区域
         Catch
+            Runcode = False
+        End Try
+        If Runcode = False Then
             DSTFF(TVDebug, True, "移转失败:区域", 0)
             Return False
-        End Try
+        End If
         Try
-            Call DataTo成员数组E1() 'SCAN扫描表
+            Runcode = DataTo成员数组E1() 'SCAN扫描表
         Catch
+            Runcode = False
+        End Try
+        If Runcode = False Then
             DSTFF(TVDebug, True, "移转失败:SCAN", 0)
             Return False
-        End Try
+        End If
         Try
             Runcode = DataTo成员数组E4() '联系人列表
         Catch
+            Runcode = False
+        End Try
+        If Runcode = False Then
             DSTFF(TVDebug, True, "移转失败:联系人 " & Runng, 0)
             Return False
-        End Try
+        End If
 
 
         Try

@@ -92,9 +92,10 @@ Module File_Save
             .Filter = "All File(*.*)|*.*|(*.dat)|*.dat"
             ' FilterIndex is 1-based, so 2 selects the *.dat filter.
             .FilterIndex = 2
-            ' Filepath holds the last saved file name, which replaces the desktop as the start
-            ' location.
-            If Filepath <> "" Then .InitialDirectory = Filepath
+            ' Filepath holds the last saved file name, whose folder replaces the desktop as the
+            ' start location.
+            If Filepath <> "" Then .InitialDirectory = IO.Path.GetDirectoryName(Filepath)
+            Runcode = False
             If .ShowDialog() = DialogResult.OK And .FileName <> "" And .FileName.Length > 0 Then
                 Filepath = .FileName
                 Try
@@ -232,7 +233,7 @@ ssESD:
             'FBUS
             SSww1(WW01, "010008 ", 192, 223, III, BB)
             'HDInf
-            SSww1(WW01, "010009 ", 225, 255, III, BB)
+            SSww1(WW01, "010009 ", 224, 255, III, BB)
             '多媒体
 
             SSww1(WW01, "01000A ", 256, 271, III, BB)
@@ -263,6 +264,7 @@ ssESD:
             If Fab1 Then Return False
         End Try
 
+        WW02(141) = E7coden
         SSww1(WW02, "020700 ", 140, 143, III, BB)
         '0200000004 网络配置E7
         Try
@@ -393,8 +395,8 @@ ssESD:
                 Next II
             End Using
         Catch ex As Exception
-            ' A write failure is only logged; the returned value still comes from the data steps.
             If BB Then DSTFS(TVDebug, True, "Write error:" & ex.Message)
+            Runcode = False
         End Try
         DSTFS(TVDebug, Runcode, "存档ok ")
         Return Runcode

@@ -90,7 +90,7 @@ Module RRRR
             End If
 
 
-            For i = 0 To &H5A
+            For i = 0 To &H59
                 Scan(j, i) = D(P + i)
             Next
             E1Namebuf(j) = ZZ_name.DDtoUniName(D, P, 16)

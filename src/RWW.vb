@@ -22,8 +22,9 @@ Module RWW
             Adim.Runcode = RWW0.回存WW07_区域()
             If Adim.Runcode = False Then Return False
             Adim.Runcode = RWW0.回存W08_信道()
+            If Adim.Runcode = False Then Return False
             Adim.Runcode = RWW0.回存WWML_短信()
-            Return True
+            Return Adim.Runcode
 
         Catch ex As Exception
             Return False

@@ -79,13 +79,13 @@ Module ZZ_name
             D(P + I) = NB(I)
         Next
         If L < 28 Then
-            D(L + 1) = 0
-            D(L + 2) = 0
+            D(P + L + 1) = 0
+            D(P + L + 2) = 0
             L = L + 2
         End If
         If L < 31 Then
             For I = L + 1 To 31
-                D(I) = 255
+                D(P + I) = 255
             Next
         End If
     End Sub
@@ -97,13 +97,13 @@ Module ZZ_name
             DD(Z, P + I) = NB(I)
         Next
         If L < 28 Then
-            DD(Z, L + 1) = 0
-            DD(Z, L + 2) = 0
+            DD(Z, P + L + 1) = 0
+            DD(Z, P + L + 2) = 0
             L = L + 2
         End If
         If L < 31 Then
             For I = L + 1 To 31
-                DD(Z, I) = 255
+                DD(Z, P + I) = 255
             Next
         End If
     End Sub
@@ -114,7 +114,7 @@ Module ZZ_name
             D(P + I) = NB(I)
         Next
         If L > UBound(NB) + 1 Then
-            For I = L1 + 1 To L
+            For I = L1 + 1 To L - 1
                 D(P + I) = 255
             Next
         End If
@@ -144,12 +144,12 @@ Module ZZ_name
         Dim L As Integer = Len(NS)
         IntToD(WW, P + 2, L)
         For I = 0 To L1
-            WW(P + I) = NB(I)
+            WW(P + 4 + I) = NB(I)
         Next
         Try
             If L < 256 Then
-                For I = L1 + 1 To 510
-                    WW(P + I) = 255
+                For I = L1 + 1 To 511
+                    WW(P + 4 + I) = 255
                 Next
             End If
         Catch ex As Exception

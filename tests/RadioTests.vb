@@ -298,6 +298,12 @@ Public Class RadioTests
                Assert.Equal(1234567D, Forms.AFA.UP本机ID数字.Value)
                Assert.True(Forms.AF读频.RRList.Items.Count > 12)
            End Sub)
+        ' A zone whose member is 0 stops the lists' conversion, and the read says it failed.
+        Dim zones = Data(7)
+        zones(34) = 1 : zones(35) = 0 : zones(36) = 0 : zones(37) = 0
+        BlockWrite("COM5", 7, zones)
+        Assert.Equal({Txt(505)}, ReadRadio("COM5"))
+        Run(Sub() OpenToolStripButtonClick0("", False))
     End Sub
 
     '--- J13
