@@ -172,11 +172,11 @@ Public Class AF
     End Sub
 
     ''' <summary>
-    ''' Langss is what Setting.ini keeps; Korean has no Langss and is not kept.
+    ''' Langss is what Setting.ini keeps.
     ''' </summary>
     Private Sub Lang_Click(sender As Object, e As EventArgs) Handles LChinese.Click, LEnglish.Click, L韩文.Click, Toolchinese.Click, ToolEnglish.Click
         Dim LL As Integer = If(sender Is LChinese Or sender Is Toolchinese, 0, If(sender Is L韩文, 2, 1))
-        If LL < 2 Then Langss = If(LL = 0, "Chinese", "English")
+        Langss = Choose(LL + 1, "Chinese", "English", "Korean")
         LLang刷新(LL, True, 1)
     End Sub
 

@@ -26,8 +26,8 @@ Module AF3_Setup
                 '以下SK1 短按，SK1长按设置
                 i = WW02(108)
                 ' Key codes 12 and 13 go together on one key: a short press of 13 forces the long
-                ' press to 12, and 12 forces 13. Both checks compare against i and j as read
-                ' before any write.
+                ' press to 12, and 12 forces 13. The second check reads the long press again, so
+                ' 13/13 becomes 13/12.
                 j = WW02(109)
                 Select Case i
                     Case 13
@@ -41,6 +41,7 @@ Module AF3_Setup
                 End Select
                 ' This is the same pairing seen from the long press; the short press byte is
                 ' rewritten when it does not match.
+                j = WW02(109)
                 Select Case j
                     Case 13
                         If i <> 12 Then
@@ -68,6 +69,7 @@ Module AF3_Setup
                             WW02(111) = 13
                         End If
                 End Select
+                j = WW02(111)
                 Select Case j
                     Case 13
                         If i <> 12 Then
@@ -96,6 +98,7 @@ Module AF3_Setup
                             WW02(107) = 13
                         End If
                 End Select
+                j = WW02(107)
                 Select Case j
                     Case 13
                         If i <> 12 Then
@@ -218,7 +221,11 @@ Module AF3_Setup
 
             Else
                 WWKL(P + 3) = 1
-                M = AF3.LT短信.Items(0)
+                Try
+                    M = AF3.LT短信.Items(0)
+                Catch ex As Exception
+                    M = ""
+                End Try
             End If
             DGV1.Rows(i).Cells(4).Value = M
         Next

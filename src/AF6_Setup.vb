@@ -23,8 +23,9 @@ Module AF6_Setup
             Case 3
                 V1 = CH_FQ_LOAD(WW08, L, J)
             Case 4
-                ' DCheck gets the range 0 to 1, so the result can index 功率表.
-                V2 = DCheck(WW08, P, 0, 1, "0") 'chpower, 1,2, 只取2个数 0,1
+                ' Bits 0-1 hold the power, 0 for low and anything else for high, as the grid
+                ' shows it; the other bits of the byte are flags.
+                V2 = If((WW08(P) And 3) <> 0, 1, 0) 'chpower, 1,2, 只取2个数 0,1
                 V1 = 功率表(V2)
             Case 5
                 ' The colour code is the low nibble, 0 to 15.

@@ -408,7 +408,7 @@ Module DCHA模拟信道
     ''' Model 9 offers only one scan list: "none" plus the first entry E1P(0).
     ''' </summary>
     Function AScan_Listupdata_P4() As Boolean
-        Dim Vz As Integer = CHAI(DGV2RI)
+        Dim Vz As Integer
         Dim NM As String, P1 As Integer
         With AFCA
             Try
@@ -426,6 +426,8 @@ Module DCHA模拟信道
             .LTScan.Items.Add(LangNone)
             .LTScan.Items.Add(NM)
         End With
+        If DGV2RI = -1 Then Return True
+        Vz = CHAI(DGV2RI)
 
         With AFCA
             Dim QV1

@@ -129,10 +129,9 @@ Module Csetting
                 LangCode = 1
                 Langss = "English"
 
-              ' Korean sets LangCode but not Langss. Unless a debug line sets Langss, the check
-              ' after the loop resets LangCode to 1.
               Case "korean"
                 LangCode = 2
+                Langss = "Korean"
 
               Case Else
                 LangCode = 1

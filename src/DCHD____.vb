@@ -790,7 +790,7 @@ Module DCHD数字信道
         End If
         Dim N As Integer = CHDI(DGV1RI), O As Object
         With AF6数字信道1
-            O = CH(N, 48) ' 取编号
+            O = DDint(CH, N, 48) ' 取编号
             If O > E4num Then
                 If TVDebug Then
                     Runng = "数字信道第" & N & "列::联系人序号出界 " & O & ">" & E4num

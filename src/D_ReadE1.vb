@@ -245,7 +245,7 @@ Module D_ReadE1
                     Else
                         .BNUP.Enabled = True
                     End If
-                    If E1DGM < k Then '移动时禁止下移
+                    If E1DGM < k - 1 Then '移动时禁止下移
                         .BNDown.Enabled = True
                     Else
                         .BNDown.Enabled = False
@@ -381,7 +381,7 @@ Module D_ReadE1
                     .BNUP.Enabled = False
                     .BNDown.Enabled = False
                 Case Else
-                    P = .DGVM.CurrentRow.Index
+                    P = If(.DGVM.CurrentRow Is Nothing, -1, .DGVM.CurrentRow.Index)
                     If P = -1 Then
                         .BNUP.Enabled = False
                         .BNDown.Enabled = False

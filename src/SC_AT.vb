@@ -15,13 +15,14 @@ Module SC_AT
             Try
                 GETON = Send1(SCAT_DMOVERQ_get, 30, 80, (10 + 29), y, "DMOVERQ ", True)
                 If GETON Then
+                    Exit For
                 End If
             Catch ex As Exception
             End Try
         Next
         ' Port stays open for the caller unless CL is set.
         If CL Then ComCloseD(False)
-        Return False
+        Return GETON
     End Function
 
 

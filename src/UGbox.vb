@@ -24,10 +24,11 @@ Public Class UGbox
         Dim hh As Single = size.Height / 2  '文字的一半高度
         Dim ww As Single = size.Width       '文字宽度
         Dim Pen As System.Drawing.Pen = New System.Drawing.Pen(Me.BC, CSng(Me.BS))
+        Dim Brush As New System.Drawing.SolidBrush(Me.Titlecolor)
         Try
             ' Clearing wipes the border the base class just drew, so only the custom border stays.
             g.Clear(Me.BackColor)
-            e.Graphics.DrawString(Me.Text, Me.Font, New System.Drawing.SolidBrush(Me.Titlecolor), 7, 0)
+            e.Graphics.DrawString(Me.Text, Me.Font, Brush, 7, 0)
             g.DrawLine(Pen, 1, hh, 6, hh)           '上横线
             ' The top line is split around the title: a stub from 1 to 6, then from ww+8 on,
             ' leaving the text drawn at x=7 uncovered.
@@ -37,6 +38,8 @@ Public Class UGbox
             g.DrawLine(Pen, L, hh, L, H)            '右侧
         Catch ex As Exception
         End Try
+        Pen.Dispose()
+        Brush.Dispose()
     End Sub
 
 End Class

@@ -79,6 +79,7 @@ Module Uart
             End If
         Next
 CloseKey:
+        If R IsNot Nothing Then R.Close()
         ComListn = LS.Count
         Com可用清单n = LS.Count
         ' Sorting is by text, so "10" comes before "2".

@@ -181,7 +181,7 @@ Module Uart3
         If ComListn = 0 Then AFcom.ShowDialog()
         BL = False
         i = 0
-        Select Case ComListn
+        Select Case Com可用清单n
             Case 0
                 Exit Sub '不可建表
             Case 1
@@ -360,7 +360,7 @@ Module Uart3
 
         S = CB.SelectedItem
         ' In Visual Basic a missing selection compares equal to "", so the routine ends here.
-        If S = "" Then Exit Sub
+        If S = "" Then Forminit = False : Exit Sub
         X = CB.SelectedIndex
         With AF.SerialPort1
             Try

@@ -451,6 +451,7 @@ Module ZZ
         End If
         obC.Items.RemoveAt(L)
         obL.Items.RemoveAt(L)
+        Forminit = False
     End Sub
 
 #Region "显示转换"

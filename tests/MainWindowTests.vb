@@ -91,10 +91,11 @@ Public Class MainWindowTests
                     Assert.Equal(LS(1, 171), Forms.AFCDN.BNok.Text)
                     Assert.Equal(LS(1, 173), Forms.AFCAN.BNcancel.Text)
                     Assert.Contains("Language = English", IO.File.ReadAllLines(Ini))
-                    ' Korean relabels but is not kept (it has no Langss).
                     Forms.AF.L韩文.PerformClick()
                     Assert.Equal(LS(2, 1), Forms.AF.FileMenu.Text)
-                    Assert.Contains("Language = English", IO.File.ReadAllLines(Ini))
+                    Assert.Contains("Language = Korean", IO.File.ReadAllLines(Ini))
+                    SettingINI()
+                    Assert.Equal(2, LangCode)
                 Finally
                     LLang刷新(L0, False, 1)
                     Restore(Kept)

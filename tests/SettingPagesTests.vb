@@ -169,6 +169,11 @@ Public Class SettingPagesTests
                               Assert.Equal(LangStr(168), .DGV.Rows(2).Cells(3).Value)
                               Assert.Equal(Msg, .DGV.Rows(2).Cells(4).Value)
                               Assert.Equal(Last + 1, CInt(WWKL(27)))
+                              ' With no messages the entry still gets its row, with no message.
+                              EMLnum = 0
+                              Assert.True(AF3setup())
+                              Assert.Equal(LangStr(168), .DGV.Rows(2).Cells(3).Value)
+                              Assert.Equal("", .DGV.Rows(2).Cells(4).Value)
                               ' Mode None turns the entry off again.
                               ClickCell(2, 1)
                               .LT模式.SelectedIndex = 0
@@ -198,6 +203,11 @@ Public Class SettingPagesTests
                               Assert.Equal(12, CInt(WW02(110)))
                               Assert.Equal(13, CInt(WW02(111)))
                               ' Data holding only one half of the pair is completed by AF3setup.
+                              WW02(108) = 13
+                              WW02(109) = 13
+                              AF3setup()
+                              Assert.Equal(13, CInt(WW02(108)))
+                              Assert.Equal(12, CInt(WW02(109)))
                               WW02(106) = 12
                               WW02(107) = 5
                               AF3setup()
