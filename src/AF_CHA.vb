@@ -8,7 +8,6 @@ Imports Valredex.File_Save
 Imports Valredex.Z_SUB
 Imports Valredex.Z_show
 Imports Valredex.MsgBox
-Imports Valredex.File_ALL
 Imports Valredex.Friend_Sub
 Imports Valredex.Form初始化
 Imports Valredex.Z_Disp
