@@ -1,5 +1,5 @@
 ''' <summary>
-''' File → Open (J7) and File → Save (J8), through the routines the menu handlers run after their
+''' File → Open and File → Save, through the routines the menu handlers run after their
 ''' dialogs: OpenToolStripButtonClick0(path, True) and DataToWrite, WWxxToFILE, FileSave11. Every
 ''' test ends back on the built-in defaults.
 ''' </summary>

@@ -50,7 +50,7 @@ Public Class ListPagesTests
     End Function
 
     <Fact>
-    Public Sub J22_ZonesAddRenameMembersMoveDelete()
+    Public Sub ZonesAddRenameMembersMoveDelete()
         Run(Sub()
                 Try
                     OpenPage(13)
@@ -113,7 +113,7 @@ Public Class ListPagesTests
     End Sub
 
     <Fact>
-    Public Sub J23_ScanListMembersAndSettings()
+    Public Sub ScanListMembersAndSettings()
         Run(Sub()
                 Try
                     OpenPage(16)
@@ -185,7 +185,7 @@ Public Class ListPagesTests
     End Sub
 
     <Fact>
-    Public Sub J24_ContactsAddNameIDTypeKept()
+    Public Sub ContactsAddNameIDTypeKept()
         Run(Sub()
                 Try
                     OpenPage(23)
@@ -263,7 +263,7 @@ Public Class ListPagesTests
     End Sub
 
     <Fact>
-    Public Sub J25_RxGroupsMembersDelete()
+    Public Sub RxGroupsMembersDelete()
         Run(Sub()
                 Try
                     OpenPage(23)
@@ -339,7 +339,7 @@ Public Class ListPagesTests
     End Sub
 
     <Fact>
-    Public Sub J26_KeysAddEditDelete()
+    Public Sub KeysAddEditDelete()
         Run(Sub()
                 Try
                     OpenPage(22)
@@ -388,7 +388,7 @@ Public Class ListPagesTests
     End Sub
 
     <Fact>
-    Public Sub J27_AlarmSystemEditAddDelete()
+    Public Sub AlarmSystemEditAddDelete()
         Run(Sub()
                 Try
                     OpenPage(466)
@@ -438,7 +438,7 @@ Public Class ListPagesTests
     End Sub
 
     <Fact>
-    Public Sub J28_MessagesEditLimitDelete()
+    Public Sub MessagesEditLimitDelete()
         Run(Sub()
                 Try
                     OpenPage(190)

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Main window jobs J2-J6, J9, J10 through AF's menus, tree and context menu, and the rules they
+''' Main window jobs through AF's menus, tree and context menu, and the rules they
 ''' rest on (Setting.ini round trip, band limits). Each test leaves language, band, model, pages and
 ''' Setting.ini as it found them.
 ''' </summary>
@@ -30,7 +30,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J2_TreeOpensPagesAndContextMenuClosesThem()
+    Public Sub TreeOpensPagesAndContextMenuClosesThem()
         Run(Sub()
                 Dim TC As TabControl = Forms.AF.TC
                 Dim N0 As Integer = TC.TabPages.Count
@@ -68,7 +68,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J3_LanguageRelabelsAndIsKept()
+    Public Sub LanguageRelabelsAndIsKept()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
                 Dim L0 As Integer = LangCode
@@ -105,7 +105,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J3_PagesMadeAgainAreInTheLanguage()
+    Public Sub PagesMadeAgainAreInTheLanguage()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
                 Dim L0 As Integer = LangCode
@@ -133,7 +133,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J4_ModelMenuChoosesModel()
+    Public Sub ModelMenuChoosesModel()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
                 Dim M0 As String = ModelName
@@ -154,7 +154,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J4_ModelFilesOpenUnderTheirModel()
+    Public Sub ModelFilesOpenUnderTheirModel()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
                 Dim F As String = Path.Combine(Path.GetTempPath(), "valredex-model-" & Process.GetCurrentProcess().Id & ".dat")
@@ -184,7 +184,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J5_BandMenuSwitchesLimitsAndDefaults()
+    Public Sub BandMenuSwitchesLimitsAndDefaults()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
                 Dim B0 As Integer = BandIndex
@@ -221,7 +221,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J6_NewRestoresDefaultsAfterAnEdit()
+    Public Sub NewRestoresDefaultsAfterAnEdit()
         Run(Sub()
                 Dim Name0 As String = CHname(CHDI(0))
                 Dim W0() As Byte = CType(WW02.Clone(), Byte())
@@ -239,7 +239,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J9_SettingPageMirrorsAndKeepsTitles()
+    Public Sub SettingPageMirrorsAndKeepsTitles()
         Run(Sub()
                 Dim Kept As String = IO.File.ReadAllText(Ini)
                 Dim T0 As String = E0Title
@@ -279,7 +279,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub J10_AboutShowsVersionAndDate()
+    Public Sub AboutShowsVersionAndDate()
         Run(Sub()
                 Dim Shown As String = Nothing
                 Dim T As New Timer With {.Interval = 50}

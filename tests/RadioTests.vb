@@ -74,7 +74,7 @@ Public Class Radios
 End Class
 
 ''' <summary>
-''' J11-J16: port list and choice, read, write, clock, ISP connect and password, each through the
+''' Port list and choice, read, write, clock, ISP connect and password, each through the
 ''' program's own menus and buttons against the stand-in radios, plus the error paths the code checks.
 ''' </summary>
 Public Class RadioTests
@@ -90,7 +90,7 @@ Public Class RadioTests
         Run(Sub() Forms.AF.Activate())
     End Sub
 
-    '--- The stand-in spoken to directly (protocol.md sections 1, 2, 6.3), to load and inspect its blocks.
+    '--- The stand-in spoken to directly, to load and inspect its blocks.
 
     Private Shared Function Talk(port As String, frame() As Byte, n As Integer) As Byte()
         Using sp As New SerialPort(port)
@@ -234,7 +234,7 @@ Public Class RadioTests
         Return LS(LangCode, n)
     End Function
 
-    '--- J11
+    '--- port list and choice
 
     <Fact>
     Public Sub PortListedAndChoiceKept()
@@ -277,7 +277,7 @@ Public Class RadioTests
         Assert.Contains("Comport = COM5", ini)
     End Sub
 
-    '--- J12
+    '--- read
 
     <Fact>
     Public Sub ReadShowsTheRadiosBlocks()
@@ -306,7 +306,7 @@ Public Class RadioTests
         Run(Sub() OpenToolStripButtonClick0("", False))
     End Sub
 
-    '--- J13
+    '--- write
 
     <Fact>
     Public Sub WriteThenReadGivesTheDataBack()
@@ -345,7 +345,7 @@ Public Class RadioTests
         Run(Sub() Assert.Equal(2345678D, Forms.AFA.UP本机ID数字.Value))
     End Sub
 
-    '--- J14
+    '--- clock
 
     <Fact>
     Public Sub ClockSetToNow()
@@ -362,7 +362,7 @@ Public Class RadioTests
         Assert.InRange(t, t0.AddSeconds(-1), Now.AddSeconds(1))
     End Sub
 
-    '--- J15
+    '--- ISP connect
 
     <Fact>
     Public Sub IspFindsThePortTheRadioAnswersOn()
@@ -386,7 +386,7 @@ Public Class RadioTests
         Assert.Contains("Comport = COM5", IO.File.ReadAllText(Path.Combine(Application.StartupPath, "Setting.ini")))
     End Sub
 
-    '--- J16
+    '--- password
 
     <Fact>
     Public Sub PasswordAskedWrongOneRefusedClearedByWrite()

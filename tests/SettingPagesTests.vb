@@ -1,5 +1,5 @@
 ''' <summary>
-''' Pages AF1, AF2A, AF3, AF4 and AFA (J17-J21): a change made through a page's control is stored,
+''' Pages AF1, AF2A, AF3, AF4 and AFA: a change made through a page's control is stored,
 ''' saved, opened again and shown on the page; plus the rules their setup routines apply.
 ''' </summary>
 Public Class SettingPagesTests

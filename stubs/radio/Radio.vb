@@ -1,5 +1,5 @@
 ' Stand-in for the radio device, for this program's tests and tries; not part of the program.
-' It answers the program's serial frames (shared/gaps/protocol.md) as raw bytes on stdin/stdout
+' It answers the program's serial frames as raw bytes on stdin/stdout
 ' (socat links it to a pseudo-terminal named COMn), logs to stderr and ends at EOF on stdin.
 ' Options: --model NAME, --version TEXT, --date YYYY-MM-DD, --band N, --dmo TEXT,
 ' --password DIGITS (block 2 holds a read/write password), --clock FILE (last clock set).
@@ -12,7 +12,7 @@ Module Radio
     Dim Password As String = ""
     Dim ClockFile As String = ""
 
-    ' Block image: ID -> data bytes (protocol.md section 2).
+    ' Block image: ID -> data bytes.
     Dim Blocks As New Dictionary(Of Integer, Byte())
     ' Payload of the last clock write; empty until the first set.
     Dim Clock() As Byte = New Byte() {}
