@@ -263,12 +263,10 @@ Module C_DataLoad
     Function Check成员(D As Byte(), 列表最大数 As Integer, 成员最大数 As Integer, 每列字节数 As Integer, P起始列 As Integer, P列号 As Integer, P成员数 As Integer, P成员清单 As Integer,
                       成员列表总数 As Integer, 列表名称 As String, 成员列表名称 As String) As Boolean
         Dim LiZB, ChengYuanLBQnumber, ChengYuanCounterTotle As Integer
-        Dim Pointer As Integer
         ' Kept numbers are stored from index 1, so index 0 stays unused.
         Dim ChengYuanlbQ(成员最大数) As Integer
         Dim 发现新号, 成员数异常 As Boolean
         Dim Counter As Integer = 0
-        Dim chengyuanclmc(列表最大数) As Integer
         For ii = 0 To 列表最大数 - 1
             P = P起始列 + ii * 每列字节数
             LiZB = D(P + P列号)
@@ -328,8 +326,7 @@ Module C_DataLoad
             ' becomes 3,5,FFFF,FFFF.
             If (成员数异常 = True) Then
                 For Y2 = 0 To Counter - 1
-                    Pointer = P + P成员清单 + Y2 * 2
-                    IntToD(D, Pointer, ChengYuanlbQ(Y2 + 1))
+                    IntToD(D, P + P成员清单 + Y2 * 2, ChengYuanlbQ(Y2 + 1))
                 Next
                 For Y2 = Counter To ChengYuanCounterTotle - 1
                     IntToD(D, P + P成员清单 + Y2 * 2, &HFFFF)

@@ -8,10 +8,6 @@ Module D_ReadToLoad
     ''' each grid is initialised before it is filled.
     ''' </summary>
     Public Sub ALL_LoadformOP()
-        Dim BB As Byte
-
-        BB = CH(1, 57)
-
         ' Row indexes go back to 0, so every grid below starts at its first row after a read.
         E4DGV = 0
         EMDGV = 0

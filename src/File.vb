@@ -30,11 +30,9 @@ Module File
     ''' </summary>
     Public Sub SDSD(ByRef D(,) As String, J As Integer, SS As String)
         Dim DD() As String
-        Dim A2() As Char = {"}"}
         DD = SS.Split(CChar(","))
         Try
             For p As Integer = 0 To UBound(DD)
-                Dim S = DD(p)
                 D(J, p) = DD(p)
             Next
         Catch ex As Exception
@@ -159,7 +157,6 @@ Module File
             GoTo 100
         End If
         Dim Br As Integer
-        Dim B1 As Boolean = True
         Dim B2 As Boolean = False
         For i = 1 To DATlong - 1
             R1 = Trim(DAT(i)) '读出一行
@@ -424,7 +421,6 @@ Module File
     Public Function OpenToolStripButtonClick0(ByVal FileNameOpen As String, ByVal Disp As Boolean) As Boolean
         AFXX = AF.Location.X
         AFYY = AF.Location.Y
-        Dim Dfq As Integer = 0
         Dim Ttype As String = ""
         Try
             Runcode = DataFile_load1(FileNameOpen)    '读如数据区
@@ -585,7 +581,7 @@ Module File
         ' Bytes the file does not supply are FF, not left from an earlier load.
         Form初始化.RR数组初始化()
         Runcode = True
-        Dim R2, bb, Dfq As Object
+        Dim Dfq As Object
         Dim PP As Integer
         Dim RR1, R1 As String
         Dim R3 As String
@@ -605,9 +601,7 @@ Module File
             P1 = L + 1
             RR1 = Mid(R1, P1, Len(R1) - L + 1)
             Try
-                Dim B1 As Integer
                 Dim B2 As Integer
-                B1 = InStr(R1, ";")
                 B2 = InStr(RR1, ";")
                 ' Text after ";" in a record value is a comment and is cut off.
                 If (B2 > 0) Then
@@ -617,9 +611,7 @@ Module File
                 ' whole line, so any ";" text stays in it.
                 If UCase(Trim(Mid(R1, 1, L - 1))) = "MODEL" Then
                     RR1 = Mid(R1, L + 1, Len(R1) - L + 1)
-                    Dim TS = Trim(RR1)
-                    DATname = TS
-                    bb = RR1
+                    DATname = Trim(RR1)
                     Continue For
                 End If
             Catch
@@ -811,7 +803,6 @@ Module File
         Return True
     End Function
     Public Function RRtoWW1() As Boolean
-        Dim B1 As String
         Dim JW As Integer = 16
         Try
             ' Each block is copied from index 16 to its end index inclusive. Bytes 0..15 of WW are
@@ -819,7 +810,6 @@ Module File
             FFtoWW(RR01, WW01, JW, 271)
             FFtoWW(RR02, WW02, JW, 2183)
             FFtoWW(RR03, WW03, JW, 47)
-            B1 = Array_string(WW03, 16, 47)
             FFtoWW(RR04, WW04, JW, 10319)
             FFtoWW(RR05, WW05, JW, 787)
             FFtoWW(RR06, WW06, JW, 2895)
@@ -847,7 +837,7 @@ Module File
     End Sub
     Public Function RR转列表数组(JJ As Integer) As Boolean
         Dim DFQ As Integer = 0
-        Dim Ch1, Ch2 As Byte
+        Dim Ch1 As Byte
         Ch1 = WW01(96)
         ' Mode byte WW01(96): 86 ("V") is basic and 84 ("T") is enhanced. Any other value is
         ' treated as basic. The two modes pass different counts to the same converters.
@@ -1072,7 +1062,7 @@ Module File
                         JS += 1
                         Return False
                     End If
-                    E0M(ZJ, j) = Mii \ 1
+                    E0M(ZJ, j) = Mii
                 Next
             Catch
                 JS += 1
@@ -1088,8 +1078,6 @@ Module File
         Dim ZJ As Integer
         Dim PP As Integer
         Dim JS As Integer
-        Dim MM1 As String
-        Dim CS As Byte
         Runng = ""
         E5num = 0
         EindexClear(E5P, E5z, 32)
@@ -1100,7 +1088,6 @@ Module File
                 ' at 8160. The count byte is at +64 and members start at +32.
                 P = 8016 + i * 72
                 ZJ = i + 1
-                CS = WW04(P + 65)
                 PP = WW04(P + 64)
                 ' An empty group (0 or 255) is skipped and the scan goes on; the next group takes
                 ' the next row, and DataToCH1 moves the channels' group numbers with it.
@@ -1120,7 +1107,7 @@ Module File
                             JS += 1
                             Return False
                         End If
-                        E5M(ZJ, j) = Mii \ 1
+                        E5M(ZJ, j) = Mii
                     Next
                 Catch
                     JS += 1
@@ -1138,12 +1125,12 @@ Module File
                           起始位 As Integer, 每列字节数 As Integer,
                           P列号 As Integer, 列号字节数 As Integer, ByRef 列表数 As Integer, 列号名称 As String, 别名() As String)
         Dim PC As Integer = 0
-        Dim I1, Pg As Integer
+        Dim I1 As Integer
         Dim RW(1024) As Integer
         For i = 1 To 最大列数
             RW(i) = 0
         Next
-        Dim P9, Pc0 As Object
+        Dim P9 As Object
         ' For the 加密 list, the name starts 4 bytes into the record.
         If 列号名称 = "加密" Then PC = 4
         For i = 0 To 最大列数 - 1
@@ -1154,7 +1141,6 @@ Module File
             别名(0) = LangStr(600) '"解密" '第1个给解密
             列表数 = 0
         End If
-        Dim i2 As Integer = 0
         For i = 0 To 最大列数 - 1
             ' The column number sits at P + P列号 as 1 or 2 bytes. 0 and 65535, and 255 for 1-byte
             ' numbers, mark an empty slot. Numbers outside 1..最大列数 are logged, set Runcode False
@@ -1179,7 +1165,6 @@ Module File
                     ' The record is stored under its own column number, not its slot position.
                     DD(P9, i1) = D(P + i1)
                 Next
-                i2 = i2 + 1
                 E7Z(P9) = 1
                 别名(P9) = DDtoUniName(D, P + PC, 16)
                 列表数 = 列表数 + 1
@@ -1203,8 +1188,8 @@ Module File
     End Sub
     Public Sub E7密钥List_init()
         Dim Ke As Byte
-        Dim D9, M9, M8 As String
-        Dim Mfg, P1, PP, N9 As Integer
+        Dim D9, M9 As String
+        Dim P1, PP, N9 As Integer
         ' Walks E7P(0..E7num - 1), so the byte-3 order values must run 1..E7num without gaps. A
         ' gap leaves E7P(i) at -1.
         For i = 0 To E7num - 1
@@ -1237,14 +1222,13 @@ Module File
     Public Sub DatatoDDML(D() As Byte, DD(,) As Byte, 最大列数 As Integer,
                           起始位 As Integer, 每列字节数 As Integer,
                           P列号 As Integer, 列号字节数 As Integer, ByRef 列表数 As Integer, 列号名称 As String, 别名() As String)
-        Dim LN9, I9, i1, I8, i2 As Integer
+        Dim LN9, I9, i1, I8 As Integer
         ' RW has 33 entries, so 最大列数 must not exceed 32.
         Dim RW(32) As Integer
         For i = 1 To 最大列数
             RW(i) = 0
         Next
         Dim Ln1 As Integer = 4
-        Dim Mmd As String
         For i = 0 To 最大列数 - 1
             EMLz(i) = -1
             EMLP(i) = -1
@@ -1252,7 +1236,6 @@ Module File
         If 列表数 = 1 Then
             列表数 = 0
         End If
-        Dim i22 = 0
         For i = 0 To 最大列数 - 1
             P = 起始位 + i * 每列字节数
             Select Case 列号字节数
@@ -1270,7 +1253,6 @@ Module File
                 DSTFF(LogonLoad, False, 列号名称 & "列号出界,当前列号" & LN9, 0)
                 Continue For
             Else
-                i22 = i22 + 1
                 EMLz(LN9) = 1
                 For i1 = 0 To 每列字节数 - 1
                     DD(LN9, i1) = D(P + i1)
@@ -1289,12 +1271,11 @@ Module File
             I9 = RW(i + 1)
             If I9 > 0 Then EMLP(i) = I9
         Next
-        Mmd = 别名(1)
     End Sub
     Public Sub DatatoDDEM(D() As Byte, DD(,) As Byte, 最大列数 As Integer,
                           起始位 As Integer, 每列字节数 As Integer,
                           P列号 As Integer, 列号字节数 As Integer, ByRef 列表数 As Integer, 列号名称 As String, 别名() As String)
-        Dim P9, Pc0 As Object
+        Dim P9 As Object
         Dim I9, I1 As Integer
         Dim RW(1024) As Integer
         For i = 1 To 最大列数
@@ -1310,7 +1291,6 @@ Module File
             别名(0) = LangStr(600) '"解密" '第1个给解密
             列表数 = 0
         End If
-        Dim i2 = 0
         For i = 0 To 最大列数 - 1
             P = 起始位 + i * 每列字节数
             Select Case 列号字节数
@@ -1328,7 +1308,6 @@ Module File
                 DSTFF(LogonLoad, False, 列号名称 & "列号出界,当前列号" & P9, 0)
                 Continue For
             Else
-                i2 = i2 + 1
                 EMz(P9) = 1
                 别名(P9) = DDtoUniName(D, P + PC, 16)
                 For i1 = 0 To 每列字节数 - 1

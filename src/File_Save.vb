@@ -65,7 +65,7 @@ Module File_Save
             .SelectedIndex = .Items.Count - 1
         End With
         '写入文件
-        Dim File_path As String = Application.StartupPath & "/RunMess.dat"
+        Dim File_path As String = Application.StartupPath & RunMessFilename
         ' Each entry is appended to RunMess.dat in the startup folder; a write error does not stop
         ' the caller.
         Try
@@ -204,7 +204,7 @@ ssESD:
 #Region "WW to SC Save File"
     Public Function DATwrite1(ByVal Filename As String) As Boolean
         Dim TS As String
-        Dim Fab1 As Boolean, III As Integer, JJJ As Integer, BB As Boolean, K As Integer
+        Dim Fab1 As Boolean, III As Integer, BB As Boolean
         ' With Fab1 True a failing section returns False before anything is written to Filename.
         Fab1 = True
         '指示是否出错后继续执行下条
@@ -497,7 +497,7 @@ ssESD:
         Return True
     End Function
     Function SSww列表E4(ByRef LLL As Integer, ByVal Disp As Boolean) As Boolean
-        Dim BBB As String, III, NNN, ZZ As Integer
+        Dim BBB As String, III, NNN As Integer
         For III = 0 To E4num - 1
             BBB = "04E4" & HEXss(CByte(III + 1)) & " "
             Try
@@ -505,7 +505,6 @@ ssESD:
                 ' 40-byte records: name at 0, ID at 32 to 35, type 36, sort 37, number 38.
                 P = 16 + III * 40
                 别名回存WW(WW04, P, E4Namebuf(NNN))
-                ZZ = CInt(E4ID(NNN))
 
                 E4IDtoWW04(NNN, P + 32)
 
@@ -525,7 +524,7 @@ ssESD:
     Sub E4IDtoWW04(ByVal Z As Integer, ByVal P1 As Integer)
         Dim HHex As String
         Dim T1, T2, T3, T4 As String, ZZ As Integer
-        HHex = CInt(E4ID(Z)).ToString
+        HHex = E4ID(Z).ToString
 
         ' 16777215 (&HFFFFFF) is stored as FF FF FF 00 instead.
         If HHex <> "16777215" Then
@@ -565,8 +564,7 @@ ssESD:
                 P = 列表起始 + III * 列表字节数
                 别名回存WW(D, P, Name(NNN))
                 For KKK As Integer = 0 To MMn(NNN) - 1
-                    Dim AA As Integer = P + 32 + KKK * 2
-                    IntToD(D, AA, MM(NNN, KKK))
+                    IntToD(D, P + 32 + KKK * 2, MM(NNN, KKK))
                 Next
                 ' Output count at 64, 1-based number at 65, sort at 71 of each record.
                 D(P + 64) = MMn(NNN)
@@ -582,7 +580,7 @@ ssESD:
     End Function
 
     Function SSww列表CH(ByRef ZZZ As Integer, ByVal Disp As Boolean) As Boolean
-        Dim BBB, NNN, QQ As Integer, TTTS, TS3 As String
+        Dim NNN, QQ As Integer, TTTS As String
         WWclear(WW08, 256, 16, 72)
         Dim CCn, ZZZD As Integer
         For B1 As Integer = 0 To 255
@@ -602,10 +600,8 @@ ssESD:
             TTTS = If(B1 = 255, "08C100 ", "08CH" & HEXss(CByte(B1 + 1)) & " ")
             Try
                 CCn = 16 + B1 * 72
-                TS3 = Array_string(WW08, CCn, CCn + 72 - 1)
                 QQ = Dint(WW08, CCn + 66) 'bit0等于1 On off
-                BBB = CCn + 72 - 1
-                SSww1(WW08, TTTS, CCn, BBB, ZZZ, Disp)
+                SSww1(WW08, TTTS, CCn, CCn + 72 - 1, ZZZ, Disp)
                 ' Records whose word at byte 66 is &HFFFF are still written but not counted.
                 If QQ = &HFFFF Then Continue For
                 ZZZD += 1

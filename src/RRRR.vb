@@ -8,14 +8,12 @@ Module RRRR
         Dim n As Integer, i As Integer, j As Integer
         Dim VV As Integer
         Dim k As Integer
-        Dim SS40Z As String
         Dim AA As Integer
         E0num = 0
         Z_SUB.EindexClear(E0P, E0z, 16)
         k = 0
         For n = 0 To 15
             P = JJ + n * E0n
-            SS40Z = Array_string(D, P, P + E0n - 1)
 
             If wn = 1 Then
                 j = D(P + LNP)

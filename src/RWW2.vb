@@ -24,8 +24,7 @@ Module RWW2
         If Adim.MCUversionR = "-.-.-.-" Then Adim.MCUversionR = Adim.MCUversionDF
         ZZ_name.UpdataNameD(SC.WW01, &HC0, Trim(Adim.MCUversionR))
         If Adim.MCUdateR = "----/--/--" Then Adim.MCUdateR = Adim.MCUDateDF
-        strs = Trim(Adim.MCUdateR)
-        DFFile.STRtoD(SC.WW01, &HD0, strs, 16, 255)
+        DFFile.STRtoD(SC.WW01, &HD0, Trim(Adim.MCUdateR), 16, 255)
     End Sub
 
 
@@ -36,7 +35,7 @@ Module RWW2
     ''' </summary>
     Public Function WWxxToFILE(ByRef L As Integer) As Boolean
         L = 0
-        Dim S7 As String, DispA As Boolean = True, ErrQuit As Boolean = True
+        Dim DispA As Boolean = True, ErrQuit As Boolean = True
         ' Starts as True so that blocks which only change it on an exception are judged as passed.
         Runcode = True
 
@@ -104,7 +103,6 @@ Module RWW2
 
         Try
             SSww1(WW03, "030000 ", &H10, &H2F, L, DispA)
-            S7 = Array_string(WW03, &H10, &H2F)
             ADDEmptyLine(L, DispA)
         Catch ex As Exception    '...如有错误,...
             DSTFS(TVDebug, True, "030000 NG  " + ex.Message)
