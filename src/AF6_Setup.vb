@@ -89,10 +89,9 @@ Module AF6_Setup
         If Forminit Then Exit Sub
         Dim V1 As Integer = ob.SelectedIndex
         Dim V2 As Integer = CHDI(DGV1RI)
-        Dim V3 As Byte = CH(V2, 33)
         ' Only the low two bits of byte 33 hold power. Index 1 sets bit 1, so &H47 becomes &H46,
         ' and index 0 leaves &H44.
-        Dim V As Byte = V3 And &HFC
+        Dim V As Byte = CH(V2, 33) And &HFC
         If V1 = 1 Then
             V = V Or &H2
         End If

@@ -1,7 +1,6 @@
 Imports Valredex.Adim
 Imports Valredex.Csetting
 Imports Valredex.D_ReadToLoad
-Imports Valredex.DCHA模拟信道
 Imports Valredex.ZZ
 Imports Valredex.D_Lang
 Imports Valredex.File_Save
@@ -152,8 +151,6 @@ Module DCHA模拟信道
             NM = LangStr(514)
             If A2 = 1 Then NM = LangStr(513)
             .DGV.Item(5, L).Value = NM
-            A1 = CH(Z, 58)
-            A2 = CH(Z, 59)
             Try
                 CI = Toneindex(Z, 58)       '亚音解码
                 .CB亚音解码.SelectedIndex = CI
@@ -162,12 +159,10 @@ Module DCHA模拟信道
             End Try
             Try
                 .CB亚音编码.SelectedIndex = Toneindex(Z, 60)       '亚音编码
-                NM = .CB亚音编码.SelectedItem
                 .DGV.Item(7, L).Value = .CB亚音编码.SelectedItem
             Catch ex As Exception
             End Try
             Try
-                A2 = .CB扫描列表A.Items.Count
                 ' The scan-list index in byte 54 is limited to 0..E1num before it is used as the
                 ' combo index.
                 A1 = DDCheck(CH, Z, 54, 0, E1num, 0, "扫描列表A")
@@ -231,7 +226,6 @@ Module DCHA模拟信道
         S = CHAI(L)
         Dim A1, A2 As Integer
         Dim B8 As Boolean
-        Dim N1 As Integer
         Dim QVp1 As Object
         Dim DD, DD1 As Double
         With AFCA
@@ -303,9 +297,7 @@ Module DCHA模拟信道
             A1 = CH(S, 55)
             .CK自动开始扫描.Checked = VBL(A1 And 1) '被设置返回后自动开始  CB自动开始扫描
             Try
-                Dim H As Integer
-                H = .CB扫描列表A.ItemHeight * (E1num + 2)
-                .CB扫描列表A.DropDownHeight = H
+                .CB扫描列表A.DropDownHeight = .CB扫描列表A.ItemHeight * (E1num + 2)
             Catch ex As Exception
             End Try
             .ToolTip1.SetToolTip(.CB扫描列表A, .CB扫描列表A.SelectedItem)
@@ -346,13 +338,11 @@ Module DCHA模拟信道
             .CB功率级别A.SelectedIndex = A2
 
             Try
-                N1 = Toneindex(S, 58)
-                .CB亚音解码.SelectedIndex = N1
+                .CB亚音解码.SelectedIndex = Toneindex(S, 58)
             Catch ex As Exception
             End Try
             Try
-                N1 = Toneindex(S, 60)
-                .CB亚音编码.SelectedIndex = N1
+                .CB亚音编码.SelectedIndex = Toneindex(S, 60)
             Catch ex As Exception
             End Try
 
@@ -704,14 +694,12 @@ Module DCHA模拟信道
     End Sub
     Sub DGVListboxSHow6(DGV As DataGridView, OB As ListBox, CI As Integer, L As Integer, S As String, Num As Integer, DGVn As Integer)
         Dim DLY1, DLY2 As Integer
-        Dim DLH1, DLH2 As Integer
+        Dim DLH1 As Integer
         DLY1 = DGV.GetCellDisplayRectangle(CI, 0, False).Y '标题行的top值
         DLH1 = 23 '行的height值
         DLY2 = DGV.GetCellDisplayRectangle(CI, L, False).Y  '当前行的top值
-        DLH2 = DGV.GetCellDisplayRectangle(CI, 0, False).Height '行的height值
         Dim DHH2 As Integer = 17
-        Dim Num1, DHH1, HS, LH, LY2 As Integer
-        Num1 = Num
+        Dim DHH1, HS, LH, LY2 As Integer
         HS = DGV.Height
         LY2 = DLY1 + (DLH1 * DGVn)
         With OB
@@ -728,7 +716,6 @@ Module DCHA模拟信道
                 If LH Mod DLH1 > 0 Then DHH1 += 1
                 LH = DHH1 * DLH1
                 If LH > HS Then
-                    DLY2 = HS
                     DLY2 = DGV.GetCellDisplayRectangle(CI, 0, False).Y
                 Else
                     If LY2 < DLY2 + LH Then

@@ -52,9 +52,7 @@ Module DCHD数字信道
             功率表(0) = LangStr(244) : 功率表(1) = LangStr(245)
             时隙表(0) = "Slot1" : 时隙表(1) = "Slot2"
 
-            .LB紧急报警系统.Text = LangStr(232)
             .CB紧急报警系统.Items(0) = LangNone
-            .UG加密.Text = LangStr(221)
 
             .CK短消息确认.Text = LangStr(191) : .LB短消息格式.Text = LangStr(192)
             .CK加密.Text = LangStr(222)
@@ -103,7 +101,7 @@ Module DCHD数字信道
         ' afterwards.
         Forminit = True
         Dim O As Object, N As Integer, Z1 As Byte, Z2 As Byte, Buf As String
-        Dim RX40 As Double, RX44 As Double
+        Dim RXfreq As Double, TXfreq As Double
 
         With AF6数字信道1
             ' The number is added to the channel combo before the grid row, so the combo keeps its
@@ -113,13 +111,13 @@ Module DCHD数字信道
                 .DGV1.Rows.Add(1)
                 .DGV1(0, I).Value = I + 1
                 .DGV1(1, I).Value = CHname(Z)
-                RX40 = CHFreqMHz(Z, 36)
-                RX44 = CHFreqMHz(Z, 40)
-                .DGV1(2, I).Value = RX40
-                .DGV1(3, I).Value = RX44
+                RXfreq = CHFreqMHz(Z, 36)
+                TXfreq = CHFreqMHz(Z, 40)
+                .DGV1(2, I).Value = RXfreq
+                .DGV1(3, I).Value = TXfreq
                 ' This is the same rule as in AF6CHDsetup: equal frequencies clear bit 1 (&H02) of
                 ' byte 59.
-                If RX40 = RX44 Then
+                If RXfreq = TXfreq Then
                     P = 59 '办异频同频
                     Z1 = CH(Z, P)
                     If Z1 And 2 Then
@@ -145,7 +143,6 @@ Module DCHD数字信道
             .DGV1(4, I).Value = Buf
 
             '5色码****************************************************************
-            Z1 = CH(Z, 34)
             Z2 = (CH(Z, 52) And &HF)
 
             .DGV1(5, I).Value = Z2
@@ -323,10 +320,9 @@ Module DCHD数字信道
     ''' the record as they are loaded. The result is the last Runcode set during the refresh.
     ''' </summary>
     Public Function AF6CHDsetup(L As Integer) As Boolean
-        Dim Z As Integer, P As Integer, RX As Integer, C As Integer
+        Dim Z As Integer, P As Integer, RX As Integer
         Dim O As Object, Buf As Byte, B2 As Byte, B3 As Byte
         Dim CH1up As Double, CH1dn As Double
-        Dim Z1 As Boolean
 
         Z = CHDI(L)
         With AF6数字信道1
@@ -377,7 +373,6 @@ Module DCHD数字信道
                 CH(Z, P) = (CH(Z, P) And 253)
             Else
                 .CK脱网.Enabled = True
-                Buf = (CH(Z, P) And 2)
                 .CK脱网.Checked = VBL(CH(Z, P) And 2)
             End If
             '=============================================================================================
@@ -415,7 +410,6 @@ Module DCHD数字信道
             B2 = Buf And &H80
             .CK短消息确认.Checked = VBL(B2)
 
-            P = -1
             ' Format value 3 is cleared in the record while the other bits of byte 34 are kept.
             ' Bit 7 (&H80) is the SMS acknowledge flag.
             B2 = Buf And 3  '0x00：PDT，0x01：短数据，0x02：SMS文本
@@ -588,8 +582,7 @@ Module DCHD数字信道
                 Try
                     ' Example: item height 15 and 10 lists give a height of 180. Unlike the
                     ' refresh routines, this height is uncapped.
-                    C = .CB扫描列表.ItemHeight * (E1num + 2)
-                    .CB扫描列表.DropDownHeight = C
+                    .CB扫描列表.DropDownHeight = .CB扫描列表.ItemHeight * (E1num + 2)
                 Catch
 
                 End Try
@@ -658,9 +651,8 @@ Module DCHD数字信道
 
             Forminit = True
             P = 62
-            B2 = CH(Z, P) : B2 = CH(Z, P) And &H8 '0x8:直通复选框
-            Z1 = VBL(B2)
-            .CK直通双时隙.Checked = Z1
+            B2 = CH(Z, P) And &H8 '0x8:直通复选框
+            .CK直通双时隙.Checked = VBL(B2)
 
             '*********************************
             '0x1-语音前端功能检测1:打开（缺省）
@@ -765,7 +757,6 @@ Module DCHD数字信道
                 End If
             End Try
             Try
-                P = .CB发射联系人.ItemHeight
                 P = .CB发射联系人.ItemHeight * (E4num + 2)
                 ' Drop-down height is capped at 320 here and at 400 for scan lists.
                 If P > 320 Then

@@ -6,7 +6,7 @@ Module Z_SUB
     Public Function WriteDate_Get() As String
         Dim dNow As New Date
         dNow = Now()
-        Dim yy, MM, DD, HH, MI, SS, dsk As String
+        Dim yy, MM, DD, HH, MI, SS As String
         MM = dNow.Month
         DD = dNow.Day
         ' Assigning the Integer month to a String gives its decimal text, so a length of 1 means a
@@ -15,7 +15,6 @@ Module Z_SUB
         If Len(DD) < 2 Then DD = "0" & DD
         yy = dNow.Year & MM & DD
         HH = dNow.Hour
-        dsk = dNow.DayOfWeek
         If Len(HH) < 2 Then HH = "0" & HH
         MI = dNow.Minute
         If Len(MI) < 2 Then MI = "0" & MI
@@ -421,7 +420,6 @@ Module Z_SUB
     ''' </summary>
     Public Function NewName_Checkp(NameMax As Integer, Namebuf() As String, Namenn As Integer, TS As String, ExP() As Integer) As String
         Dim I, J As Integer
-        Dim RS As String
         Dim BL As Boolean
 
         Dim Nameb As String
@@ -436,7 +434,6 @@ Module Z_SUB
                 End If
             Next
             If BL = False Then
-                RS = Nameb
                 Exit For
             End If
         Next
@@ -448,7 +445,6 @@ Module Z_SUB
     ''' </summary>
     Public Function NewName_Check(NameMax As Integer, Namebuf() As String, Namenn As Integer, TS As String) As String
         Dim I, J As Integer
-        Dim RS As String
         Dim BL As Boolean
 
         Dim Nameb As String
@@ -463,7 +459,6 @@ Module Z_SUB
                 End If
             Next
             If BL = False Then
-                RS = Nameb
                 Exit For
             End If
         Next
