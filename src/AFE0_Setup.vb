@@ -184,9 +184,8 @@ Module AFE0_Setup
     Public Sub 更新DGU(ByVal DGU As DataGridView, ByVal NAME() As String, ByVal N As Integer, ByVal UU() As Integer, ByRef UP() As Integer, ByVal II() As Integer, ByVal Uname As String)
 
         Forminit = True
-        Dim e0, e1, e2, e3 As Integer
+        Dim e1, e2 As Integer
         Dim AN
-        e3 = 0
         e2 = 0
         With DGU
             .Rows.Clear()

@@ -10,14 +10,12 @@ Module AFE4_Setup
         Dim idx As Object
         Dim An, A1 As Integer
         Dim bl As Boolean = False
-        Dim E4TYOB As Integer
         Try
             ' The loop runs from the last list to the first, so a deletion does not move lists
             ' that are still to be checked.
             For An = E5num To 1 Step -1
                 A1 = E5P(An - 1)
-                E4TYOB = E5Mn(A1)
-                If E4TYOB = 0 Then
+                If E5Mn(A1) = 0 Then
                     bl = True
                     For A = 1 To CHDn
                         idx = CH(CHP(A), 50)
@@ -43,17 +41,13 @@ Module AFE4_Setup
     End Function
 
     Sub E4IDTY建立()
-        Dim QQt As Integer
         Dim Q1
-        Dim Q2 As Integer
         For k = 0 To E4num - 1
             Q1 = E4P(k)
             ' E4KP maps a storage index to its 1-based position in the list.
             E4KP(Q1) = k + 1
-            Q2 = IDSSS1(DataE4, Q1, 32)
-            E4ID(Q1) = Q2
-            QQt = DataE4(Q1, 36)
-            E4TY(Q1) = QQt
+            E4ID(Q1) = IDSSS1(DataE4, Q1, 32)
+            E4TY(Q1) = DataE4(Q1, 36)
         Next
     End Sub
     Function AFE4setup(ByVal 建列表 As Boolean, ByVal 列号 As Integer) As Boolean
@@ -159,7 +153,6 @@ Module AFE4_Setup
     Public Function AFE4列表更新()
         Dim Ty3N As Integer = 3
         Dim VV As Byte
-        Dim N As Integer
         Dim ty12
 
         With AFE4联系人
@@ -170,7 +163,6 @@ Module AFE4_Setup
                 ' The arrays are rewritten in grid row order, each row into its slot E4P(row).
                 E4num = .DGV.Rows.Count
                 If E4num > 0 Then
-                    N = E4num - 1
                     For e0 = 0 To E4num - 1
                         E4Namebuf(E4P(e0)) = .DGV(1, e0).Value
                         E4ID(E4P(e0)) = .DGV(2, e0).Value

@@ -12,7 +12,7 @@ Module AFE5_Setup接收组
             D_Datae4.E4GPinit()
 
             更新DGME5(Adim.E5P(列号), Adim.E5M, Adim.E5Mn, Adim.E5UU, .DGVM, Adim.E4Namebuf, Adim.E4P, Adim.E5Mp)
-            更新DGUE5(Valredex.AFE5接收组.DGVU, Adim.E4Namebuf, Adim.E4num, Adim.E5UU, Adim.E5UP, Adim.E4P)
+            更新DGUE5(.DGVU, Adim.E4Namebuf, Adim.E4num, Adim.E5UU, Adim.E5UP, Adim.E4P)
 
             ZZ.BN状态更新(.DGVM, .DGVU, .BNIns, .BNMove, .BNup, .BNdown, 16)
 
@@ -54,7 +54,7 @@ Module AFE5_Setup接收组
                 DGVM.Rows(I).Cells(0).Value = I + 1
                 ' E5M holds 1-based contact numbers while E4P is 0-based, hence NO1 - 1 there and
                 ' NO1 itself as the E4UU index.
-                NO1 = (Adim.E5M(z, I))
+                NO1 = Adim.E5M(z, I)
                 Adim.E4UU(NO1) = 1
                 No = Adim.E4P(NO1 - 1)
                 DGVM.Rows(I).Cells(1).Value = Name(No)

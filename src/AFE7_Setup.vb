@@ -24,13 +24,10 @@ Module AFE7_Setup
         If J = -1 Then J = 0
         Dim N As Integer
         Dim CKState As Boolean = True
-        Dim B As Byte
         Dim I As Integer
         ' Byte 140 of WW02 is set to &H43 on every setup, whatever was loaded.
-        B = WW02(140)
         WW02(140) = &H43
         Adim.Forminit = True
-        I = 0
         With AFE7加密
             Adim.Forminit = True
             ' CKState is always True here, so encryption stays checked and the channel form's

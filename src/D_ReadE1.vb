@@ -149,7 +149,6 @@ Module D_ReadE1
         Dim i As Integer
         Dim n As Integer
         Dim 编号 As Object
-        Dim k As Integer = 0
         Dim 排序号 As Integer
         Dim 序号(255) As Integer
         Dim j As Integer
@@ -184,7 +183,7 @@ Module D_ReadE1
                 DD(编号, n) = D(P + n)
             Next
 
-            别名(编号) = DDtoUniName(D, P + k, 16)
+            别名(编号) = DDtoUniName(D, P, 16)
 
             排序号 = DD(编号, J排序号)
             序号(排序号) = 编号
@@ -207,14 +206,12 @@ Module D_ReadE1
     End Sub
     Public Function AFE1setup1(ByVal 建列表 As Boolean, ByVal 列号 As Integer) As Boolean
         With AFE1扫描
-            Dim DGV As DataGridView
             Dim k As Integer
 
-            DGV = .DGV
             If 建列表 Then
                 ' E1P(列号) gives the list's slot number, which is what 更新DGME1 and E1参数初始化 index
                 ' by.
-                DGV更新(DGV, E1Namebuf, E1num, "", 1, E1DGV, E1P)
+                DGV更新(.DGV, E1Namebuf, E1num, "", 1, E1DGV, E1P)
             End If
             Forminit = True
             更新DGME1(E1P(列号), E1M, E1Mn, E1UU, .DGVM, CHname, CHP, E1Mp)
@@ -859,7 +856,6 @@ Module D_ReadE1
     End Function
 
     Public Function E4ID_检查全呼() As Boolean
-        Dim C As Integer = 3
         Dim j As Integer
         Dim i As Integer
         With AFE4联系人

@@ -190,7 +190,6 @@ Module E_EM数字告警
 
 
         跳转信道成员删除更新DataEM(delsn)
-        Dim T
         ' CurrentCell may be Nothing; the catch then falls back to row 0.
         If AF5.DGV.Rows.Count > 0 Then
             Try
@@ -199,8 +198,7 @@ Module E_EM数字告警
             Catch ex As Exception
                 EMDGV = 0
             End Try
-            T = EMP(EMDGV)
-            报警跳转信道index(T)
+            报警跳转信道index(EMP(EMDGV))
 
         End If
     End Sub

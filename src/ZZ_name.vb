@@ -22,8 +22,7 @@ Module ZZ_name
             RC = .Rows.Count
             For I = 0 To RC - 1
                 Forminit = True
-                Dim TempString10 As String = Trim(.Rows(I).Cells(CI).Value)
-                If TempString10 = OLDNS Then
+                If Trim(.Rows(I).Cells(CI).Value) = OLDNS Then
                     .Rows(I).Cells(CI).Value = NS
                     .RefreshEdit()
                     .Refresh()
@@ -153,7 +152,6 @@ Module ZZ_name
                 Next
             End If
         Catch ex As Exception
-            L = 10
             Exit Sub
         End Try
     End Sub
