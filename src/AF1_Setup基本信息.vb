@@ -57,7 +57,7 @@ Module AF1_Setup基本信息
         Dim BandIDD As Byte
         Dim SNss As String
 
-        Dim AF As AF1 = AF1
+        Dim F As AF1 = AF1
         ' Model type 4 selects the combo entry by model name, and unknown names use entry 0. If
         ' the index is outside the list, it falls back to 0.
         If ModelTtype = 4 Then
@@ -74,53 +74,53 @@ Module AF1_Setup基本信息
                     BandIDD = 0
             End Select
             Try
-                AF.CB对讲机型号.SelectedIndex = BandIDD
+                F.CB对讲机型号.SelectedIndex = BandIDD
             Catch ex As Exception
-                AF.CB对讲机型号.SelectedIndex = 0
+                F.CB对讲机型号.SelectedIndex = 0
             End Try
 
         Else
-            AF.TT机型名称.Text = Modelname
+            F.TT机型名称.Text = Modelname
 
-            AF.LLB机型名称.Text = Modelname
-            AF.TT机型名称.Visible = True
+            F.LLB机型名称.Text = Modelname
+            F.TT机型名称.Visible = True
         End If
 
-        AF.CB对讲机型号.Visible = True
+        F.CB对讲机型号.Visible = True
 
         ' When BLSNwrite is set, the serial box is hidden and disabled.
-        AF.TT序列号.Visible = Not BLSNwrite
-        AF.TT序列号.Enabled = Not BLSNwrite
+        F.TT序列号.Visible = Not BLSNwrite
+        F.TT序列号.Enabled = Not BLSNwrite
         SNss = DDtoUniName(WW01, 224, 16)
 
-        AF.LLB序列号.Text = SNss
-        AF.TT序列号.Text = SNss
+        F.LLB序列号.Text = SNss
+        F.TT序列号.Text = SNss
 
 
-        AF.TT硬件.Text = DDtoUniName(WW01, 256, 32)
+        F.TT硬件.Text = DDtoUniName(WW01, 256, 32)
 
-        AF.LLB机型名称.Text = Modelname
+        F.LLB机型名称.Text = Modelname
         HEXS = DDtoUniName(WW01, 192, 7)
 
 
         ' Keeps the firmware text in line with a comma decimal separator, as detected by
         ' CommaCheck.
         If WorkComma Then HEXS = Replace(HEXS, ".", ",")
-        AF.LLB固件.Text = HEXS
+        F.LLB固件.Text = HEXS
         ' DateCheck also writes the normalised date back into WW01.
         MCUDate = DateCheck(208, 10, MCUDateDF)   'AllInit中入口
-        AF.LLB固件日期.Text = MCUDate
+        F.LLB固件日期.Text = MCUDate
         HEXS = MLtoUniName(WW01, 96, 8)
         ProgDate = DateCheck(106, 10, ProgDateDF)  '赋值ProgDate
-        AF.LLB软件版本.Text = HEXS & " " & ProgDate
+        F.LLB软件版本.Text = HEXS & " " & ProgDate
 
         HEXS = Data_Chr(WW01, 64, 78)
         ' Splits the stored text as characters 1-4, 5-6, 7-8, 9-10, 11-12 and 13-14. Mid returns
         ' an empty string past the end.
-        AF.LLB最后编程日期.Text = Mid(HEXS, 1, 4) & "-" & Mid(HEXS, 5, 2) & "-" & Mid(HEXS, 7, 2) & " " & Mid(HEXS, 9, 2) & ":" & Mid(HEXS, 11, 2) & ":" & Mid(HEXS, 13, 2)
+        F.LLB最后编程日期.Text = Mid(HEXS, 1, 4) & "-" & Mid(HEXS, 5, 2) & "-" & Mid(HEXS, 7, 2) & " " & Mid(HEXS, 9, 2) & ":" & Mid(HEXS, 11, 2) & ":" & Mid(HEXS, 13, 2)
 
         HEXS = F起始频率.ToString & " - " & F终止频率.ToString & "MHz"
-        AF.LLB频率范围.Text = HEXS
+        F.LLB频率范围.Text = HEXS
 
         Forminit = False
         Return Runcode
@@ -234,7 +234,6 @@ Module AF1_Setup基本信息
     ''' </summary>
     Public Function DateCheck(ByVal P1 As Integer, ByVal N As Integer, ByVal DF As String) As String
         Dim ST As String = ""
-        Dim DTT As Date
 
         '//日期
         Try
@@ -243,8 +242,7 @@ Module AF1_Setup基本信息
                 ST = DF
             Else
                 If InStr(ST, "/") > 0 Then
-                    DTT = CDate(ST)
-                    ST = DTT.ToString("yyyy-MM-dd")
+                    ST = CDate(ST).ToString("yyyy-MM-dd")
                 End If
 
             End If

@@ -55,7 +55,6 @@ Module AF2_Setup
             End Try
 
             Forminit = True
-            i = WW05(784)
             Dim ff As Boolean = Dchecked(WW05, 784, 1)
             ' The lone worker flag read from byte 784 also turns its tone, time inputs and labels
             ' on or off.
@@ -82,8 +81,6 @@ Module AF2_Setup
             .CB内置麦克风增益.SelectedIndex = i
             ' This is an Integer, not a Byte, because the offset below goes negative.
             Dim AS1 As Integer
-            AS1 = WW02(19)
-
             AS1 = DCheck(WW02, 19, 0, 62, "")
             ' A stored 0 to 62 is shown as -42 to 20, so a stored 42 shows as 0.
             AS1 -= 42
@@ -101,8 +98,6 @@ Module AF2_Setup
                 WW02(84) = 9
             End If
             .CB静噪电平级别.SelectedIndex = i
-
-            i = WW02(95)
 
             .CB语音播报.SelectedIndex = DCheck(WW02, 95, 0, 2, 0)
 

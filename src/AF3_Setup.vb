@@ -134,7 +134,6 @@ Module AF3_Setup
         DGV1 = AF3.DGV
         Call OneKeyContactCreat()     '生成下拉框的联系人列表
         Call OneKeyMessageCreat("")    '生成下拉框的信息列表
-        c = AF3.LT短信.Items.Count    '信息总数
         DGV1.Rows.Clear()
         ' The table always has six rows. Entry i takes four bytes starting at 16 + 4 * i, so the
         ' sixth entry uses bytes 36 to 39.
@@ -240,9 +239,7 @@ Module AF3_Setup
         Forminit = True
         Dim DGV1 As DataGridView
         DGV1 = AF3.DGV
-        Dim N As String
-        N = LangStr(600) '"关闭"
-        DGV1.Rows(L).Cells(1).Value = N
+        DGV1.Rows(L).Cells(1).Value = LangStr(600) '"关闭"
         Dim X As Integer
         For X = 2 To 4
             Call OneKeynone1(L, X)
@@ -262,9 +259,7 @@ Module AF3_Setup
         Forminit = True
         Dim DGV1 As DataGridView
         DGV1 = AF3.DGV
-        Dim N As String
-        N = LangStr(246) '"无"
-        DGV1.Rows(L).Cells(1).Value = N
+        DGV1.Rows(L).Cells(1).Value = LangStr(246) '"无"
         Dim X As Integer
         For X = 2 To 4
             Call OneKeynone1(L, X)
@@ -369,9 +364,7 @@ Module AF3_Setup
         '扫描联系人生成通信列表
         Dim LT As ListBox = AF3.LT呼叫
         LT.Items.Clear()
-        c = 0
         For i = 0 To n - 1
-            P = 1
             S = ""
             P = E4P(i)
             m = E4TY(P)
@@ -392,7 +385,6 @@ Module AF3_Setup
     Public Sub BNselect(BN As Object, P As Integer, BKKK() As Byte, DFindex As Integer)
         Dim SK As Byte
         Dim X As Integer = KeyCodeIndex_Find(BKKK, P, DFindex, SK)
-        Dim S As String = LS(LangCode, 600 + SK)
         ' A combo box that rejects the index keeps its current selection.
         Try
             BN.SelectedIndex = X

@@ -26,7 +26,6 @@ Module AF4_Setup
             .CB通话允许提示音.SelectedIndex = XT
             Try
 
-                i = WW0A(22)
                 ' Tone volume levels 1 to 10 are shown as indexes 0 to 9; on a failure, level 5 is
                 ' shown and stored.
                 i = DCheck(WW0A, 22, 1, 10, 5)

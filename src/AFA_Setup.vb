@@ -4,14 +4,10 @@ Module AFA_Setup
         With AFA
             Dim SS As String, IP As Integer, B As Byte
             Adim.Forminit = True
-            SS = ZZ_name.DDtoUniName(WW01, 16, Adim.RadioAliasLength)
-
             .TT本机别名.Text = ZZ_name.DDtoUniName(WW01, 16, Adim.RadioAliasLength)
             Adim.Forminit = True
 
-            SS = Z_SUB.Array_string(WW03, 0, 51)
             '本机显示
-            B = WW03(16)
             ' The ID is stored as decimal digit pairs, one pair per byte, with the highest pair in
             ' byte 19. The pairs are joined into one digit string.
             SS = Z_SUB.HEXss(WW03(19)) + Z_SUB.HEXss(WW03(18)) + Z_SUB.HEXss(WW03(17)) + Z_SUB.HEXss(WW03(16))
@@ -41,7 +37,6 @@ Module AFA_Setup
             B = Z_SUB.DCheck(WW03, 41, 1, 12, 1)
             .CB远程监听持续时间.SelectedIndex = B - 1
 
-            IP = Z_SUB.D4int(WW03, 44)
             SS = Z_SUB.HEXss(WW03(47)) + Z_SUB.HEXss(WW03(46)) + Z_SUB.HEXss(WW03(45)) + Z_SUB.HEXss(WW03(44))
 
             IP = Val(SS)

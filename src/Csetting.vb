@@ -36,8 +36,6 @@ Module Csetting
       Runcode = False
     End Try
 
-    If Runcode = False Then
-    End If
     ' Both are cleared before parsing so a key absent from the file leaves them empty. An empty
     ' Langss then hides the language menu below.
     ComportINI = ""
@@ -233,8 +231,7 @@ found:
   End Sub
 
   Public Sub OPENMenuitem_click(ByVal sender As Object, ByVal e As System.EventArgs)
-    Dim tempstring As String = sender.text
-    Modelname = tempstring
+    Modelname = sender.text
     CPSname = Modelname
     LS(0, 10) = Modelname
     LS(1, 10) = Modelname

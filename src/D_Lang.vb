@@ -40,8 +40,6 @@ Module D_Lang
             .L韩文.Text = LangStr(98) '"韩文"
 
             .TMband.Text = LangStr(193) '自动显示频段
-            Dim panlo As String '平台名称
-            panlo = LangStr(46)
 
             .ISPMenu.Text = LangStr(133) '"设置"
             .ClockMenu.Text = LangStr(430) '自动校准时间

@@ -44,7 +44,6 @@ Module Form初始化
             LS(1, m) = "None"
         Next
 
-        LS(1, 1900) = "None"
         LS(1, 1901) = "Zone Selection"
         LS(1, 1907) = "All Alert Tones On/Off"
         LS(1, 1910) = "Battery Indicator"
@@ -65,7 +64,6 @@ Module Form初始化
             LS(2, m) = "없음"
         Next
 
-        LS(2, 1900) = "없음"
         LS(2, 1901) = "Zone Selection"
         LS(2, 1907) = "All Alert Tones On/Off"
         LS(2, 1910) = "Battery Indicator"
@@ -116,11 +114,9 @@ Module Form初始化
     ''' D is the caller's array, so IDRS00 keeps the last lengths written.
     ''' </summary>
     Function IDRS_INIT(ByVal D() As Byte, ByVal L1 As Integer, L2 As Integer) As String
-        Dim s As String
         IntToD(D, 2, L1)
         IntToD(D, 12, L2)
-        s = Array_string(D, 0, 13)
-        Return (s)
+        Return Array_string(D, 0, 13)
     End Function
 
     ''' <summary>
@@ -555,9 +551,6 @@ Module Form初始化
         Tone(154) = "D743N"
         Tone(155) = "D754N"
 
-        For i = 0 To 104
-            Tone(156 + i) = Tone(51 + i)
-        Next
 
 
         Tone(156) = "D023I"
@@ -678,8 +671,7 @@ Module Form初始化
         Tonelist(0, 0) = 255
         Tonelist(0, 1) = 255
         For K = 1 To 50
-            Dim T = Tone(K)
-            Dim T2 = CDbl(T)
+            Dim T2 = CDbl(Tone(K))
             ' This is the reverse lookup from tone value to table index. For example, 670 maps to
             ' 1. The highest value, 2541, stays below the 5000 bound.
             CtcssIndex(CInt(T2)) = K
@@ -687,18 +679,16 @@ Module Form初始化
 
         Next
         For K = 51 To 155
-            Dim T = Tone(K)
             ' The result indexes CdcssIndex, so it must stay below 3000.
-            Dim T2 = OtoDEC(T)
-            CdcssIndex(CInt(T2)) = K
-            Z_SUB.IntToDD(Tonelist, K, 0, CInt(T2))
+            Dim T2 = OtoDEC(Tone(K))
+            CdcssIndex(T2) = K
+            Z_SUB.IntToDD(Tonelist, K, 0, T2)
             Tonelist(K, 1) += 128
         Next
         For K = 156 To 260
-            Dim T = Tone(K)
-            Dim T2 = OtoDEC(T)
-            CcdssIndex(CInt(T2)) = K
-            Z_SUB.IntToDD(Tonelist, K, 0, CInt(T2))
+            Dim T2 = OtoDEC(Tone(K))
+            CcdssIndex(T2) = K
+            Z_SUB.IntToDD(Tonelist, K, 0, T2)
             Tonelist(K, 1) += 192
         Next
 

@@ -479,8 +479,7 @@ Module ZZ
     Public Function OtoDEC(ByVal SS As String) As Integer
         ' Characters 2 to 4 are read as octal digits and the first character is skipped, e.g.
         ' "\101" gives 64+0+1 = 65.
-        Dim SS0 = CInt(Val(Mid(SS, 2, 1)) * 64 + Val(Mid(SS, 3, 1)) * 8 + Val(Mid(SS, 4, 1)))
-        Return SS0
+        Return CInt(Val(Mid(SS, 2, 1)) * 64 + Val(Mid(SS, 3, 1)) * 8 + Val(Mid(SS, 4, 1)))
     End Function
 #End Region
 
@@ -512,9 +511,7 @@ Module Z_Disp
         If TT = 0 Then
             sTnow += "      "
         Else
-            Dim TnowTT As Long
-            TnowTT = My.Computer.Clock.TickCount - TT
-            sTnow += Format(TnowTT, "00000 ")
+            sTnow += Format(My.Computer.Clock.TickCount - TT, "00000 ")
         End If
         sTnow += st
         With AFISP.ISPList
@@ -602,7 +599,6 @@ Module Z_KEY
     End Sub
 
     Public Function BSKset(ByVal D() As Byte, ByVal CB As ComboBox) As Boolean
-        Dim MSEC As String
         Dim N As Integer = UBound(D)
         Forminit = True
         Try
@@ -610,8 +606,7 @@ Module Z_KEY
             For i = 0 To N
                 ' Each byte is an offset from 600 into the language table, e.g. byte 3 reads entry
                 ' 603.
-                MSEC = Csetting.LS(Csetting.LangCode, 600 + D(i))
-                CB.Items.Add(MSEC)
+                CB.Items.Add(Csetting.LS(Csetting.LangCode, 600 + D(i)))
             Next
             Runcode = True
         Catch ex As Exception
