@@ -64,7 +64,7 @@ Public Class AF写频
         End If
         If Mimacheck2(False, New Label, 3, Twait, Tout) = False Then Return 507
         If MiMa_enter(WTma) = False Then Return 523
-        If CKID自动增1.Checked Then 本机IDset1(CInt(UP本机ID数字.Value))
+        If CKID自动增1.Checked Then 本机IDset1(UP本机ID数字.Value)
         If CK时钟同步.Checked Then
             ' Colok同步 opens and closes the port itself and clears Writemode.
             ComCloseD(False)

@@ -45,10 +45,9 @@ Module Uart
         Dim keyName As String
         Dim CM As Object
         Dim bl As Boolean
-        Dim CA, n As Integer
+        Dim CA As Integer
         Dim S() As String '存放端口信息，用户变更清单内容
         Dim R As RegistryKey
-        Dim k As RegistryKey
         Dim ICA As Integer
         LS.Clear()
         R = Registry.LocalMachine.OpenSubKey("HARDWARE\DEVICEMAP\SERIALCOMM", False)
@@ -93,7 +92,7 @@ CloseKey:
     ''' </summary>
     Sub ComListLTInit(CB As ListBox, LS As List(Of String), ByRef D() As String) '初始化通信端口号
         Dim ICount As Integer
-        Dim i, ii As Integer
+        Dim i As Integer
         Dim J As Integer
         Dim S As String
         J = LS.Count
@@ -127,7 +126,7 @@ CloseKey:
 
     Sub ComListCBInit(CB As ComboBox, LS As List(Of String), ByRef D() As String) '初始化通信端口号
         Dim ICount As Integer
-        Dim i, ii As Integer
+        Dim i As Integer
         Dim J As Integer
         Dim S As String
         Forminit = True

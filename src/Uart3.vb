@@ -6,7 +6,6 @@ Imports System.Text 'for system text UTF8
 Imports System.Threading  'For Thread.Sleep
 Imports System.IO        'for file exists
 Imports System.IO.Ports  'Serial Port
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.Window
 
 Module Uart3
 
@@ -72,8 +71,6 @@ Module Uart3
         Dim ComplitList As Integer
         Dim PortState As Integer
         Dim portNames As Object()
-        Dim TIME0 As Object
-        TIME0 = My.Computer.Clock.TickCount
         ComListn = 0
         Try
             '查找端口
@@ -100,7 +97,7 @@ Module Uart3
                 Return
             End If
             With AF.SerialPort1
-                For Ii = 0 To 257
+                For Ii = 0 To ComMax
                     CList(Ii) = ""
                     ComListR(Ii) = ""
                 Next
@@ -130,7 +127,7 @@ Module Uart3
                 CPort = 0
                 ' Example: "COM10" and "COM3" give ComListID(1)=3 and ComListID(2)=10. The loop
                 ' stops once as many ports as Windows listed have been found.
-                For Ii = 1 To 257
+                For Ii = 1 To ComMax
                     If ICA(Ii) > 0 Then
                         CPort = CPort + 1
                         ComListID(CPort) = ICA(Ii)
